@@ -1,0 +1,305 @@
+Imports DevExpress.XtraVerticalGrid
+Imports DevExpress.XtraVerticalGrid.Rows
+Imports System.Data.OleDb
+Imports DevExpress.Utils
+Imports DevExpress.XtraTab
+Imports System.io
+Imports DevExpress.XtraBars
+Imports DevExpress.XtraEditors
+Imports System.Text.RegularExpressions
+Partial Public Class ImportResume
+    Inherits DevExpress.XtraEditors.XtraForm
+
+
+    Private Sub miNext_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles miNext.ItemClick
+        Try
+            ' Stops at the last résumé so CurPos never exceeds the columns in Myarr.
+            If CurPos = ResumeImported Then Exit Sub
+            ' Stores the current edits before moving, so coming back restores them through
+            ' ReadExtractedval instead of showing blank rows.
+            WriteExtractedval()
+            CurPos = CurPos + 1
+            FillResume()
+        Catch ex As Exception
+
+        End Try
+    End Sub
+
+    Private Sub FillResume()
+        Try
+            Dim Filename As String
+            ' The file name is the path prefix followed by the position. For example, prefix
+            ' "...\res" with CurPos 3 loads "...\res3.rtf".
+            Filename = RTFResumePath + CStr(CurPos) + ".rtf"
+            txtres.LoadFile(Filename)
+
+            ' For example, "3 of 10 resume".
+            statPage.Caption = CStr(CurPos) + " of " + CStr(ResumeImported) & " resume"
+            ReadExtractedval()
+        Catch ex As Exception
+
+        End Try
+    End Sub
+
+
+    Private Sub WriteExtractedval(Optional ByVal SaveFlg As String = "N")
+        Dim i As Short = 0
+        ' Relies on VGrid.Rows keeping the same order as Myarr's rows. Adding, removing or
+        ' reordering grid rows shifts every stored value.
+        For Each CurRow As EditorRow In VGrid.Rows
+            Myarr(i, CurPos - 1) = CurRow.Properties.Value
+            i = i + 1
+        Next
+        ' Once a résumé is flagged "Y" the flag stays "Y". Browsing past it later, which writes
+        ' the default "N", does not clear it.
+        If Myarr(i, CurPos - 1) = "Y" Then
+        Else
+            Myarr(i, CurPos - 1) = SaveFlg
+        End If
+    End Sub
+
+    Private Sub ReadExtractedval()
+        Dim i As Short = 0
+        For Each CurRow As EditorRow In VGrid.Rows
+            CurRow.Properties.Value = Myarr(i, CurPos - 1)
+            i = i + 1
+        Next
+        If Myarr(i, CurPos - 1) = "Y" Then
+            lblSave.Text = ""
+        Else
+            lblSave.Text = ""
+        End If
+    End Sub
+
+    Private Sub cmdSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSave.Click
+        Dim trnflg As Boolean = False
+        Try
+            ' An unset value trims to "". The bracketed text is compared in upper case after
+            ' trimming, so any casing of the placeholder counts as empty.
+            If (Trim(FirstName.Properties.Value) = "") Or (Trim(FirstName.Properties.Value).ToUpper = "[ FIRST NAME ]") Then
+                MyCon.InformationMessage(Message("A2"), MessageBoxIcon.Information, MessageBoxButtons.OK, MessageBoxDefaultButton.Button1)
+                VGrid.FocusedRow = FirstName
+                Exit Sub
+            End If
+            If (Trim(LastName.Properties.Value) = "") Or (Trim(LastName.Properties.Value).ToUpper = "[ LAST NAME ]") Then
+                MyCon.InformationMessage(Message("A6"), MessageBoxIcon.Information, MessageBoxButtons.OK, MessageBoxDefaultButton.Button1)
+                VGrid.FocusedRow = LastName
+                Exit Sub
+            End If
+            If Trim(Add1.Properties.Value) = "" Then
+                MyCon.InformationMessage(Message("A19"), MessageBoxIcon.Information, MessageBoxButtons.OK, MessageBoxDefaultButton.Button1)
+                VGrid.FocusedRow = Add1
+                Exit Sub
+            End If
+            If (Trim(City.Properties.Value) = "") Then
+                MyCon.InformationMessage(Message("A98"), MessageBoxIcon.Information, MessageBoxButtons.OK, MessageBoxDefaultButton.Button1)
+                VGrid.FocusedRow = City
+                Exit Sub
+            End If
+
+            If (Trim(State.Properties.Value) = "") Then
+                MyCon.InformationMessage(Message("A20"), MessageBoxIcon.Information, MessageBoxButtons.OK, MessageBoxDefaultButton.Button1)
+                VGrid.FocusedRow = State
+                Exit Sub
+            End If
+
+            If (Trim(Country.Properties.Value) = "") Then
+                MyCon.InformationMessage(Message("A21"), MessageBoxIcon.Information, MessageBoxButtons.OK, MessageBoxDefaultButton.Button1)
+                VGrid.FocusedRow = Country
+                Exit Sub
+            End If
+
+            If (Trim(DOB.Properties.Value) = "") Then
+                MyCon.InformationMessage(Message("A17"), MessageBoxIcon.Information, MessageBoxButtons.OK, MessageBoxDefaultButton.Button1)
+                VGrid.FocusedRow = DOB
+                Exit Sub
+            End If
+            If (Trim(Email.Properties.Value) = "") Then
+                MyCon.InformationMessage(Message("A8"), MessageBoxIcon.Information, MessageBoxButtons.OK, MessageBoxDefaultButton.Button1)
+                VGrid.FocusedRow = Email
+                Exit Sub
+            Else
+                If Not Regex.Match(Trim(Email.Properties.Value), "^([\w-]+\.)*?[\w-]+@[\w-]+\.([\w-]+\.)*?[\w]+$").Success Then
+                    MyCon.InformationMessage(Message("A9"), MessageBoxIcon.Information, MessageBoxButtons.OK, MessageBoxDefaultButton.Button1)
+                    VGrid.FocusedRow = Email
+                    Exit Sub
+                End If
+
+            End If
+            ' A blank experience is saved as zero years rather than rejected.
+            If (Trim(TotExp.Properties.Value) = "") Then TotExp.Properties.Value = "0"
+            Dim temp() As String
+            ' Experience is read as years.months. With no dot, only the years limit of 99 applies.
+            If InStr(Trim(TotExp.Properties.Value), ".", CompareMethod.Text) = 0 Then
+                If Val(Trim(TotExp.Properties.Value)) > 99 Then
+                    MyCon.InformationMessage("Please enter valid experience", MessageBoxIcon.Information, MessageBoxButtons.OK, MessageBoxDefaultButton.Button1)
+                    VGrid.FocusedRow = TotExp
+                    Exit Sub
+                End If
+            Else
+                If Trim(TotExp.Properties.Value) <> "" Then
+                    temp = Split(TotExp.Properties.Value, ".")
+                    ' The part after the dot is months, so 12 or more is rejected. For example,
+                    ' "4.12" fails and "4.11" passes.
+                    If Val(temp(1)) > 11 Then
+                        MyCon.InformationMessage("Please enter valid experience", MessageBoxIcon.Information, MessageBoxButtons.OK, MessageBoxDefaultButton.Button1)
+                        VGrid.FocusedRow = TotExp
+                        Exit Sub
+                    End If
+                    If Val(temp(0)) > 99 Then
+                        MyCon.InformationMessage("Please enter valid experience", MessageBoxIcon.Information, MessageBoxButtons.OK, MessageBoxDefaultButton.Button1)
+                        VGrid.FocusedRow = TotExp
+                        Exit Sub
+                    End If
+                End If
+            End If
+            ' Pads a one-digit month so it reads as months, not tenths. "5.3" becomes Val("5.03")
+            ' = 5.03, meaning 5 years 3 months. After this the value is numeric, not text.
+            If InStr(Trim(TotExp.Properties.Value), ".", CompareMethod.Text) <> 0 Then
+                temp = Split(TotExp.Properties.Value, ".")
+                If temp(1).Length = 1 Then
+                    TotExp.Properties.Value = Val(temp(0) + ".0" + temp(1))
+                End If
+
+            End If
+            If (Trim(Poslvl.Properties.Value) = "") Then
+                MyCon.InformationMessage(Message("A112"), MessageBoxIcon.Information, MessageBoxButtons.OK, MessageBoxDefaultButton.Button1)
+                VGrid.FocusedRow = Poslvl
+                Exit Sub
+            End If
+            ' Runs after experience is normalised, so the padded value is the one measured.
+            If Not checklength() Then Exit Sub
+            Dim ID As Double
+            ID = CandidateExist()
+            ' CandidateExist returns -9999 to stop the save. Nothing has been written at this
+            ' point.
+            If ID = -9999 Then Exit Sub
+            ' Opens a transaction only if none is open. trnflg records that this call owns it, so
+            ' commit and rollback are skipped when an outer caller owns the transaction.
+            If MyCon.blnTran = False Then
+                MyCon.BeginTran()
+                trnflg = True
+            End If
+            If SaveGeneralInfo(ID) Then
+                ChangeInResume = True
+                ' Marks this résumé's column as saved, so later navigation keeps the "Y" flag.
+                WriteExtractedval("Y")
+                lblSave.Text = ""
+                If trnflg = True Then MyCon.CommitTran()
+            End If
+            ' Reached whenever no exception is thrown, whatever SaveGeneralInfo returns.
+            Me.DialogResult = Windows.Forms.DialogResult.OK
+
+        Catch ex As Exception
+            If trnflg = True Then MyCon.RollbackTran()
+            ' The rollback has already run, so the repeated save starts fresh. Validation,
+            ' CandidateExist and a new transaction all run again.
+            If InStr(ex.Message, "#23000Duplicate entry", CompareMethod.Text) > 0 Then
+                cmdSave_Click(Nothing, Nothing)
+            Else
+                MyCon.InformationMessage(ex.Message, MessageBoxIcon.Error, MessageBoxButtons.OK, MessageBoxDefaultButton.Button1)
+            End If
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Returns False at the first field whose trimmed text is too long and moves focus to it.
+    ''' Surrounding spaces are not counted.
+    ''' </summary>
+    Private Function checklength() As Boolean
+        If Trim(FirstName.Properties.Value).Length > 70 Then
+            MyCon.InformationMessage(Message("A211"), MessageBoxIcon.Information, MessageBoxButtons.OK, MessageBoxDefaultButton.Button1)
+            VGrid.FocusedRow = FirstName
+            Return False
+        End If
+
+        If Trim(LastName.Properties.Value).Length > 38 Then
+            MyCon.InformationMessage(Message("A211"), MessageBoxIcon.Information, MessageBoxButtons.OK, MessageBoxDefaultButton.Button1)
+            VGrid.FocusedRow = LastName
+            Return False
+        End If
+        If Trim(Add1.Properties.Value).Length > 147 Then
+            MyCon.InformationMessage(Message("A211"), MessageBoxIcon.Information, MessageBoxButtons.OK, MessageBoxDefaultButton.Button1)
+            VGrid.FocusedRow = Add1
+            Return False
+        End If
+        If Trim(Add2.Properties.Value).Length > 48 Then
+            MyCon.InformationMessage(Message("A211"), MessageBoxIcon.Information, MessageBoxButtons.OK, MessageBoxDefaultButton.Button1)
+            VGrid.FocusedRow = Add2
+            Return False
+        End If
+        If Trim(Add3.Properties.Value).Length > 48 Then
+            MyCon.InformationMessage(Message("A211"), MessageBoxIcon.Information, MessageBoxButtons.OK, MessageBoxDefaultButton.Button1)
+            VGrid.FocusedRow = Add3
+            Return False
+        End If
+        If Trim(City.Properties.Value).Length > 73 Then
+            MyCon.InformationMessage(Message("A211"), MessageBoxIcon.Information, MessageBoxButtons.OK, MessageBoxDefaultButton.Button1)
+            VGrid.FocusedRow = City
+            Return False
+        End If
+        If Trim(State.Properties.Value).Length > 73 Then
+            MyCon.InformationMessage(Message("A211"), MessageBoxIcon.Information, MessageBoxButtons.OK, MessageBoxDefaultButton.Button1)
+            VGrid.FocusedRow = State
+            Return False
+        End If
+        If Trim(Country.Properties.Value).Length > 73 Then
+            MyCon.InformationMessage(Message("A211"), MessageBoxIcon.Information, MessageBoxButtons.OK, MessageBoxDefaultButton.Button1)
+            VGrid.FocusedRow = Country
+            Return False
+        End If
+        If Trim(Zip.Properties.Value).Length > 14 Then
+            MyCon.InformationMessage(Message("A211"), MessageBoxIcon.Information, MessageBoxButtons.OK, MessageBoxDefaultButton.Button1)
+            VGrid.FocusedRow = Zip
+            Return False
+        End If
+        If Trim(Gender.Properties.Value).Length > 13 Then
+            MyCon.InformationMessage(Message("A211"), MessageBoxIcon.Information, MessageBoxButtons.OK, MessageBoxDefaultButton.Button1)
+            VGrid.FocusedRow = Gender
+            Return False
+        End If
+        If Trim(maritalStatus.Properties.Value).Length > 18 Then
+            MyCon.InformationMessage(Message("A211"), MessageBoxIcon.Information, MessageBoxButtons.OK, MessageBoxDefaultButton.Button1)
+            VGrid.FocusedRow = maritalStatus
+            Return False
+        End If
+        If Trim(Email.Properties.Value).Length > 58 Then
+            MyCon.InformationMessage(Message("A211"), MessageBoxIcon.Information, MessageBoxButtons.OK, MessageBoxDefaultButton.Button1)
+            VGrid.FocusedRow = Email
+            Return False
+        End If
+        If Trim(Hphone.Properties.Value).Length > 28 Then
+            MyCon.InformationMessage(Message("A211"), MessageBoxIcon.Information, MessageBoxButtons.OK, MessageBoxDefaultButton.Button1)
+            VGrid.FocusedRow = Hphone
+            Return False
+        End If
+        If Trim(OPhone.Properties.Value).Length > 28 Then
+            MyCon.InformationMessage(Message("A211"), MessageBoxIcon.Information, MessageBoxButtons.OK, MessageBoxDefaultButton.Button1)
+            VGrid.FocusedRow = OPhone
+            Return False
+        End If
+
+        If Trim(Email.Properties.Value).Length > 58 Then
+            MyCon.InformationMessage(Message("A211"), MessageBoxIcon.Information, MessageBoxButtons.OK, MessageBoxDefaultButton.Button1)
+            VGrid.FocusedRow = Email
+            Return False
+        End If
+        If Trim(Mobile.Properties.Value).Length > 19 Then
+            MyCon.InformationMessage(Message("A211"), MessageBoxIcon.Information, MessageBoxButtons.OK, MessageBoxDefaultButton.Button1)
+            VGrid.FocusedRow = Mobile
+            Return False
+        End If
+        If Trim(TotExp.Properties.Value).Length > 28 Then
+            MyCon.InformationMessage(Message("A211"), MessageBoxIcon.Information, MessageBoxButtons.OK, MessageBoxDefaultButton.Button1)
+            VGrid.FocusedRow = TotExp
+            Return False
+        End If
+
+        If Trim(Skills.Properties.Value).Length > 485 Then
+            MyCon.InformationMessage(Message("A211"), MessageBoxIcon.Information, MessageBoxButtons.OK, MessageBoxDefaultButton.Button1)
+            VGrid.FocusedRow = Skills
+            Return False
+        End If
+        Return True
+    End Function
+End Class

@@ -1,0 +1,52 @@
+Partial Class frmExtractResume
+    Inherits DevExpress.XtraEditors.XtraUserControl
+
+    Friend WithEvents txtOphone As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtMobile As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtEmail As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents XtraTabPage2 As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents PanelControl4 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents grbExperience As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents grdExperience As DevExpress.XtraGrid.GridControl
+    Friend WithEvents PanelControl3 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents cmdExpAdd As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents cmdExpUpdate As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents cmdExpDelete As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents grbEducation As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents grdEducation As DevExpress.XtraGrid.GridControl
+    Friend WithEvents PanelControl2 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents cmdEduUpdate As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents cmdEduAdd As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents cmdEduDelete As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents cmbPasingYear As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbPassingMonth As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents viewExperience As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents viewEducation As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents PanelControl1 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents cmdSave As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents cmdClose As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents PanelControl5 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents txtRes As System.Windows.Forms.RichTextBox
+    Friend WithEvents chkWordWrap As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents txtLName As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents txtExpSal As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents txtSkills As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents txtSalary As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents dtpRegDate As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents cmbStatus As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents txtExperience As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents txtCountry1 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtState As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtCity1 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtPosLvl As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+End Class
