@@ -97,7 +97,7 @@ End Namespace
 #End Region
 
 #Region "Simple Define in EasyRecruit"
-Namespace EasyRecruit
+Namespace Global.EasyRecruit
     Public Enum FILTER_SHOW_TYPE
 
         SUMMARY

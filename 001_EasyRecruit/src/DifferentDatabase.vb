@@ -1,4 +1,4 @@
-Imports FirebirdSql.Data.Firebird
+Imports FirebirdSql.Data.FirebirdClient
 Imports DevExpress.XtraEditors
 Imports DevExpress
 
@@ -39,7 +39,7 @@ Public Class DifferentDatabase
         Try
             ' If BeginTransaction throws, the error is swallowed and blnTran stays False, so later
             ' commands run outside any transaction.
-            Me.mytran = mConnection.BeginTransaction(FbTransactionOptions.Concurrency)
+            Me.mytran = mConnection.BeginTransaction(New FbTransactionOptions With {.TransactionBehavior = FbTransactionBehavior.Concurrency})
             tranValue = True
         Catch ex As Exception
         End Try

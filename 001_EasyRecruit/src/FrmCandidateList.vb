@@ -4,7 +4,7 @@ Imports DevExpress.XtraEditors
 Imports DevExpress.XtraVerticalGrid
 Imports DevExpress.XtraVerticalGrid.Rows
 Imports System.IO
-Imports FirebirdSql.Data.Firebird
+Imports FirebirdSql.Data.FirebirdClient
 Imports DevExpress.XtraGrid.Columns
 Imports DevExpress.XtraGrid.Views.Grid.ViewInfo
 Imports DevExpress.XtraGrid.Views.Base
@@ -651,6 +651,12 @@ L0:
         Catch ex As Exception
 
         End Try
+    End Sub
+
+    Private Sub viewCand_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs)
+        If EditOpen = True Then
+            cmdEdit_Click(Nothing, Nothing)
+        End If
     End Sub
 
     Private Sub CandidateProcessHistory(Optional ByVal Code As Integer = -9999)

@@ -464,6 +464,10 @@ Public Class FrmInvoiceList
         SetCursorOnEditedRow(viewInvoice, "INVOICENO", InvoiceNo)
     End Sub
 
+    Private Sub viewInvoice_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs)
+        cmdEdit1_ItemClick(Nothing, Nothing)
+    End Sub
+
     Private Sub OldCAndidateListProc(ByVal InvoiceNo As Integer)
     End Sub
 

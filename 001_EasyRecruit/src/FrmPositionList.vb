@@ -927,6 +927,12 @@ Partial Public Class FrmPositionList
 
     End Sub
 
+    Private Sub viewPosition_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs)
+        If EditOpen = True Then
+            barEdit_ItemClick(Nothing, Nothing)
+        End If
+    End Sub
+
     Private Sub barDecision_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles barDecision.ItemClick
     End Sub
 

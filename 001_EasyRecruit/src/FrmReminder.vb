@@ -1,5 +1,5 @@
 Imports DevExpress.XtraScheduler
-Imports FirebirdSql.Data.Firebird
+Imports FirebirdSql.Data.FirebirdClient
 Imports DevExpress.XtraScheduler.UI
 Imports DevExpress.XtraEditors
 Imports DevExpress.XtraBars

@@ -371,7 +371,7 @@ Partial Public Class ImportResume
         Return str
     End Function
     Private Sub FillKeyWordList(ByRef keyword As ArrayList, ByVal sql As String)
-        Dim rkey As FirebirdSql.Data.Firebird.FbDataReader
+        Dim rkey As FirebirdSql.Data.FirebirdClient.FbDataReader
         rkey = MyCon.ExecuteReader(sql)
         While rkey.Read
             ' Only the first column is read. The list is not cleared, so repeated calls append
@@ -381,7 +381,7 @@ Partial Public Class ImportResume
         rkey.Close()
     End Sub
     Private Sub FillGridCombo(ByRef cmb As DevExpress.XtraEditors.Repository.RepositoryItemComboBox, ByVal sql As String)
-        Dim R As FirebirdSql.Data.Firebird.FbDataReader
+        Dim R As FirebirdSql.Data.FirebirdClient.FbDataReader
         R = MyCon.ExecuteReader(sql)
         ' The combo is cleared first, so a reload replaces the items rather than adding to them.
         cmb.Items.Clear()

@@ -202,6 +202,100 @@ Partial Public Class ImportResume
         End Try
     End Sub
 
+    ' Returns the code to save under: an existing candidate with the same name, email and birth
+    ' date if the user agrees to update it (A117), otherwise the next free code. -9999 = stop.
+    Private Function CandidateExist() As Double
+        Dim SqlStr As String
+        Dim dummy As Object
+        SqlStr = "Select CntCode From CANDIDATE Where UPPER(FNAME) = '" & ReplaceStr(FirstName.Properties.Value).ToUpper & "' And  UPPER(LNAME) = '" & ReplaceStr(LastName.Properties.Value).ToUpper & "' And UPPER(EMAIL1) = '" & ReplaceStr(Email.Properties.Value).ToUpper _
+        & "' And  DOB = '" & Format(CDate(DOB.Properties.Value), "yyyy/MM/dd") & "' "
+        dummy = MyCon.ExecuteScalar(SqlStr)
+        If Not IsNothing(dummy) AndAlso Val(dummy) <> 0 Then
+            If MyCon.InformationMessage(Message("A117"), MessageBoxIcon.Question, MessageBoxButtons.YesNo, MessageBoxDefaultButton.Button2) = DialogResult.Yes Then
+                Return CDbl(dummy)
+            Else
+                Return -9999
+            End If
+        End If
+        Return CDbl(MyCon.GetMaximumFromDatabase("CANDIDATE", "CntCode"))
+    End Function
+
+    ' Inserts candidate ID, or updates it when the row already exists (accepted A117). Errors are
+    ' not caught here, so cmdSave_Click rolls the transaction back and shows them.
+    Private Function SaveGeneralInfo(ByVal ID As Double) As Boolean
+        Dim s, S1, Status, CrossRef, ResFile, SrcFile As String
+        Dim I As Integer
+        Dim Exist As Boolean
+        ' The lookup rows hold names only; the matching MISCMST code is looked up and a name not
+        ' in the master yet is added to it, as frmPopUp does for a new entry.
+        Dim LkRows() As EditorRow = {City, State, Country, Poslvl}
+        Dim LkCats() As String = {"STCT", "STAT", "COUN", "POSL"}
+        Dim LkCodes(3) As Double
+        Dim LkCode As Object
+        For I = 0 To 3
+            LkCode = MyCon.ExecuteScalar("Select Code From MISCMST Where CatCode = '" & LkCats(I) & "' And UPPER(Name) = '" & ReplaceStr(LkRows(I).Properties.Value).ToUpper & "' Order By Flag Desc")
+            If IsNothing(LkCode) OrElse IsDBNull(LkCode) Then
+                LkCode = MyCon.GetMaximumFromDatabase("MISCMST", "Code")
+                If Val(LkCode) <= 9 Then LkCode = 10
+                MyCon.ExecuteNonQuery("INSERT INTO MISCMST(CATCODE,NAME,CODE,FLAG) VALUES('" & LkCats(I) & "','" & ReplaceStr(LkRows(I).Properties.Value) & "'," & Val(LkCode) & ",1)")
+            End If
+            LkCodes(I) = Val(LkCode)
+        Next
+        ' Job type index in the CrossRef form of the other forms, e.g. Permanent = "2,".
+        CrossRef = ""
+        For I = 0 To rpjobtype.Items.Count - 1
+            If rpjobtype.Items(I) = Jobtype.Properties.Value Then CrossRef = I & ","
+        Next
+
+        IO.Directory.CreateDirectory(ApplicationPath & "\Data\Resumes")
+        ResFile = ApplicationPath & "\Data\Resumes\" & ID & ".rtf"
+        SrcFile = RTFResumePath & CurPos & ".rtf"
+        If IO.File.Exists(SrcFile) Then IO.File.Copy(SrcFile, ResFile, True)
+
+        Exist = Val(MyCon.ExecuteScalar("Select Count(*) From CANDIDATE Where CntCode = " & ID)) > 0
+        If Not Exist Then
+            s = "INSERT INTO CANDIDATE (CntCode,Prefix,FName,LNAME,DOB,Gender,MaritalStatus,CAdd1,CAdd2,CAdd3,CCity,CState, " & _
+            " CPincode,CCountry,HPhone1,OPhone1,Mobile1,email1,CrossRef,RecDate,Status,ResumePath,TotExpYr,PrtCTC,EXPCTC,DFLAG,mname,cposlvl) " & _
+            " VALUES (" & ID & ",'" & ReplaceStr(Prefix.Properties.Value) & "', " & _
+            " '" & ReplaceStr(FirstName.Properties.Value) & "', '" & ReplaceStr(LastName.Properties.Value) & "' , " & _
+            " '" & Format(CDate(DOB.Properties.Value), "yyyy-MM-dd") & "','" & ReplaceStr(Gender.Properties.Value) & "', " & _
+            " '" & ReplaceStr(maritalStatus.Properties.Value) & "','" & ReplaceStr(Add1.Properties.Value) & "','" & ReplaceStr(Add2.Properties.Value) & "', " & _
+            " '" & ReplaceStr(Add3.Properties.Value) & "'," & LkCodes(0) & "," & LkCodes(1) & ",'" & ReplaceStr(Zip.Properties.Value) & "', " & _
+            " " & LkCodes(2) & ",'" & ReplaceStr(Hphone.Properties.Value) & "','" & ReplaceStr(OPhone.Properties.Value) & "','" & ReplaceStr(Mobile.Properties.Value) & "', " & _
+            " '" & ReplaceStr(Email.Properties.Value) & "','" & ReplaceStr(CrossRef) & "','" & Format(Now.Date, "yyyy-MM-dd") & "', 'Available', " & _
+            " '" & ReplaceStr(ResFile) & "','" & ReplaceStr(TotExp.Properties.Value) & "',0,0,1, '" & ReplaceStr(Skills.Properties.Value) & "'," & LkCodes(3) & " )"
+        Else
+            ' Registration date, status and salaries are not on this form and stay as they are.
+            s = "UPDATE CANDIDATE SET Prefix = '" & ReplaceStr(Prefix.Properties.Value) & "', FName = '" & ReplaceStr(FirstName.Properties.Value) & "',  LNAME = '" & ReplaceStr(LastName.Properties.Value) & "' , DOB = '" & Format(CDate(DOB.Properties.Value), "yyyy/MM/dd") & "'," & _
+            " Gender = '" & ReplaceStr(Gender.Properties.Value) & "', MaritalStatus = '" & ReplaceStr(maritalStatus.Properties.Value) & "',  CAdd1 = '" & ReplaceStr(Add1.Properties.Value) & "', CAdd2 = '" & ReplaceStr(Add2.Properties.Value) & "', CAdd3 = '" & ReplaceStr(Add3.Properties.Value) & "',  CCity = " & LkCodes(0) & ", CState = " & LkCodes(1) & ", CPincode = '" & ReplaceStr(Zip.Properties.Value) & "',  CCountry = " & LkCodes(2) & ", HPhone1 = '" & ReplaceStr(Hphone.Properties.Value) & "', OPhone1 = '" & ReplaceStr(OPhone.Properties.Value) & "', " & _
+            " Mobile1 = '" & ReplaceStr(Mobile.Properties.Value) & "', email1 = '" & ReplaceStr(Email.Properties.Value) & "', CrossRef = '" & ReplaceStr(CrossRef) & "', " & _
+            " ResumePath = '" & ReplaceStr(ResFile) & "',  TotExpYr= '" & ReplaceStr(TotExp.Properties.Value) & "', DFLAG = 1, mname='" & ReplaceStr(Skills.Properties.Value) & "',cposlvl=" & LkCodes(3) & " WHERE (CntCode = " & ID & ")"
+            MyCon.ExecuteNonQuery("Delete From CONTACTMASTER Where REFID = " & ID & " And CFLAG = 2 ")
+        End If
+        MyCon.ExecuteNonQuery(s)
+
+        ' The candidate's contact entry, replaced on update as frmCandidate does.
+        If Val(TotExp.Properties.Value) = 0 Then
+            Status = "Fresher"
+        Else
+            Status = "Experienced"
+        End If
+        S1 = "INSERT INTO CONTACTMASTER (CID,REFID,FNAME,LNAME,CONTACTNO,EMAIL,CFLAG,MOBILE) " & _
+        " VALUES ( " & MyCon.GetMaximumFromDatabase("CONTACTMASTER", "CID") & "," & ID & ",  '" & ReplaceStr(Trim(FirstName.Properties.Value) & " " & Trim(LastName.Properties.Value)) & "', '" & Status & "','" & ReplaceStr(Hphone.Properties.Value) & "',  '" & ReplaceStr(Email.Properties.Value) & "',2,'" & ReplaceStr(Mobile.Properties.Value) & "')"
+        MyCon.ExecuteNonQuery(S1)
+        ChangeInContacts = True
+
+        ' Searchable résumé text, upper-cased like the other forms store it.
+        s = " DELETE FROM CANDIDATE_RESUME WHERE(CntCode = " & ID & ")"
+        MyCon.ExecuteNonQuery(s)
+        s = " INSERT INTO CANDIDATE_RESUME (CntCode, ResText, UpedDT, TRNNO) VALUES   (" & ID & ",'" & Replace(txtres.Text.ToUpper(), "'", "''") & "',  '" & Format(Now.Date, "yyyy/MM/dd") & "'," & MyCon.GetMaximumFromDatabase("CANDIDATE_RESUME", "TRNNO") & ")"
+        MyCon.ExecuteNonQuery(s)
+
+        EduExpHashTable.Clear()
+        EduExpHashTable.Add("CODE", ID)
+        Return True
+    End Function
+
     ''' <summary>
     ''' Returns False at the first field whose trimmed text is too long and moves focus to it.
     ''' Surrounding spaces are not counted.

@@ -1,7 +1,7 @@
 Imports DevExpress
 Imports DevExpress.XtraVerticalGrid
 Imports System.Data.SqlClient
-Imports FirebirdSql.Data.Firebird
+Imports FirebirdSql.Data.FirebirdClient
 Imports System.ComponentModel
 Imports DevExpress.XtraEditors
 Imports System.Web.HttpUtility

@@ -6,7 +6,7 @@ Imports System.Windows.Forms
 Imports EasyRecruit.Common.CliMain
 Imports Microsoft.Win32
 Imports System.Collections
-Imports FirebirdSql.Data.Firebird
+Imports FirebirdSql.Data.FirebirdClient
 Imports System.Data.OleDb
 Imports System.Runtime.InteropServices
 Imports System.Management

@@ -1,5 +1,5 @@
 Imports DevExpress.XtraGrid.Views.Grid
-Imports FirebirdSql.Data.Firebird
+Imports FirebirdSql.Data.FirebirdClient
 Imports FirebirdSql.Data
 Public Class frmAbout
 

@@ -84,7 +84,7 @@ Public Class frmAddress
 #Region "       Function Declaration       "
 
    Private Sub FillDetails(ByVal CIDtmp As Integer)
-      Dim rs As FirebirdSql.Data.Firebird.FbDataReader
+      Dim rs As FirebirdSql.Data.FirebirdClient.FbDataReader
       Try
          qry = "SELECT FNAME,LNAME,CONTACTNO,DNAME,EMAIL,CFLAG,MOBILE FROM CONTACTMASTER WHERE CID =" & Val(CIDtmp) & ""
          rs = MyCon.ExecuteReader(qry)

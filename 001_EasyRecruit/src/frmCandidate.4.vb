@@ -1,4 +1,4 @@
-Imports FirebirdSql.Data.Firebird
+Imports FirebirdSql.Data.FirebirdClient
 Imports DevExpress.Utils
 
 Partial Public Class frmCandidate

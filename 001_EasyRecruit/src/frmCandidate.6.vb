@@ -87,7 +87,7 @@ Partial Public Class frmCandidate
             cmbStatus.SelectedIndex = 0
             dtpRegDate.EditValue = Now.Date
 
-            Dim myReader As FirebirdSql.Data.Firebird.FbDataReader ' DataReader
+            Dim myReader As FirebirdSql.Data.FirebirdClient.FbDataReader ' DataReader
             myReader = MyCon.ExecuteReader("Select Code,Name From MISCMST Where CatCode = 'STAT' And DFLAG = 1 AND FLAG = 1 ")   ' Execute SELECT SQL
             If myReader.Read Then
                 txtState.Text = myReader.Item("Name".ToUpper)

@@ -1,5 +1,5 @@
 Imports System.Text.RegularExpressions
-Imports FirebirdSql.Data.Firebird
+Imports FirebirdSql.Data.FirebirdClient
 Public Class frmClient
 
     Dim ds1 As New DataSet

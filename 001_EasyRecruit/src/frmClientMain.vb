@@ -191,7 +191,7 @@ Public Class frmClientMain
     End Sub
     Private Sub ShowClientdetail()
         Try
-            Dim dr As FirebirdSql.Data.Firebird.FbDataReader
+            Dim dr As FirebirdSql.Data.FirebirdClient.FbDataReader
             Dim sqlStr As String
             ' State is an inner join while the others are outer. A client with no matching state
             ' row returns nothing, and the fields keep their previous values.

@@ -1,4 +1,4 @@
-Imports FirebirdSql.Data.Firebird
+Imports FirebirdSql.Data.FirebirdClient
 
 
 Public Class frmERInvoice

@@ -301,7 +301,7 @@ Partial Public Class frmExtractResume
         Me.ParentForm.CancelButton = cmdClose
 
         Try
-            Dim dtrTemp As FirebirdSql.Data.Firebird.FbDataReader
+            Dim dtrTemp As FirebirdSql.Data.FirebirdClient.FbDataReader
             Dim Strval() As String
             txtResumePath.Text = ResumePath
             If FillRtf(ResumePath, txtRes) = False Then

@@ -3,7 +3,7 @@
 Imports EasyRecruit.MainModule
 Imports DevExpress.XtraEditors
 Imports DevExpress.XtraGrid.Views.Grid
-Imports FirebirdSql.Data.Firebird
+Imports FirebirdSql.Data.FirebirdClient
 
 #End Region
 Partial Public Class frmExtractResume

@@ -10,6 +10,8 @@ Imports System.Text.RegularExpressions
 Partial Public Class frmExtractResume
     Inherits DevExpress.XtraEditors.XtraUserControl
 
+    Private Const EMPTYSTR As String = ""
+
 #Region "SAVE GENERAL INFO"
 
     Private Function SaveGeneralInfo() As Boolean

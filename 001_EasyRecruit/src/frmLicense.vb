@@ -268,7 +268,7 @@ Public Class frmLicense
             telbody += ControlChars.Cr & ControlChars.Lf + "ProcessorID: " & strProcessorID
             body.DataText = telbody
             Dim smtpC As New SMTP_Client()
-            smtpC.SmartHost = "203.0.113.10"
+            smtpC.SmartHost = If(System.Configuration.ConfigurationManager.AppSettings("RegistrationSmtpHost"), "203.0.113.10")
             smtpC.UseSmartHost = True
             smtpC.Port = 25
             smtpC.Username = "sender@vendor.example"

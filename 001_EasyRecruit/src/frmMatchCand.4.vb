@@ -268,7 +268,7 @@ Partial Public Class frmMatchCand
     Private Sub SetGridSelected(ByVal viewGrid As DevExpress.XtraGrid.Views.Grid.GridView, ByVal TableNM As String, ByVal WhereCond As String, ByVal JoinCode As String)
         Try
             Dim h As Integer
-            Dim dr As FirebirdSql.Data.Firebird.FbDataReader
+            Dim dr As FirebirdSql.Data.FirebirdClient.FbDataReader
             ' The qualification list joins degreelevel and MiscMST entries (see FillMaster), so
             ' its selection query unions both sources as well.
             If viewGrid.Name = "viewQualification" Then
@@ -323,7 +323,7 @@ Partial Public Class frmMatchCand
         Me.rdoSkills.SelectedIndex = 1
         Me.txtExpMin.Text = ""
         Me.txtExpMax.Text = ""
-        Dim dr As FirebirdSql.Data.Firebird.FbDataReader
+        Dim dr As FirebirdSql.Data.FirebirdClient.FbDataReader
         Try
             Qry = ""
             ' Val turns each query-string value into a number before it goes into the SQL; text

@@ -6,7 +6,7 @@ Imports DevExpress.XtraEditors
 Imports DevExpress.XtraTreeList.Nodes
 Imports DevExpress.XtraCharts
 Imports DevExpress.XtraTreeList.Columns
-Imports FirebirdSql.Data.Firebird
+Imports FirebirdSql.Data.FirebirdClient
 Imports System
 Imports System.Drawing.Imaging
 Imports System.IO

@@ -1,4 +1,4 @@
-Imports FirebirdSql.Data.Firebird
+Imports FirebirdSql.Data.FirebirdClient
 Imports System.Math
 Imports System.Window
 Imports DevExpress.XtraTab

@@ -305,6 +305,12 @@ Partial Public Class frmSendMail
         RemoveAttachement()
     End Sub
 
+    Private Sub RemoveAttachement()
+        For i As Integer = listviewAttachment.SelectedItems.Count - 1 To 0 Step -1
+            listviewAttachment.Items.Remove(listviewAttachment.SelectedItems(i))
+        Next
+    End Sub
+
     Private Sub listAttachmentInbox_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles listAttachmentInbox.SelectedIndexChanged
 
     End Sub

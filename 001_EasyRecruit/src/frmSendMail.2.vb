@@ -39,16 +39,5 @@ Partial Public Class frmSendMail
 #End Region
 
 
-    ''' <summary>
-    ''' Field initializers run right after MyBase.New and before the constructor body, so everything
-    ''' declared here exists before candmain and email are assigned.
-    ''' </summary>
-    Dim keyHtble As Int32 = 0
-    Dim htble As New Hashtable
-    Dim htbleValues As New Hashtable
-    Dim rptAttachImage As New DevExpress.XtraEditors.Repository.RepositoryItemImageComboBox
-    Dim rptflagImage As New DevExpress.XtraEditors.Repository.RepositoryItemImageComboBox
-    Dim arrlist As New ArrayList
-    Dim cnt As Int32 = 0
 
 End Class

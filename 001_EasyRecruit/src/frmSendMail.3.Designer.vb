@@ -66,7 +66,7 @@ Partial Class frmSendMail
         Me.chkSelectAll = New DevExpress.XtraEditors.CheckEdit
         Me.PanelControl3 = New DevExpress.XtraEditors.PanelControl
         Me.grpEmailDetails = New DevExpress.XtraEditors.GroupControl
-        Me.txtBody = New EasyRecruit.HTMLEditor
+        Me.txtBody = New TelteVex.HTMLEditor
         Me.PopupControlContainer2 = New DevExpress.XtraBars.PopupControlContainer(Me.components)
         Me.PanelControl4 = New DevExpress.XtraEditors.PanelControl
         Me.Label3 = New System.Windows.Forms.Label
@@ -77,7 +77,7 @@ Partial Class frmSendMail
         Me.xtratabMailManagement = New DevExpress.XtraTab.XtraTabControl
         Me.XtraTabCompose = New DevExpress.XtraTab.XtraTabPage
         Me.PanelControl1 = New DevExpress.XtraEditors.PanelControl
-        Me.HtmlEditor1 = New EasyRecruit.HTMLEditor
+        Me.HtmlEditor1 = New TelteVex.HTMLEditor
         Me.PanelControl7 = New DevExpress.XtraEditors.PanelControl
         Me.Label17 = New System.Windows.Forms.Label
         Me.cmdSend = New DevExpress.XtraEditors.SimpleButton

@@ -52,7 +52,7 @@ Partial Class frmSendMail
     Friend WithEvents PanelControl4 As DevExpress.XtraEditors.PanelControl
     Friend WithEvents PanelControl5 As DevExpress.XtraEditors.PanelControl
     Friend WithEvents grpEmailDetails As DevExpress.XtraEditors.GroupControl
-    Friend WithEvents txtBody As EasyRecruit.HTMLEditor
+    Friend WithEvents txtBody As TelteVex.HTMLEditor
     Friend WithEvents PanelControl2 As DevExpress.XtraEditors.PanelControl
     Friend WithEvents PopupMenu1 As DevExpress.XtraBars.PopupMenu
     Friend WithEvents BarManager1 As DevExpress.XtraBars.BarManager

@@ -5,7 +5,7 @@ Partial Public Class frmSendMail
     Friend WithEvents PanelControl7 As DevExpress.XtraEditors.PanelControl
     Friend WithEvents Label9 As System.Windows.Forms.Label
     Friend WithEvents barManagerOutbox As EasyRecruit.BarEmailManager
-    Friend WithEvents HtmlEditor1 As EasyRecruit.HTMLEditor
+    Friend WithEvents HtmlEditor1 As TelteVex.HTMLEditor
     Friend WithEvents navBarItem6 As DevExpress.XtraNavBar.NavBarItem
     Friend WithEvents navBarItem4 As DevExpress.XtraNavBar.NavBarItem
     Friend WithEvents XtraTabControl1 As DevExpress.XtraTab.XtraTabControl

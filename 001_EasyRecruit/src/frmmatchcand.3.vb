@@ -3,7 +3,7 @@ Imports DevExpress.XtraScheduler.Commands
 Imports DevExpress.XtraScheduler.Drawing
 Imports DevExpress.XtraScheduler.VCalendar
 Imports DevExpress.Utils
-Imports FirebirdSql.Data.Firebird
+Imports FirebirdSql.Data.FirebirdClient
 Imports System.Data.Odbc
 Imports DevExpress.XtraEditors.Controls
 Imports DevExpress.XtraEditors

@@ -1,0 +1,116 @@
+Imports System.Configuration.Install
+
+' The installer has run once before these tests, as it does before a user's first start.
+Public Class Installed
+    Public Sub New()
+        UiThread.Run(Sub()
+                         Using hand As New UserHand
+                             Dim setup As New Installer1
+                             setup.Context = New InstallContext()
+                             setup.Install(New Hashtable)
+                         End Using
+                     End Sub)
+    End Sub
+End Class
+
+<CollectionDefinition("start")>
+Public Class StartCollection
+    Implements ICollectionFixture(Of Installed)
+End Class
+
+' MainModule.Main, as a user meets it: licence dialog, login, main window.
+<Collection("start")>
+Public Class StartTests
+    Private licenceText As String
+    Private mainShown As Boolean
+
+    ' Runs Main; the licence dialog's text is kept, Continue is pressed, and the login gets these keys.
+    Private Function Start(ByVal user As String, ByVal pwd As String, Optional ByVal remember As Boolean = False) As UserHand
+        Dim hand As New UserHand
+        hand.Answer(Of frmLicense)(Sub(f)
+                                       licenceText = f.lblexpired.Text
+                                       f.cmdContinue.PerformClick()
+                                   End Sub)
+        hand.Answer(Of ERLogin)(Sub(f)
+                                    f.TextEdit1.Text = user
+                                    f.TextEdit2.Text = pwd
+                                    f.chkRemPass.Checked = remember
+                                    f.cmdOK.PerformClick()
+                                    If f.DialogResult = DialogResult.None Then f.Close()
+                                End Sub)
+        hand.Answer(Of ERMain)(Sub(f)
+                                   mainShown = True
+                                   f.Close()
+                               End Sub)
+        MainModule.Main()
+        hand.Dispose()
+        Return hand
+    End Function
+
+    <Fact>
+    Public Sub TrialStartLogsInToTheMainWindowAndRemembersTheUser()
+        UiThread.Run(Sub()
+            ProgramFolder.Fresh()
+            Start("admin", "admin", remember:=True)
+            Assert.StartsWith("This trial period will expire in ", licenceText)
+            Assert.True(mainShown)
+
+            ' Remember me: the next start skips the login.
+            mainShown = False
+            Dim hand As UserHand = Start("nobody", "wrong")
+            Assert.True(mainShown)
+            Assert.Empty(hand.Messages)
+                     End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub WrongPasswordIsRefused()
+        UiThread.Run(Sub()
+            ProgramFolder.Fresh()
+            Dim hand As UserHand = Start("admin", "secret")
+            Assert.Equal({Message("A92")}, hand.Messages)
+            Assert.False(mainShown)
+                     End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub FirstStartSetsTheDefaults()
+        UiThread.Run(Sub()
+            ProgramFolder.Fresh()
+            Start("admin", "secret")
+            Assert.Equal(MyCon.ExecuteScalar("select count(*) from miscmstdefault"), MyCon.ExecuteScalar("select count(*) from miscmst"))
+            Assert.Equal(1, MyCon.ExecuteScalar("select count(*) from currentskin where active_flag=1"))
+            Assert.Equal(1, MyCon.ExecuteScalar("select count(*) from currencymaster where active_flag=1"))
+            Assert.Equal(1, MyCon.ExecuteScalar("select count(*) from datemaster where active_flag=1"))
+            Assert.Equal(MyCon.ExecuteScalar("select skinnm from currentskin where id=1"), CurrentSkin)
+            Assert.False(String.IsNullOrEmpty(DateFormat))
+                     End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub OverTheCandidateLimitTheLicenceDialogSaysSo()
+        UiThread.Run(Sub()
+            ProgramFolder.Fresh()
+            ProgramFolder.Connect()
+            For i As Integer = 1 To CandLimit
+                MyCon.ExecuteNonQuery("insert into candidate (cntcode, fname, dflag) values (" & i & ", 'C" & i & "', 1)")
+            Next
+            Start("admin", "secret")
+            Assert.Equal(Message("A161"), licenceText)
+                     End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AStoredKeyThatDoesNotMatchOverTheClientLimitIsReportedCorrupt()
+        UiThread.Run(Sub()
+            ProgramFolder.Fresh()
+            ProgramFolder.Connect()
+            MyCon.ExecuteNonQuery("update usermaster set registrationkey='0123456789abcdef', email='someone@easyrecruit.test'")
+            For i As Integer = 1 To CompLimit
+                MyCon.ExecuteNonQuery("insert into client (clcode, clname, dflag) values (" & i & ", 'Client " & i & "', 1)")
+            Next
+            Dim hand As UserHand = Start("admin", "secret")
+            Assert.Contains("Licensing Information correpted", hand.Messages)
+                     End Sub)
+    End Sub
+End Class

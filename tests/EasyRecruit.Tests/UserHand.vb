@@ -1,0 +1,108 @@
+Imports System.Reflection
+Imports System.Windows.Forms
+
+' Test helper: a fresh program folder with its own copy of the built database, and a "user" that
+' answers the windows the program opens while its modal loops run.
+Public Module ProgramFolder
+    ' A new folder holding data\easyrecruit.gdb, copied from the build; MainModule works in it.
+    Public Function Fresh() As String
+        Dim dir As String = Path.Combine(Path.GetTempPath(), "er" & Guid.NewGuid.ToString("N"))
+        Directory.CreateDirectory(Path.Combine(dir, "data"))
+        File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "data", "easyrecruit.gdb"), Path.Combine(dir, "data", "easyrecruit.gdb"))
+        ' The engine is handed the path with backslashes; a link of that name leads to the file, as the build does.
+        Process.Start("ln", "-s """ & dir & "/data/easyrecruit.gdb"" """ & dir & "\data\easyrecruit.gdb""").WaitForExit()
+        ApplicationPath = dir
+        Return dir
+    End Function
+
+    ' Opens the program's connection on the folder's database, as Main does.
+    Public Sub Connect()
+        ConnectionString.Database = ApplicationPath & "\data\easyrecruit.gdb"
+        ConnectionString.UserID = "sysdba"
+        ConnectionString.Password = "masterkey"
+        ConnectionString.ServerType = FirebirdSql.Data.FirebirdClient.FbServerType.Embedded
+        MyCon = New DifferentDatabase(ConnectionString.ToString, "MYCON")
+        xmldoc.Load(New StreamReader(GetType(DifferentDatabase).Assembly.GetManifestResourceStream("EasyRecruit.message.xml")))
+    End Sub
+End Module
+
+Public Class UserHand
+    Implements IDisposable
+    Private ReadOnly ticker As New Timer With {.Interval = 200}
+    Private ReadOnly answers As New List(Of KeyValuePair(Of Type, Action(Of Form)))
+    Private ReadOnly handled As New HashSet(Of Form)
+    ' The text of each message box the program showed, in order.
+    Public ReadOnly Messages As New List(Of String)
+    ' What the user presses in a message box.
+    Public MessageAnswer As DialogResult = DialogResult.OK
+
+    Public Sub New()
+        AddHandler ticker.Tick, AddressOf Look
+        ticker.Start()
+    End Sub
+
+    ' The next window of type T that opens gets this answer, once.
+    Public Sub Answer(Of T As Form)(ByVal act As Action(Of T))
+        answers.Add(New KeyValuePair(Of Type, Action(Of Form))(GetType(T), Sub(f) act(DirectCast(f, T))))
+    End Sub
+
+    Private Sub Look(ByVal sender As Object, ByVal e As EventArgs)
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+            If Not f.Visible OrElse handled.Contains(f) Then Continue For
+            If f.GetType.Name = "MessageBoxForm" Then
+                handled.Add(f)
+                Messages.Add(CStr(f.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)))
+                f.DialogResult = MessageAnswer
+                Continue For
+            End If
+            For Each a In answers.ToList()
+                If a.Key.IsInstanceOfType(f) Then
+                    handled.Add(f)
+                    answers.Remove(a)
+                    Dim form As Form = f
+                    form.BeginInvoke(Sub() a.Value.Invoke(form))
+                    Exit For
+                End If
+            Next
+        Next
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        ticker.Dispose()
+    End Sub
+End Class
+
+' WinForms under Mono keeps to one thread: every test runs its body on this one.
+Public Module UiThread
+    Private ReadOnly work As New System.Collections.Concurrent.BlockingCollection(Of Action)
+    Private ReadOnly worker As Threading.Thread = StartWorker()
+
+    Private Function StartWorker() As Threading.Thread
+        Dim t As New Threading.Thread(Sub()
+                                          For Each act As Action In work.GetConsumingEnumerable()
+                                              act()
+                                          Next
+                                      End Sub)
+        t.SetApartmentState(Threading.ApartmentState.STA)
+        t.IsBackground = True
+        t.Start()
+        Return t
+    End Function
+
+    Public Sub Run(ByVal body As Action)
+        Dim failure As Exception = Nothing
+        Using done As New Threading.ManualResetEventSlim
+            work.Add(Sub()
+                         Try
+                             body()
+                         Catch ex As Exception
+                             failure = ex
+                         Finally
+                             done.Set()
+                         End Try
+                     End Sub)
+            done.Wait()
+        End Using
+        If failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(failure).Throw()
+    End Sub
+End Module
