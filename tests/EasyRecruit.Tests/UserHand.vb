@@ -7,10 +7,11 @@ Public Module ProgramFolder
     ' A new folder holding data\easyrecruit.gdb, copied from the build; MainModule works in it.
     Public Function Fresh() As String
         Dim dir As String = Path.Combine(Path.GetTempPath(), "er" & Guid.NewGuid.ToString("N"))
-        Directory.CreateDirectory(Path.Combine(dir, "data"))
-        File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "data", "easyrecruit.gdb"), Path.Combine(dir, "data", "easyrecruit.gdb"))
-        ' The engine is handed the path with backslashes; a link of that name leads to the file, as the build does.
-        Process.Start("ln", "-s """ & dir & "/data/easyrecruit.gdb"" """ & dir & "\data\easyrecruit.gdb""").WaitForExit()
+        Directory.CreateDirectory(Path.Combine(dir, "Data"))
+        File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "data", "easyrecruit.gdb"), Path.Combine(dir, "Data", "easyrecruit.gdb"))
+        ' As the build does: "data" is a link to "Data", and a link named with backslashes leads to the file.
+        Process.Start("ln", "-s Data """ & dir & "/data""").WaitForExit()
+        Process.Start("ln", "-s """ & dir & "/Data/easyrecruit.gdb"" """ & dir & "\data\easyrecruit.gdb""").WaitForExit()
         ApplicationPath = dir
         Return dir
     End Function
