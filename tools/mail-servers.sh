@@ -61,6 +61,16 @@ mail_location = maildir:~/Maildir
 disable_plaintext_auth = no
 auth_mechanisms = plain login
 auth_username_format = %Ln
+# No slowing down of failed logins from this machine (a wrong password in "Test Account" answers at once):
+# no failure delay or penalty, and system passwords from shadow rather than PAM (whose delay can't be turned off).
+auth_failure_delay = 0
+login_trusted_networks = 127.0.0.0/8
+passdb {
+  driver = shadow
+}
+userdb {
+  driver = passwd
+}
 log_path = /var/log/dovecot.log
 # SMTP AUTH account of the licence dialog ($VSENDER@$VDOMAIN, after auth_username_format: $VSENDER); the system users come first.
 passdb {
@@ -77,6 +87,7 @@ service auth {
 EOF
 echo "$VSENDER:{PLAIN}$VPASS" > /etc/dovecot/vendor.passwd
 chown root:dovecot /etc/dovecot/vendor.passwd; chmod 640 /etc/dovecot/vendor.passwd
+sed -i 's/^!include auth-system.conf.ext/#&  (system users: see local.conf)/' /etc/dovecot/conf.d/10-auth.conf
 if doveadm service status >/dev/null 2>&1 || pidof dovecot >/dev/null; then doveadm reload; else dovecot </dev/null >/dev/null 2>&1; fi   # would keep our stdout open
 
 # dnsmasq on $DNS_IP only, answering just for the test domain.

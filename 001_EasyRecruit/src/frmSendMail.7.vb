@@ -45,7 +45,7 @@ Partial Public Class frmSendMail
                 ' Windows file names ignore case, so mail.xml here and Mail.xml below are the same
                 ' file. The in-memory DataSet replaces the stored copy before the tables are
                 ' rebuilt from it.
-                Dim xfile As New System.IO.FileInfo(Application.StartupPath & "\Data\" & emailUid & "\mail.xml")
+                Dim xfile As New System.IO.FileInfo(Application.StartupPath & "\Data\" & emailUid & "\Mail.xml")
                 If xfile.Exists Then
                     xfile.Delete()
                     Application.DoEvents()
@@ -384,7 +384,7 @@ Partial Public Class frmSendMail
         Try
 
             Dim tbInbox As New DataTable("Inbox")
-            Dim xfile As New System.IO.FileInfo(Application.StartupPath & "\Data\" & emailUid & "\mail.xml")
+            Dim xfile As New System.IO.FileInfo(Application.StartupPath & "\Data\" & emailUid & "\Mail.xml")
             If Not xfile.Exists Then
 
                 If Not dsInbox.Tables.Contains("Inbox") Then
@@ -416,7 +416,7 @@ Partial Public Class frmSendMail
                 ' Rows are cleared before ReadXml so the file's contents replace what was in
                 ' memory rather than being merged with it.
                 dsInbox.Clear()
-                dsInbox.ReadXml(Application.StartupPath & "\Data\" & emailUid & "\mail.xml")
+                dsInbox.ReadXml(Application.StartupPath & "\Data\" & emailUid & "\Mail.xml")
 
                 ' This covers a store file written before any Inbox row existed, so the table must
                 ' be created here.
@@ -458,7 +458,7 @@ Partial Public Class frmSendMail
         Try
 
             Dim tbSentItems As New DataTable("SentItem")
-            Dim xfile As New System.IO.FileInfo(Application.StartupPath & "\Data\" & emailUid & "\mail.xml")
+            Dim xfile As New System.IO.FileInfo(Application.StartupPath & "\Data\" & emailUid & "\Mail.xml")
             If Not xfile.Exists Then
 
                 If Not dsSentItems.Tables.Contains("SentItem") Then
@@ -486,7 +486,7 @@ Partial Public Class frmSendMail
                     dsSentItems.Tables("SentItem").Clear()
                 End If
                 dsSentItems.Clear()
-                dsSentItems.ReadXml(Application.StartupPath & "\Data\" & emailUid & "\mail.xml")
+                dsSentItems.ReadXml(Application.StartupPath & "\Data\" & emailUid & "\Mail.xml")
 
                 If Not dsSentItems.Tables.Contains("SentItem") Then
                     tbSentItems.Columns.Add("Flag", GetType(String))
@@ -523,7 +523,7 @@ Partial Public Class frmSendMail
         Try
 
             Dim tbOutbox As New DataTable("Outbox")
-            Dim xfile As New System.IO.FileInfo(Application.StartupPath & "\Data\" & emailUid & "\mail.xml")
+            Dim xfile As New System.IO.FileInfo(Application.StartupPath & "\Data\" & emailUid & "\Mail.xml")
             If Not xfile.Exists Then
 
                 If Not dsOutbox.Tables.Contains("Outbox") Then
@@ -555,7 +555,7 @@ Partial Public Class frmSendMail
 
                 End If
                 dsOutbox.Clear()
-                dsOutbox.ReadXml(Application.StartupPath & "\Data\" & emailUid & "\mail.xml")
+                dsOutbox.ReadXml(Application.StartupPath & "\Data\" & emailUid & "\Mail.xml")
 
                 If Not dsOutbox.Tables.Contains("Outbox") Then
 

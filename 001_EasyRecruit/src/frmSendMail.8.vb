@@ -12,7 +12,7 @@ Partial Public Class frmSendMail
     Private Function DeletedItemsCrateTable(ByVal dsDeletedItems As DataSet) As DataSet
         Try
             Dim dtDeletedItems As New DataTable("DeletedItems")
-            Dim fiDeletedItems As New FileInfo(Application.StartupPath & "\Data\" & emailUid & "\mail.xml")
+            Dim fiDeletedItems As New FileInfo(Application.StartupPath & "\Data\" & emailUid & "\Mail.xml")
             If fiDeletedItems.Exists = False Then
                 If dsDeletedItems.Tables.Contains("DeletedItems") = False Then
                     dtDeletedItems.Columns.Add("Flag", GetType(String))
@@ -42,7 +42,7 @@ Partial Public Class frmSendMail
                     ' Emptying every table before ReadXml keeps the file's rows from being added
                     ' on top of rows already held.
                     dsDeletedItems.Clear()
-                    dsDeletedItems.ReadXml(Application.StartupPath & "\Data\" & emailUid & "\mail.xml")
+                    dsDeletedItems.ReadXml(Application.StartupPath & "\Data\" & emailUid & "\Mail.xml")
                     ' A file written without a schema has no element for a table that had no rows.
                     ' The table may therefore be missing after the read, so it is built here.
                     If dsDeletedItems.Tables.Contains("DeletedItems") = False Then

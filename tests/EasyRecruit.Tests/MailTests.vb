@@ -1,0 +1,234 @@
+Imports System.Reflection
+Imports System.Runtime.ExceptionServices
+
+' Simply Mail, the e-mail account in Preferences and the licence dialog's key request, against the local
+' mail servers that tools/mail-servers.sh starts (account recruit@easyrecruit.test; vendor.example mailbox).
+<Collection("start")>
+Public Class MailTests
+    Private Const Account As String = "recruit@easyrecruit.test"
+    Private Const RecruitBox As String = "/home/recruit/Maildir"
+    Private Const VendorBox As String = "/home/vendor/Maildir"
+
+    ' Preferences: the user picks "Email Server" in the tree and fills the page in for the local account.
+    Private Shared Sub FillAccount(ByVal f As frmPref, Optional ByVal password As String = "recruit")
+        Dim i As Integer = 0
+        Do Until CStr(f.TreeList1.GetNodeByVisibleIndex(i).GetValue(0)) = "Email Server"
+            i += 1
+        Loop
+        f.TreeList1.FocusedNode = f.TreeList1.GetNodeByVisibleIndex(i)
+        Click(f.TreeList1)
+        f.txtyrname.Text = "Recruit"
+        f.txtFromEmailName.Text = "recruit"
+        f.txtFromEmailAdd.Text = Account
+        f.txtEmailPassword.Text = password
+        f.chkSmartHost.Checked = True
+        f.txtSmtp.Text = "127.0.0.1"
+        f.txtdnsServer.Text = "127.0.0.2"
+        f.txtPop3.Text = "127.0.0.1"
+        f.txtSmtpPort.Text = "25"
+        f.txtPop3Port.Text = "110"
+        f.Chk_Leave.Checked = False
+    End Sub
+
+    ' The first failure inside a window's answer; thrown again once the window has closed.
+    Private Shared failure As Exception
+
+    ' Like hand.Answer, but a failing step closes the window and fails the test.
+    Private Shared Sub Answer(Of T As Form)(ByVal hand As UserHand, ByVal act As Action(Of T), Optional ByVal closeAfter As Boolean = True)
+        hand.Answer(Of T)(Sub(f)
+                              Try
+                                  act(f)
+                              Catch ex As Exception
+                                  If failure Is Nothing Then failure = ex
+                              Finally
+                                  If closeAfter AndAlso f.Visible Then f.Close()
+                              End Try
+                          End Sub)
+    End Sub
+
+    Private Shared Sub Rethrow()
+        Dim ex As Exception = failure
+        failure = Nothing
+        If ex IsNot Nothing Then ExceptionDispatchInfo.Capture(ex).Throw()
+    End Sub
+
+    ' Tools ▸ Preferences as ERMain.miPref_ItemClick opens it; the user fills the account in, then does the rest.
+    Private Shared Sub InPreferences(ByVal hand As UserHand, ByVal act As Action(Of frmPref))
+        Answer(Of frmPref)(hand, Sub(f)
+                                     FillAccount(f)
+                                     act(f)
+                                 End Sub)
+        Dim frmpre As New frmPref
+        frmpre.ShowDialog()
+        frmpre.Dispose()
+        Rethrow()
+    End Sub
+
+    ' A fresh program folder with the account saved through Preferences (OK) and an empty mail store.
+    Private Shared Function SetUp() As UserHand
+        ProgramFolder.Fresh()
+        ProgramFolder.Connect()
+        Dim store As String = Path.Combine(Application.StartupPath, "Data", Account)
+        If Directory.Exists(store) Then Directory.Delete(store, True)
+        Dim hand As New UserHand
+        InPreferences(hand, Sub(f) f.cmdApply.PerformClick())
+        Return hand
+    End Function
+
+    ' The main window with the "Simply Mail" tab opened from its toolbar; the user's steps run while it is shown.
+    Private Shared Sub InSimplyMail(ByVal hand As UserHand, ByVal steps As Action(Of frmSendMail))
+        Mainfrm = New ERMain()
+        Answer(Of ERMain)(hand, Sub(f)
+                                    f.tbcmdSimplyMail.PerformClick()
+                                    steps(DirectCast(f.ctlMain.XtraTabControl1.SelectedTabPage.Controls(0), frmSendMail))
+                                End Sub)
+        Mainfrm.ShowDialog()
+        Mainfrm.Dispose()
+        Rethrow()
+    End Sub
+
+    ' The file dialog the program opens: the user types the file's path and presses Open.
+    Private Shared Sub PickFile(ByVal hand As UserHand, ByVal file As String)
+        Answer(Of Form)(hand, Sub(f)
+                                 Dim owner As Object = GetType(CommonDialog).GetNestedType("DialogForm", BindingFlags.NonPublic).GetField("owner", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)
+                                 Dim field = Function(n As String) GetType(FileDialog).GetField(n, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(owner)
+                                 DirectCast(field("fileNameComboBox"), ComboBox).Text = file
+                                 DirectCast(field("openSaveButton"), Button).PerformClick()
+                             End Sub, closeAfter:=False)
+    End Sub
+
+    ' A click on a control that has no PerformClick (a link label).
+    Private Shared Sub Click(ByVal c As Control)
+        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+    End Sub
+
+    ' The mails in a local mailbox (new, or cur once a POP3 session has seen them) holding the mark, once the server
+    ' has delivered the expected number (at most 10 s).
+    Private Shared Function Delivered(ByVal box As String, ByVal mark As String, ByVal count As Integer) As List(Of String)
+        Dim found As New List(Of String)
+        For i As Integer = 1 To 100
+            found = Directory.GetFiles(Path.Combine(box, "new")).Concat(Directory.GetFiles(Path.Combine(box, "cur"))).Select(Function(p) File.ReadAllText(p)).Where(Function(t) t.Contains(mark)).ToList()
+            If found.Count >= count Then Exit For
+            Threading.Thread.Sleep(100)
+        Next
+        Return found
+    End Function
+
+    ' The mail store's table as the program last wrote it.
+    Private Shared Function Store(ByVal table As String) As DataTable
+        Dim ds As New DataSet
+        ds.ReadXml(Path.Combine(Application.StartupPath, "Data", Account, "Mail.xml"))
+        Return If(ds.Tables.Contains(table), ds.Tables(table), New DataTable)
+    End Function
+
+    <Fact>
+    Public Sub PreferencesSaveTheAccountAndTestAccountReachesBothServers()
+        UiThread.Run(Sub()
+                         ProgramFolder.Fresh()
+                         ProgramFolder.Connect()
+                         Dim hand As New UserHand
+                         InPreferences(hand, Sub(f)
+                                                 f.cmdTest.PerformClick()
+                                                 f.cmdApply.PerformClick()
+                                             End Sub)
+                         hand.Dispose()
+                         Assert.Equal({Message("A90"), Message("A91")}, hand.Messages)
+                         Assert.Equal(Account, MyCon.ExecuteScalar("select email from emailsetting"))
+                         Assert.Equal(1, CInt(MyCon.ExecuteScalar("select usesmarthost from emailsetting")))
+                         Assert.Equal("recruit", StringSecurity(CStr(MyCon.ExecuteScalar("select psw from emailsetting")), SecurityMethod.DecryptString))
+                         Assert.NotEmpty(Delivered(RecruitBox, "Subject: Simply Mail Test Message", 1))
+                     End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TestAccountWithAWrongPasswordReportsThePop3Login()
+        UiThread.Run(Sub()
+                         ProgramFolder.Fresh()
+                         ProgramFolder.Connect()
+                         Dim hand As New UserHand
+                         InPreferences(hand, Sub(f)
+                                                 f.txtEmailPassword.Text = "wrong"
+                                                 f.cmdTest.PerformClick()
+                                             End Sub)
+                         hand.Dispose()
+                         Assert.Equal({Message("A90"), Message("A110")}, hand.Messages)
+                     End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ComposeAndSendDeliversToToCcAndBccAndFilesTheMailInSentItems()
+        UiThread.Run(Sub()
+                         Dim hand As UserHand = SetUp()
+                         Dim mark As String = "K2-" & Guid.NewGuid.ToString("N").Substring(0, 8)
+                         Dim cv As String = Path.Combine(Path.GetTempPath(), mark & "-cv.txt")
+                         File.WriteAllText(cv, "Curriculum vitae " & mark)
+                         hand.Messages.Clear()
+                         InSimplyMail(hand, Sub(mail)
+                                                mail.barManagerOutbox.barComposeMail.PerformClick()
+                                                mail.txtTo.Text = Account
+                                                mail.txtcc.Text = "recruit@mail.easyrecruit.test"
+                                                mail.txtBcc.Text = "recruit@localhost.localdomain"
+                                                mail.rtbsubject.Text = "Interview " & mark
+                                                Dim box As RichTextBox = mail.HtmlEditor1.MailEditor.Controls.OfType(Of RichTextBox).Single()
+                                                box.Text = "Please come at ten."
+                                                box.SelectAll()
+                                                mail.HtmlEditor1.iBold.PerformClick()
+                                                PickFile(hand, cv)
+                                                Click(mail.linkAddAttach)
+                                                Assert.Equal(1, mail.listviewAttachment.Items.Count)
+                                                mail.cmdSend.PerformClick()
+                                            End Sub)
+                         hand.Dispose()
+                         Assert.Equal({Message("A96")}, hand.Messages)
+                         Dim sent As DataRow = Store("SentItem").Rows.Cast(Of DataRow).Single()
+                         Assert.Equal("Interview " & mark, sent("Subject"))
+                         Assert.Equal("recruit@mail.easyrecruit.test", sent("Cc"))
+                         Assert.Equal(0, Store("Outbox").Rows.Count)
+                         Dim copy As String = CStr(sent("Path")).Split(","c)(0)
+                         Assert.Equal(File.ReadAllText(cv), File.ReadAllText(copy))
+                         ' One transaction each for To, Cc and Bcc; each mail holds the bold body and the file.
+                         Dim mails As List(Of String) = Delivered(RecruitBox, "Interview " & mark, 3)
+                         Assert.Equal({"recruit@easyrecruit.test", "recruit@localhost.localdomain", "recruit@mail.easyrecruit.test"},
+                                      mails.Select(Function(m) Text.RegularExpressions.Regex.Match(m, "X-Original-To: (\S+)").Groups(1).Value).OrderBy(Function(s) s).ToArray())
+                         For Each m As String In mails
+                             Assert.Matches("<(b|strong)>Please come at ten.</(b|strong)>", m)
+                             Assert.Contains("filename=" & mark & "-cv.txt", m)
+                         Next
+                     End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub LicenceKeyRequestArrivesAtTheVendor()
+        UiThread.Run(Sub()
+                         ProgramFolder.Fresh()
+                         ProgramFolder.Connect()
+                         Dim invoice As String = "INV-" & Guid.NewGuid.ToString("N").Substring(0, 8)
+                         Dim closeText As String = ""
+                         Dim hand As New UserHand
+                         Answer(Of frmLicense)(hand, Sub(f)
+                                                        f.rdSelection.SelectedIndex = 1
+                                                        f.cmdContinue.PerformClick()
+                                                        f.txtfirstname.Text = "Ann"
+                                                        f.txtlastname.Text = "Lee"
+                                                        f.txtReceiptno.Text = invoice
+                                                        f.txtemailFill.Text = Account
+                                                        f.chkRead.Checked = True
+                                                        f.cmdSubmit.PerformClick()
+                                                        closeText = f.cmdSubmit.Text
+                                                        f.cmdExit.PerformClick()
+                                                    End Sub)
+                         Using lic As New frmLicense(3, 1)
+                             lic.ShowDialog()
+                         End Using
+                         Rethrow()
+                         hand.Dispose()
+                         Assert.Equal({Message("A215") & vbCrLf & Message("A216")}, hand.Messages)
+                         Assert.Equal("Close", closeText)
+                         ' The request and its Bcc copy, each in its own transaction.
+                         Dim mails As List(Of String) = Delivered(VendorBox, "Invoice No.: " & invoice, 2)
+                         Assert.Equal({"copy@vendor.example", "registration@vendor.example"},
+                                      mails.Select(Function(m) Text.RegularExpressions.Regex.Match(m, "X-Original-To: (\S+)").Groups(1).Value).OrderBy(Function(s) s).ToArray())
+                         Assert.All(mails, Sub(m) Assert.Contains("First Name: Ann", m))
+                     End Sub)
+    End Sub
+End Class
