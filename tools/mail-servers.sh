@@ -65,6 +65,11 @@ auth_username_format = %Ln
 # no failure delay or penalty, and system passwords from shadow rather than PAM (whose delay can't be turned off).
 auth_failure_delay = 0
 login_trusted_networks = 127.0.0.0/8
+service anvil {
+  unix_listener anvil-auth-penalty {
+    mode = 0
+  }
+}
 passdb {
   driver = shadow
 }

@@ -113,6 +113,7 @@ Namespace DevExpress.XtraTab
         Private pendingSel As XtraTabPage
         Private buttons As TabButtons = TabButtons.Default
         Private syncing As Boolean
+        Private initializing As Boolean
         Public Shadows ReadOnly Property TabPages As XtraTabPageCollection
         Public Shadows ReadOnly Property Appearance As New AppearanceObject
         Public ReadOnly Property AppearancePage As New PageAppearance
@@ -200,6 +201,7 @@ Namespace DevExpress.XtraTab
             If Not syncing Then CheckSelection()
         End Sub
         Private Sub CheckSelection()
+            If initializing Then Return
             Dim cur = SelectedTabPage
             If cur Is prev Then Return
             Dim old = prev
@@ -271,11 +273,16 @@ Namespace DevExpress.XtraTab
             Return hi
         End Function
 
+        ' While the designer code runs (BeginInit..EndInit) page changes raise no SelectedPageChanged: the handlers
+        ' would meet controls not yet set up. The page selected at EndInit counts as the starting page.
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+            initializing = True
         End Sub
         Public Sub EndInit() Implements ISupportInitialize.EndInit
             If pendingSel IsNot Nothing AndAlso MyBase.TabPages.Contains(pendingSel) Then SelectedTab = pendingSel
             pendingSel = Nothing
+            initializing = False
+            prev = SelectedTabPage
         End Sub
     End Class
 End Namespace

@@ -191,7 +191,7 @@ Public Class MailTests
                          Assert.Equal({"recruit@easyrecruit.test", "recruit@localhost.localdomain", "recruit@mail.easyrecruit.test"},
                                       mails.Select(Function(m) Text.RegularExpressions.Regex.Match(m, "X-Original-To: (\S+)").Groups(1).Value).OrderBy(Function(s) s).ToArray())
                          For Each m As String In mails
-                             Assert.Matches("<(b|strong)>Please come at ten.</(b|strong)>", m)
+                             Assert.Matches(New Text.RegularExpressions.Regex("<(b|strong)>Please come at ten\.</(b|strong)>", Text.RegularExpressions.RegexOptions.IgnoreCase), m)
                              Assert.Contains("filename=" & mark & "-cv.txt", m)
                          Next
                      End Sub)
