@@ -231,4 +231,42 @@ Public Class MailTests
                          Assert.All(mails, Sub(m) Assert.Contains("First Name: Ann", m))
                      End Sub)
     End Sub
+    <Fact>
+    Public Sub ReceiveAllFetchesTheMailIntoTheInboxAndShowsIt()
+        UiThread.Run(Sub()
+                         Dim hand As UserHand = SetUp()
+                         Dim mark As String = "K4-" & Guid.NewGuid.ToString("N").Substring(0, 8)
+                         ' A mail with an HTML body and an attachment waiting on the server.
+                         Dim raw As String = "From: Ann Lee <ann@example.org>" & vbCrLf & "To: " & Account & vbCrLf & "Subject: Application " & mark & vbCrLf &
+                             "Date: Mon, 14 Dec 2026 09:30:00 +0000" & vbCrLf & "MIME-Version: 1.0" & vbCrLf & "Content-Type: multipart/mixed; boundary=XX" & vbCrLf & vbCrLf &
+                             "--XX" & vbCrLf & "Content-Type: text/html; charset=utf-8" & vbCrLf & vbCrLf & "<html><body><p>My <b>resume</b> is attached.</p></body></html>" & vbCrLf &
+                             "--XX" & vbCrLf & "Content-Type: application/octet-stream" & vbCrLf & "Content-Disposition: attachment; filename=resume.txt" & vbCrLf &
+                             "Content-Transfer-Encoding: base64" & vbCrLf & vbCrLf & Convert.ToBase64String(Text.Encoding.ASCII.GetBytes("Resume of Ann " & mark)) & vbCrLf & "--XX--" & vbCrLf
+                         Dim waiting As String = Path.Combine(RecruitBox, "new", mark & ".eml")
+                         File.WriteAllText(waiting, raw)
+                         Process.Start("chown", "recruit:recruit " & waiting).WaitForExit()
+                         hand.Messages.Clear()
+                         Dim subjectShown As String = "", fromShown As String = "", bodyShown As String = "", attachmentsShown As New List(Of String)
+                         InSimplyMail(hand, Sub(mail)
+                                                mail.BarEmailManager1.barSubReceived.PerformClick()
+                                                ' The user clicks the new mail in the list.
+                                                Dim row As Integer = Enumerable.Range(0, mail.viewInbox.RowCount).Single(Function(h) CStr(mail.viewInbox.GetRowCellValue(h, "Subject")) = "Application " & mark)
+                                                mail.viewInbox.FocusedRowHandle = row
+                                                subjectShown = mail.lblSubject.Text
+                                                fromShown = mail.lblFrom.Text
+                                                bodyShown = mail.htmlBody.DocumentHTML
+                                                attachmentsShown.AddRange(mail.listAttachmentInbox.Items.Cast(Of Object).Select(Function(i) i.ToString()))
+                                            End Sub)
+                         hand.Dispose()
+                         Assert.Empty(hand.Messages)
+                         Dim got As DataRow = Store("Inbox").Rows.Cast(Of DataRow).Single(Function(r) CStr(r("Subject")) = "Application " & mark)
+                         Assert.Equal("1", got("AttachFlag"))
+                         Assert.Equal("Resume of Ann " & mark, File.ReadAllText(CStr(got("Path")).Split(","c)(0)))
+                         Assert.False(File.Exists(waiting))
+                         Assert.Equal("Application " & mark, subjectShown)
+                         Assert.Contains("ann@example.org", fromShown)
+                         Assert.Matches(New Text.RegularExpressions.Regex("<b>resume</b>", Text.RegularExpressions.RegexOptions.IgnoreCase), bodyShown)
+                         Assert.Equal({"resume.txt"}, attachmentsShown)
+                     End Sub)
+    End Sub
 End Class
