@@ -114,6 +114,25 @@ Public Class MailTests
         Return found
     End Function
 
+    ' A mail from Ann with an HTML body and an attachment, waiting on the server (in the local Maildir).
+    Private Shared Function WaitingMail(ByVal mark As String) As String
+        Dim raw As String = "From: Ann Lee <ann@example.org>" & vbCrLf & "To: " & Account & vbCrLf & "Subject: Application " & mark & vbCrLf &
+            "Date: Mon, 14 Dec 2026 09:30:00 +0000" & vbCrLf & "MIME-Version: 1.0" & vbCrLf & "Content-Type: multipart/mixed; boundary=XX" & vbCrLf & vbCrLf &
+            "--XX" & vbCrLf & "Content-Type: text/html; charset=utf-8" & vbCrLf & vbCrLf & "<html><body><p>My <b>resume</b> is attached.</p></body></html>" & vbCrLf &
+            "--XX" & vbCrLf & "Content-Type: application/octet-stream" & vbCrLf & "Content-Disposition: attachment; filename=resume.txt" & vbCrLf &
+            "Content-Transfer-Encoding: base64" & vbCrLf & vbCrLf & Convert.ToBase64String(Text.Encoding.ASCII.GetBytes("Resume of Ann " & mark)) & vbCrLf & "--XX--" & vbCrLf
+        Dim waiting As String = Path.Combine(RecruitBox, "new", mark & ".eml")
+        File.WriteAllText(waiting, raw)
+        Process.Start("chown", "recruit:recruit " & waiting).WaitForExit()
+        Return waiting
+    End Function
+
+    ' Inbox toolbar: Send/Receive ▸ Receive All; then the user clicks Ann's mail in the list.
+    Private Shared Sub ReceiveAndClick(ByVal mail As frmSendMail, ByVal mark As String)
+        mail.BarEmailManager1.barSubReceived.PerformClick()
+        mail.viewInbox.FocusedRowHandle = Enumerable.Range(0, mail.viewInbox.RowCount).Single(Function(h) CStr(mail.viewInbox.GetRowCellValue(h, "Subject")) = "Application " & mark)
+    End Sub
+
     ' The mail store's table as the program last wrote it.
     Private Shared Function Store(ByVal table As String) As DataTable
         Dim ds As New DataSet
@@ -236,22 +255,11 @@ Public Class MailTests
         UiThread.Run(Sub()
                          Dim hand As UserHand = SetUp()
                          Dim mark As String = "K4-" & Guid.NewGuid.ToString("N").Substring(0, 8)
-                         ' A mail with an HTML body and an attachment waiting on the server.
-                         Dim raw As String = "From: Ann Lee <ann@example.org>" & vbCrLf & "To: " & Account & vbCrLf & "Subject: Application " & mark & vbCrLf &
-                             "Date: Mon, 14 Dec 2026 09:30:00 +0000" & vbCrLf & "MIME-Version: 1.0" & vbCrLf & "Content-Type: multipart/mixed; boundary=XX" & vbCrLf & vbCrLf &
-                             "--XX" & vbCrLf & "Content-Type: text/html; charset=utf-8" & vbCrLf & vbCrLf & "<html><body><p>My <b>resume</b> is attached.</p></body></html>" & vbCrLf &
-                             "--XX" & vbCrLf & "Content-Type: application/octet-stream" & vbCrLf & "Content-Disposition: attachment; filename=resume.txt" & vbCrLf &
-                             "Content-Transfer-Encoding: base64" & vbCrLf & vbCrLf & Convert.ToBase64String(Text.Encoding.ASCII.GetBytes("Resume of Ann " & mark)) & vbCrLf & "--XX--" & vbCrLf
-                         Dim waiting As String = Path.Combine(RecruitBox, "new", mark & ".eml")
-                         File.WriteAllText(waiting, raw)
-                         Process.Start("chown", "recruit:recruit " & waiting).WaitForExit()
+                         Dim waiting As String = WaitingMail(mark)
                          hand.Messages.Clear()
                          Dim subjectShown As String = "", fromShown As String = "", bodyShown As String = "", attachmentsShown As New List(Of String)
                          InSimplyMail(hand, Sub(mail)
-                                                mail.BarEmailManager1.barSubReceived.PerformClick()
-                                                ' The user clicks the new mail in the list.
-                                                Dim row As Integer = Enumerable.Range(0, mail.viewInbox.RowCount).Single(Function(h) CStr(mail.viewInbox.GetRowCellValue(h, "Subject")) = "Application " & mark)
-                                                mail.viewInbox.FocusedRowHandle = row
+                                                ReceiveAndClick(mail, mark)
                                                 subjectShown = mail.lblSubject.Text
                                                 fromShown = mail.lblFrom.Text
                                                 bodyShown = mail.htmlBody.DocumentHTML
@@ -267,6 +275,69 @@ Public Class MailTests
                          Assert.Contains("ann@example.org", fromShown)
                          Assert.Matches(New Text.RegularExpressions.Regex("<b>resume</b>", Text.RegularExpressions.RegexOptions.IgnoreCase), bodyShown)
                          Assert.Equal({"resume.txt"}, attachmentsShown)
+                     End Sub)
+    End Sub
+    <Fact>
+    Public Sub ReplyFillsTheComposeFormFromTheMail()
+        UiThread.Run(Sub()
+                         Dim hand As UserHand = SetUp()
+                         Dim mark As String = "K6-" & Guid.NewGuid.ToString("N").Substring(0, 8)
+                         WaitingMail(mark)
+                         InSimplyMail(hand, Sub(mail)
+                                                ReceiveAndClick(mail, mark)
+                                                mail.BarEmailManager1.barReply.PerformClick()
+                                                Assert.Equal(0, mail.xtratabMailManagement.SelectedTabPageIndex)
+                                                Assert.Equal("ann@example.org", mail.txtTo.Text)
+                                                Assert.Equal("Re:Application " & mark, mail.rtbsubject.Text)
+                                                Assert.Contains("wrote:", mail.HtmlEditor1.HTMLCode())
+                                                Assert.Matches(New Text.RegularExpressions.Regex("<b>resume</b>", Text.RegularExpressions.RegexOptions.IgnoreCase), mail.HtmlEditor1.HTMLCode())
+                                            End Sub)
+                         hand.Dispose()
+                     End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ForwardSendsTheMailOnWithItsAttachment()
+        UiThread.Run(Sub()
+                         Dim hand As UserHand = SetUp()
+                         Dim mark As String = "K7-" & Guid.NewGuid.ToString("N").Substring(0, 8)
+                         WaitingMail(mark)
+                         hand.Messages.Clear()
+                         InSimplyMail(hand, Sub(mail)
+                                                ReceiveAndClick(mail, mark)
+                                                mail.BarEmailManager1.barForward.PerformClick()
+                                                Assert.Equal("Fwd:Application " & mark, mail.rtbsubject.Text)
+                                                mail.txtTo.Text = "recruit@mail.easyrecruit.test"
+                                                mail.cmdSend.PerformClick()
+                                            End Sub)
+                         hand.Dispose()
+                         Assert.Equal({Message("A96")}, hand.Messages)
+                         Dim fwd As String = Delivered(RecruitBox, "Subject: Fwd:Application " & mark, 1).Single()
+                         Assert.Matches("filename=""[^""]*_resume.txt""", fwd)
+                         Assert.Contains(Convert.ToBase64String(Text.Encoding.ASCII.GetBytes("Resume of Ann " & mark)), fwd)
+                         Assert.Matches(New Text.RegularExpressions.Regex("<b>resume</b>", Text.RegularExpressions.RegexOptions.IgnoreCase), fwd)
+                     End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub DeleteMovesTheMailAndItsAttachmentToDeletedItems()
+        UiThread.Run(Sub()
+                         Dim hand As UserHand = SetUp()
+                         Dim mark As String = "K8-" & Guid.NewGuid.ToString("N").Substring(0, 8)
+                         WaitingMail(mark)
+                         Dim received As String = ""
+                         InSimplyMail(hand, Sub(mail)
+                                                ReceiveAndClick(mail, mark)
+                                                received = CStr(mail.viewInbox.GetRowCellValue(mail.viewInbox.FocusedRowHandle, "Path")).Split(","c)(0)
+                                                mail.BarEmailManager1.barDeleted.PerformClick()
+                                            End Sub)
+                         hand.Dispose()
+                         Assert.DoesNotContain(Store("Inbox").Rows.Cast(Of DataRow), Function(r) CStr(r("Subject")) = "Application " & mark)
+                         Dim deleted As DataRow = Store("DeletedItems").Rows.Cast(Of DataRow).Single(Function(r) CStr(r("Subject")) = "Application " & mark)
+                         Dim moved As String = CStr(deleted("Path")).Split(","c)(0)
+                         Assert.False(File.Exists(received))
+                         Assert.Equal(Path.Combine(Application.StartupPath, "Data", Account, "DeletedItems", Path.GetFileName(received)), moved.Replace("\", "/"))
+                         Assert.Equal("Resume of Ann " & mark, File.ReadAllText(moved))
                      End Sub)
     End Sub
 End Class
