@@ -340,4 +340,46 @@ Public Class MailTests
                          Assert.Equal("Resume of Ann " & mark, File.ReadAllText(moved))
                      End Sub)
     End Sub
+    <Fact>
+    Public Sub AMailTheServerRefusesStaysInTheOutbox()
+        UiThread.Run(Sub()
+                         Dim hand As UserHand = SetUp()
+                         Dim mark As String = "K2x-" & Guid.NewGuid.ToString("N").Substring(0, 8)
+                         hand.Messages.Clear()
+                         InSimplyMail(hand, Sub(mail)
+                                                mail.barManagerOutbox.barComposeMail.PerformClick()
+                                                mail.txtTo.Text = "noone@easyrecruit.test"
+                                                mail.rtbsubject.Text = "Offer " & mark
+                                                mail.cmdSend.PerformClick()
+                                            End Sub)
+                         hand.Dispose()
+                         Assert.Equal({Message("A140")}, hand.Messages)
+                         Assert.Equal("Offer " & mark, Store("Outbox").Rows.Cast(Of DataRow).Single()("Subject"))
+                         Assert.Equal(0, Store("SentItem").Rows.Count)
+                     End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub RemoveAttachmentTakesTheSelectedFileOffTheMail()
+        UiThread.Run(Sub()
+                         Dim hand As UserHand = SetUp()
+                         Dim dir As String = Path.Combine(Path.GetTempPath(), "k14" & Guid.NewGuid.ToString("N"))
+                         Directory.CreateDirectory(dir)
+                         File.WriteAllText(Path.Combine(dir, "cv.txt"), "cv")
+                         File.WriteAllText(Path.Combine(dir, "letter.txt"), "letter")
+                         Dim left As New List(Of String)
+                         InSimplyMail(hand, Sub(mail)
+                                                mail.barManagerOutbox.barComposeMail.PerformClick()
+                                                For Each f As String In {"cv.txt", "letter.txt"}
+                                                    PickFile(hand, Path.Combine(dir, f))
+                                                    Click(mail.linkAddAttach)
+                                                Next
+                                                mail.listviewAttachment.Items(0).Selected = True
+                                                Click(mail.linkRemoveAttach)
+                                                left.AddRange(mail.listviewAttachment.Items.Cast(Of ListViewItem).Select(Function(i) Path.GetFileName(CStr(i.Tag))))
+                                            End Sub)
+                         hand.Dispose()
+                         Assert.Equal({"letter.txt"}, left)
+                     End Sub)
+    End Sub
 End Class
