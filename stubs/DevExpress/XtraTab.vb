@@ -119,6 +119,8 @@ Namespace DevExpress.XtraTab
         Public Property BorderStyle As BorderStyles
         Public Property HeaderAutoFill As DefaultBoolean
         Public Property HeaderButtonsShowMode As TabButtonShowMode
+        ' Name of the look the headers are painted in; this stand-in paints one look.
+        Public Property PaintStyleName As String = "Default"
         Public Event SelectedPageChanged As EventHandler(Of TabPageChangedEventArgs)
         Public Event CloseButtonClick As EventHandler
 

@@ -1,0 +1,262 @@
+Imports System.Reflection
+Imports System.Drawing
+
+' Candidates, clients and contacts, as a user works them from the main window's tabs.
+<Collection("start")>
+Public Class CandidateClientContactTests
+    Private hand As UserHand
+
+    ' Starts the program as a user does (trial, admin login) and, once the main window is up,
+    ' lets act work in it; the window is closed afterwards.
+    Private Sub InMain(ByVal act As Action(Of ERMain))
+        Dim failure As Exception = Nothing
+        hand = New UserHand
+        hand.Answer(Of frmLicense)(Sub(f) f.cmdContinue.PerformClick())
+        hand.Answer(Of ERLogin)(Sub(f)
+                                    f.TextEdit1.Text = "admin"
+                                    f.TextEdit2.Text = "admin"
+                                    f.cmdOK.PerformClick()
+                                End Sub)
+        hand.Answer(Of ERMain)(Sub(f)
+                                   Try
+                                       act(f)
+                                   Catch ex As Exception
+                                       failure = ex
+                                   Finally
+                                       f.Close()
+                                   End Try
+                               End Sub)
+        MainModule.Main()
+        hand.Dispose()
+        If failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(failure).Throw()
+    End Sub
+
+    ' The module control in the selected tab of the main window.
+    Private Function Tab(Of T As Control)(ByVal main As ERMain) As T
+        Return DirectCast(main.ctlMain.XtraTabControl1.SelectedTabPage.Controls(0), T)
+    End Function
+
+    ' The user double-clicks a control (opens the lookup of a text box, edits a grid row).
+    Private Sub DoubleClick(ByVal c As Object)
+        c.GetType.GetMethod("OnDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+    End Sub
+
+    ' The user picks the entry named name in the lookup list that opens next.
+    Private Sub Pick(ByVal name As String)
+        hand.Answer(Of frmPopUp)(Sub(f)
+                                     For i As Integer = 0 To f.viewPopup.RowCount - 1
+                                         If CStr(f.viewPopup.GetRowCellValue(i, f.viewPopup.Columns(1))) = name Then f.viewPopup.FocusedRowHandle = i
+                                     Next
+                                     f.cmdOK.PerformClick()
+                                 End Sub)
+    End Sub
+
+    ' The hosted editor of the next FrmDialogForm gets act.
+    Private Sub InDialog(Of T As Control)(ByVal act As Action(Of T))
+        hand.Answer(Of FrmDialogForm)(Sub(f) act(DirectCast(f.MainPnl.Controls(0), T)))
+    End Sub
+
+    ' No message box came up (the text of any that did is shown).
+    Private Sub NoMessages()
+        Assert.True(hand.Messages.Count = 0, String.Join(vbLf, hand.Messages.Select(Function(m) "[" & m & "]").ToArray()))
+    End Sub
+
+    ' The user double-clicks the given row of a grid.
+    Private Sub DoubleClickRow(ByVal grid As Control, ByVal row As Integer)
+        Dim dgv As DataGridView = Nothing
+        Dim look As New Queue(Of Control)({grid})
+        While dgv Is Nothing
+            Dim c As Control = look.Dequeue()
+            dgv = TryCast(c, DataGridView)
+            For Each k As Control In c.Controls : look.Enqueue(k) : Next
+        End While
+        Dim cell As DataGridViewCell = dgv.Rows(row).Cells.Cast(Of DataGridViewCell).OrderBy(Function(x) x.OwningColumn.DisplayIndex).First(Function(x) x.Visible)
+        Dim r As Rectangle = dgv.GetCellDisplayRectangle(cell.ColumnIndex, row, False)
+        Dim one As New MouseEventArgs(MouseButtons.Left, 1, r.X + 3, r.Y + 3, 0)
+        Dim two As New MouseEventArgs(MouseButtons.Left, 2, r.X + 3, r.Y + 3, 0)
+        Dim raise = Sub(name As String, e As EventArgs) GetType(Control).GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(dgv, {e})
+        raise("OnMouseDown", one) : raise("OnMouseUp", one)
+        raise("OnMouseDown", two) : raise("OnDoubleClick", two) : raise("OnMouseUp", two)
+    End Sub
+
+    ' The next report preview: the text on its pages goes to check, then the user closes it.
+    Private Sub Preview(ByVal check As Action(Of Integer, String))
+        hand.Answer(Of Form)(Sub(f)
+                                 Dim pc = f.Controls.OfType(Of DevExpress.XtraPrinting.Control.PrintControl).First()
+                                 Dim pages = pc.PrintingSystem.Pages
+                                 check(pages.Count, String.Join(vbLf, pages.SelectMany(Function(pg) pg.Bricks).Select(Function(b) b.Text)))
+                                 f.Close()
+                             End Sub)
+    End Sub
+
+    ' A candidate as the editor saves one (London, Middle Management, permanent), with its contact row.
+    Private Sub NewCandidate(ByVal code As Integer, ByVal fname As String, ByVal lname As String)
+        MyCon.ExecuteNonQuery("insert into candidate (cntcode, prefix, fname, lname, dob, gender, maritalstatus, cadd1, cadd2, cadd3, ccity, cstate, ccountry, cpincode, hphone1, ophone1, mobile1, email1, crossref, recdate, status, resumepath, totexpyr, prtctc, expctc, dflag, mname, cposlvl) " &
+                              "values (" & code & ", 'Mr.', '" & fname & "', '" & lname & "', '1990-01-01', 'Male', 'Single', '1 Road', '', '', 92, 82, 72, '', '', '', '', '" & fname.ToLower & "@mail.test', '2,', current_date, 'Available', '', '3', 0, 0, 1, 'VB', 51)")
+        MyCon.ExecuteNonQuery("insert into contactmaster (cid, refid, fname, lname, email, cflag) values (" & (100 + code) & ", " & code & ", '" & fname & " " & lname & "', 'Experienced', '" & fname.ToLower & "@mail.test', 2)")
+    End Sub
+
+    Private Sub Click(ByVal b As Button)
+        b.Focus()
+        b.PerformClick()
+    End Sub
+
+    <Fact>
+    Public Sub AddACandidateWithEducationAndExperience()
+        UiThread.Run(Sub()
+            ProgramFolder.Fresh()
+            InMain(Sub(main)
+                       main.tbcmdCandidate.PerformClick()
+                       Dim list As FrmCandidateList = Tab(Of FrmCandidateList)(main)
+                       InDialog(Of frmCandidate)(Sub(c)
+                                                     c.txtFName.Text = "Ann"
+                                                     c.txtLName.Text = "Lee"
+                                                     c.txtEmail.Text = "ann.lee@mail.test"
+                                                     c.txtAdd1.Text = "1 High St"
+                                                     Pick("London")
+                                                     DoubleClick(c.txtCity1)
+                                                     Pick("Middle Management")
+                                                     DoubleClick(c.txtPoslvl)
+                                                     c.lstWorkType.SetItemChecked(2, True)
+                                                     c.txtExperience.Text = "5"
+                                                     c.XtraTabControl1.SelectedTabPageIndex = 1
+                                                     InDialog(Of frmEducationEntry)(Sub(ed)
+                                                                                        Pick("M.Sc.")
+                                                                                        DoubleClick(ed.txtQual)
+                                                                                        Pick("Computer Science")
+                                                                                        DoubleClick(ed.txtMajSub)
+                                                                                        Pick("Other")
+                                                                                        DoubleClick(ed.txtInstitute)
+                                                                                        ed.txtYearPass.Text = "2010"
+                                                                                        Click(ed.cmdSave)
+                                                                                    End Sub)
+                                                     Click(c.cmdEduAdd)
+                                                     InDialog(Of frmExperienceEntry)(Sub(ex)
+                                                                                         ex.txtCompany.Text = "Acme"
+                                                                                         ex.txtjobTitle.Text = "Engineer"
+                                                                                         ex.txtLocation.Text = "Leeds"
+                                                                                         ex.dtpJoinDate.EditValue = #1/1/2015#
+                                                                                         ex.dtpLeaveDate.EditValue = #6/30/2020#
+                                                                                         Pick("Information Technology")
+                                                                                         DoubleClick(ex.txtIndustry)
+                                                                                         Click(ex.cmdSave)
+                                                                                     End Sub)
+                                                     Click(c.cmdExpAdd)
+                                                     Click(c.cmdSave)
+                                                 End Sub)
+                       list.cmdAdd.PerformClick()
+                       Assert.Equal(1, list.viewCand.RowCount)
+                       Assert.Equal("Ann Lee", list.viewCand.GetFocusedRowCellValue("CNAME"))
+                   End Sub)
+            NoMessages()
+            Dim code As Object = MyCon.ExecuteScalar("select cntcode from candidate where fname='Ann' and lname='Lee' and dflag=1")
+            Assert.Equal("2,", MyCon.ExecuteScalar("select crossref from candidate where cntcode=" & code))
+            Assert.Equal("Ann Lee", MyCon.ExecuteScalar("select fname from contactmaster where cflag=2 and refid=" & code))
+            Assert.Equal("2010", MyCon.ExecuteScalar("select e.passmon from candidate_edu e join miscmst m on m.code=e.institute where m.name='Other' and e.cntcode=" & code))
+            Assert.Equal("Engineer", MyCon.ExecuteScalar("select x.positin from candidate_exp x join miscmst m on m.code=x.indtype where m.name='Information Technology' and x.cntcode=" & code))
+                     End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub BrowseCandidatesShowsTheFocusedOnesFileAndRefreshFindsNewOnes()
+        UiThread.Run(Sub()
+            ProgramFolder.Fresh()
+            ProgramFolder.Connect()
+            NewCandidate(1, "Bob", "Ray")
+            MyCon.ExecuteNonQuery("insert into candidate_edu (trnno, cntcode, degree, coursetype, majorsub, institute, passmon) values (1, 1, 13, 'Full Time', 20, 30, '2012')")
+            InMain(Sub(main)
+                       main.tbcmdCandidate.PerformClick()
+                       Dim list As FrmCandidateList = Tab(Of FrmCandidateList)(main)
+                       Assert.Equal("Total Candidates: 1", list.lblTotal.Text)
+                       Assert.Equal("Mr. Bob Ray", list.txtName.Properties.Value)
+                       Assert.Equal("London", list.txtCity.Properties.Value)
+                       Assert.Equal("B.Sc.", list.viewEducation.GetRowCellValue(0, "DEGR"))
+                       NewCandidate(2, "Cy", "Fox")
+                       list.cmdReset.PerformClick()
+                       Assert.Equal(2, list.viewCand.RowCount)
+                       Assert.Equal("Total Candidates: 2", list.lblTotal.Text)
+                   End Sub)
+            NoMessages()
+                     End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub DoubleClickingACandidateEditsIt()
+        UiThread.Run(Sub()
+            ProgramFolder.Fresh()
+            ProgramFolder.Connect()
+            NewCandidate(1, "Bob", "Ray")
+            InMain(Sub(main)
+                       main.tbcmdCandidate.PerformClick()
+                       Dim list As FrmCandidateList = Tab(Of FrmCandidateList)(main)
+                       InDialog(Of frmCandidate)(Sub(c)
+                                                     Assert.Equal("Bob", c.txtFName.Text)
+                                                     Assert.True(c.lstWorkType.GetItemChecked(2))
+                                                     c.txtLName.Text = "Rayner"
+                                                     c.txtEmail.Text = "bob.rayner@mail.test"
+                                                     Click(c.cmdSave)
+                                                 End Sub)
+                       DoubleClickRow(list.grdCand, 0)
+                       Assert.Equal("Bob Rayner", list.viewCand.GetFocusedRowCellValue("CNAME"))
+                   End Sub)
+            NoMessages()
+            Assert.Equal("bob.rayner@mail.test", MyCon.ExecuteScalar("select email1 from candidate where cntcode=1"))
+            Assert.Equal("Bob Rayner", MyCon.ExecuteScalar("select fname from contactmaster where cflag=2 and refid=1"))
+            Assert.Equal(1, MyCon.ExecuteScalar("select count(*) from contactmaster where refid=1"))
+                     End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub DeleteACandidateUnlessShortlistedOnAnOpenVacancy()
+        UiThread.Run(Sub()
+            ProgramFolder.Fresh()
+            ProgramFolder.Connect()
+            NewCandidate(1, "Bob", "Ray")
+            NewCandidate(2, "Cy", "Fox")
+            MyCon.ExecuteNonQuery("insert into client (clcode, clname, dflag) values (1, 'Acme', 1)")
+            MyCon.ExecuteNonQuery("insert into vacancy (rqpcode, clcode, rqposition, dflag) values (1, 1, 'Clerk', 1)")
+            MyCon.ExecuteNonQuery("insert into shortlisted (trnno, clcode, rqclcode, cntcode, curstatus) values (1, 1, 1, 2, 1)")
+            InMain(Sub(main)
+                       main.tbcmdCandidate.PerformClick()
+                       Dim list As FrmCandidateList = Tab(Of FrmCandidateList)(main)
+                       hand.MessageAnswer = DialogResult.Yes
+                       For Each code As Integer In {2, 1}
+                           For i As Integer = 0 To list.viewCand.RowCount - 1
+                               If CInt(list.viewCand.GetRowCellValue(i, "CODE")) = code Then list.viewCand.FocusedRowHandle = i
+                           Next
+                           list.cmdDelete.PerformClick()
+                       Next
+                       Assert.Equal(1, list.viewCand.RowCount)
+                       Assert.Equal("Cy Fox", list.viewCand.GetFocusedRowCellValue("CNAME"))
+                   End Sub)
+            Assert.Equal({Message("A124"), Message("A97")}, hand.Messages)
+            Assert.Equal(0, MyCon.ExecuteScalar("select dflag from candidate where cntcode=1"))
+            Assert.Equal(0, MyCon.ExecuteScalar("select count(*) from contactmaster where refid=1"))
+            Assert.Equal(1, MyCon.ExecuteScalar("select dflag from candidate where cntcode=2"))
+                     End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub PrintTheCandidateList()
+        UiThread.Run(Sub()
+            ProgramFolder.Fresh()
+            ProgramFolder.Connect()
+            NewCandidate(1, "Bob", "Ray")
+            NewCandidate(2, "Cy", "Fox")
+            InMain(Sub(main)
+                       main.tbcmdCandidate.PerformClick()
+                       Dim list As FrmCandidateList = Tab(Of FrmCandidateList)(main)
+                       Dim pages As Integer, text As String = ""
+                       Preview(Sub(n, t)
+                                   pages = n
+                                   text = t
+                               End Sub)
+                       list.cmdPrint.PerformClick()
+                       Assert.Equal(1, pages)
+                       Assert.Contains("Bob Ray", text)
+                       Assert.Contains("cy@mail.test", text)
+                   End Sub)
+            NoMessages()
+                     End Sub)
+    End Sub
+End Class
