@@ -114,7 +114,7 @@ Public Class frmClientMain
             sqlStr = "select VACANCY.rqpcode,VACANCY.rqposition,m1.name As Level11 ,m2.Name As Location, " & _
                " VACANCY.posstatus,VACANCY.noofpos " & _
                " from VACANCY inner join CLIENT on VACANCY.clcode = CLIENT.clcode" & _
-               " inner join miscmst m1 on VACANCY.rqlevel = miscmst.code inner join miscmst m2 on VACANCY.rqposloc = miscmst.code " & _
+               " inner join miscmst m1 on VACANCY.rqlevel = m1.code inner join miscmst m2 on VACANCY.rqposloc = m2.code " & _
                " where CLIENT.clcode = " & viewClient.GetRowCellValue(viewClient.FocusedRowHandle, "CLCODE") & (" and VACANCY.dflag = 1 ORDER BY VACANCY.rqposition")
 
             If ds.Tables.Contains("Rqp") = True Then ds.Tables("Rqp").Clear()
@@ -367,7 +367,7 @@ Public Class frmClientMain
         sqlStrq = "select VACANCY.rqpcode,VACANCY.rqposition,m1.name As Level11 ,m2.Name As Location, " & _
                         " VACANCY.posstatus,VACANCY.noofpos " & _
                         " from VACANCY inner join CLIENT on VACANCY.clcode = CLIENT.clcode" & _
-                        " inner join miscmst m1 on VACANCY.rqlevel = miscmst.code inner join miscmst m2 on VACANCY.rqposloc = miscmst.code " & _
+                        " inner join miscmst m1 on VACANCY.rqlevel = m1.code inner join miscmst m2 on VACANCY.rqposloc = m2.code " & _
                         " where CLIENT.clcode = -999999 "
         If dds.Tables.Contains("Rqp") = True Then dds.Tables("Rqp").Clear()
         MyCon.FillDataset(dds, sqlStrq, "Rqp")

@@ -96,9 +96,23 @@ Public Class CandidateClientContactTests
         MyCon.ExecuteNonQuery("insert into contactmaster (cid, refid, fname, lname, email, cflag) values (" & (100 + code) & ", " & code & ", '" & fname & " " & lname & "', 'Experienced', '" & fname.ToLower & "@mail.test', 2)")
     End Sub
 
+    ' The user clicks a button, first bringing up the tab page it sits on.
     Private Sub Click(ByVal b As Button)
+        Dim c As Control = b
+        While c IsNot Nothing
+            Dim page = TryCast(c, DevExpress.XtraTab.XtraTabPage)
+            If page IsNot Nothing Then DirectCast(page.Parent, DevExpress.XtraTab.XtraTabControl).SelectedTabPage = page
+            c = c.Parent
+        End While
         b.Focus()
         b.PerformClick()
+    End Sub
+
+    ' A client as the editor saves one (London, Information Technology), with one contact person.
+    Private Sub NewClient(ByVal code As Integer, ByVal name As String, ByVal contact As String)
+        MyCon.ExecuteNonQuery("insert into client (clcode, clname, indtypcd, add1, add2, add3, city, state, country, pincode, phone1, fax, email1, website, entrydt, dflag) " &
+                              "values (" & code & ", '" & name & "', 40, '2 Street', '', '', 92, 82, 72, '', '020 1', '', 'info@" & name.ToLower & ".test', '', current_date, 1)")
+        MyCon.ExecuteNonQuery("insert into contactmaster (cid, refid, fname, lname, email, cflag) values (" & (200 + code) & ", " & code & ", '" & contact & "', 'Buyer', 'buyer@" & name.ToLower & ".test', 0)")
     End Sub
 
     <Fact>
@@ -255,6 +269,164 @@ Public Class CandidateClientContactTests
                        Assert.Equal(1, pages)
                        Assert.Contains("Bob Ray", text)
                        Assert.Contains("cy@mail.test", text)
+                   End Sub)
+            NoMessages()
+                     End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AddAClientWithAContactPersonAndAFollowUp()
+        UiThread.Run(Sub()
+            ProgramFolder.Fresh()
+            ProgramFolder.Connect()
+            MyCon.ExecuteNonQuery("insert into emailsetting (email) values ('me@agency.test')")
+            InMain(Sub(main)
+                       main.tbcmdCompany.PerformClick()
+                       Dim list As frmClientMain = Tab(Of frmClientMain)(main)
+                       InDialog(Of frmClient)(Sub(c)
+                                                  c.txtCompany.Text = "Globex"
+                                                  Pick("Information Technology")
+                                                  DoubleClick(c.txtIndustryType)
+                                                  c.txtAdd1.Text = "5 Main Road"
+                                                  Pick("London")
+                                                  DoubleClick(c.txtCity)
+                                                  ' A new contact person made in the address book and ticked there.
+                                                  InDialog(Of frmEmailAddressBook)(Sub(book)
+                                                                                       hand.Answer(Of frmAddress)(Sub(a)
+                                                                                                                      a.txtName.Text = "Jane Doe"
+                                                                                                                      a.txtJobTitle.Text = "HR Lead"
+                                                                                                                      a.txtEmail.Text = "jane@globex.test"
+                                                                                                                      Click(a.cmdSave)
+                                                                                                                  End Sub)
+                                                                                       book.cmdAdd.PerformClick()
+                                                                                       book.viewAddressBook.SetRowCellValue(book.viewAddressBook.FocusedRowHandle, "TO1", 1)
+                                                                                       Click(book.cmdOK)
+                                                                                   End Sub)
+                                                  Click(c.cmdContactAdd)
+                                                  Assert.Equal("Jane Doe", c.viewContact.GetRowCellValue(0, "FNAME"))
+                                                  hand.Answer(Of frmFollowUpContractEntry)(Sub(f)
+                                                                                               f.dtpFolDate.EditValue = #3/10/2031#
+                                                                                               f.txtFolRemark.Text = "Call about roles"
+                                                                                               Click(f.cmdFolSave)
+                                                                                           End Sub)
+                                                  c.XtraTabControl1.SelectedTabPageIndex = 1
+                                                  c.barFollowup.PerformClick()
+                                                  Click(c.cmdGenSave)
+                                              End Sub)
+                       list.barAdd.PerformClick()
+                       Assert.Equal("Globex", list.viewClient.GetFocusedRowCellValue("CLNAME"))
+                   End Sub)
+            NoMessages()
+            Dim code As Object = MyCon.ExecuteScalar("select clcode from client where clname='Globex' and dflag=1 and indtypcd=40 and city=92")
+            Assert.Equal(0, MyCon.ExecuteScalar("select cflag from contactmaster where fname='Jane Doe' and refid=" & code))
+            Assert.Equal("Call about roles", MyCon.ExecuteScalar("select remark from client_followup where flag=0 and follupdt='2031-03-10' and clcode=" & code))
+            Assert.Equal(#3/10/2031 9:00:00 AM#, MyCon.ExecuteScalar("select starttime from appointments where flowstatus=2 and fkkey=" & code))
+                     End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub DoubleClickingAClientEditsItAndAddsAContract()
+        UiThread.Run(Sub()
+            ProgramFolder.Fresh()
+            ProgramFolder.Connect()
+            NewClient(1, "Acme", "Jane Doe")
+            InMain(Sub(main)
+                       main.tbcmdCompany.PerformClick()
+                       Dim list As frmClientMain = Tab(Of frmClientMain)(main)
+                       InDialog(Of frmClient)(Sub(c)
+                                                  Assert.Equal("Acme", c.txtCompany.Text)
+                                                  Assert.Equal("London", c.txtCity.Text)
+                                                  c.txtPhone.Text = "020 7946 0000"
+                                                  hand.Answer(Of frmFollowUpContractEntry)(Sub(f)
+                                                                                               Pick("Jane Doe")
+                                                                                               DoubleClick(f.txtSignedBy)
+                                                                                               f.dtpStartDate.EditValue = #1/1/2031#
+                                                                                               f.dtpEndDate.EditValue = #12/31/2031#
+                                                                                               f.txtConRemark.Text = "Framework"
+                                                                                               Click(f.cmdConSave)
+                                                                                           End Sub)
+                                                  Click(c.cmdConAdd)
+                                                  Click(c.cmdGenSave)
+                                              End Sub)
+                       DoubleClickRow(list.grdClient, 0)
+                   End Sub)
+            NoMessages()
+            Assert.Equal("020 7946 0000", MyCon.ExecuteScalar("select phone1 from client where clcode=1"))
+            Assert.Equal(201, MyCon.ExecuteScalar("select contrsign from client_contract where clcode=1 and contrstdt='2031-01-01' and contrendt='2031-12-31' and remark='Framework'"))
+            Assert.Equal(#12/28/2031 9:00:00 AM#, MyCon.ExecuteScalar("select starttime from appointments where flowstatus=3 and fkkey=1"))
+                     End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub DeleteAClientUnlessItHasAnOpenVacancy()
+        UiThread.Run(Sub()
+            ProgramFolder.Fresh()
+            ProgramFolder.Connect()
+            NewClient(1, "Acme", "Jane Doe")
+            NewClient(2, "Initech", "Tom Hill")
+            MyCon.ExecuteNonQuery("insert into vacancy (rqpcode, clcode, rqposition, dflag) values (1, 2, 'Clerk', 1)")
+            InMain(Sub(main)
+                       main.tbcmdCompany.PerformClick()
+                       Dim list As frmClientMain = Tab(Of frmClientMain)(main)
+                       hand.MessageAnswer = DialogResult.Yes
+                       For Each code As Integer In {2, 1}
+                           For i As Integer = 0 To list.viewClient.RowCount - 1
+                               If CInt(list.viewClient.GetRowCellValue(i, "CLCODE")) = code Then list.viewClient.FocusedRowHandle = i
+                           Next
+                           list.barDelete.PerformClick()
+                       Next
+                       Assert.Equal(1, list.viewClient.RowCount)
+                       Assert.Equal("Initech", list.viewClient.GetFocusedRowCellValue("CLNAME"))
+                   End Sub)
+            Assert.Equal({Message("A123"), Message("A97")}, hand.Messages)
+            Assert.Equal(0, MyCon.ExecuteScalar("select dflag from client where clcode=1"))
+            Assert.Equal(1, MyCon.ExecuteScalar("select cflag from contactmaster where cid=201 and refid=0"))
+            Assert.Equal(1, MyCon.ExecuteScalar("select dflag from client where clcode=2"))
+                     End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub BrowseClientsShowsTheFocusedOnesFileAndRefreshFindsNewOnes()
+        UiThread.Run(Sub()
+            ProgramFolder.Fresh()
+            ProgramFolder.Connect()
+            NewClient(1, "Acme", "Jane Doe")
+            MyCon.ExecuteNonQuery("insert into vacancy (rqpcode, clcode, rqposition, rqlevel, rqposloc, noofpos, dflag) values (1, 1, 'Clerk', 51, 92, 2, 1)")
+            InMain(Sub(main)
+                       main.tbcmdCompany.PerformClick()
+                       Dim list As frmClientMain = Tab(Of frmClientMain)(main)
+                       Assert.Equal("Acme", list.txtName.Properties.Value)
+                       Assert.Equal("Middle Management", list.viewPositionlst.GetRowCellValue(0, "LEVEL11"))
+                       Assert.Equal("London", list.viewPositionlst.GetRowCellValue(0, "LOCATION"))
+                       Assert.Equal("London", list.txtCity.Properties.Value)
+                       Assert.Equal("Jane Doe", list.viewContact.GetRowCellValue(0, "FNAME"))
+                       NewClient(2, "Initech", "Tom Hill")
+                       list.cmdReset.PerformClick()
+                       Assert.Equal(2, list.viewClient.RowCount)
+                   End Sub)
+            NoMessages()
+                     End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub PrintTheClientList()
+        UiThread.Run(Sub()
+            ProgramFolder.Fresh()
+            ProgramFolder.Connect()
+            NewClient(1, "Acme", "Jane Doe")
+            NewClient(2, "Initech", "Tom Hill")
+            InMain(Sub(main)
+                       main.tbcmdCompany.PerformClick()
+                       Dim list As frmClientMain = Tab(Of frmClientMain)(main)
+                       Dim pages As Integer, text As String = ""
+                       Preview(Sub(n, t)
+                                   pages = n
+                                   text = t
+                               End Sub)
+                       list.barPrint.PerformClick()
+                       Assert.Equal(1, pages)
+                       Assert.Contains("Initech", text)
+                       Assert.Contains("info@acme.test", text)
                    End Sub)
             NoMessages()
                      End Sub)
