@@ -96,6 +96,20 @@ Public Class CandidateClientContactTests
         MyCon.ExecuteNonQuery("insert into contactmaster (cid, refid, fname, lname, email, cflag) values (" & (100 + code) & ", " & code & ", '" & fname & " " & lname & "', 'Experienced', '" & fname.ToLower & "@mail.test', 2)")
     End Sub
 
+    ' The Contacts tab, as the toolbar opens it (its list needs the agency's e-mail address set).
+    Private Function OpenContacts(ByVal main As ERMain) As frmEmailAddressBook
+        main.tbcmdContacts.PerformClick()
+        Return Tab(Of frmEmailAddressBook)(main)
+    End Function
+
+    ' Focuses the row whose field has the value.
+    Private Sub FocusRow(ByVal view As DevExpress.XtraGrid.Views.Grid.GridView, ByVal field As String, ByVal value As Object)
+        For i As Integer = 0 To view.RowCount - 1
+            If view.GetRowCellValue(i, field).Equals(value) Then view.FocusedRowHandle = i : Return
+        Next
+        Throw New Exception(field & " " & value.ToString & " not listed")
+    End Sub
+
     ' The user clicks a button, first bringing up the tab page it sits on.
     Private Sub Click(ByVal b As Button)
         Dim c As Control = b
@@ -427,6 +441,115 @@ Public Class CandidateClientContactTests
                        Assert.Equal(1, pages)
                        Assert.Contains("Initech", text)
                        Assert.Contains("info@acme.test", text)
+                   End Sub)
+            NoMessages()
+                     End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub BrowseAndFilterContactsByTypeAndRefresh()
+        UiThread.Run(Sub()
+            ProgramFolder.Fresh()
+            ProgramFolder.Connect()
+            NewCandidate(1, "Bob", "Ray")
+            NewClient(1, "Acme", "Jane Doe")
+            MyCon.ExecuteNonQuery("insert into contactmaster (cid, refid, fname, lname, email, cflag) values (300, 0, 'Olga Other', 'Advisor', 'olga@mail.test', 1)")
+            InMain(Sub(main)
+                       ' Without the agency's e-mail address the list stays empty.
+                       Dim book As frmEmailAddressBook = OpenContacts(main)
+                       Assert.Equal({Message("A11")}, hand.Messages)
+                       Assert.Equal(0, book.viewAddressBook.RowCount)
+                       main.ctlMain.XtraTabControl1.TabPages.Remove(main.ctlMain.XtraTabControl1.SelectedTabPage)
+                       MyCon.ExecuteNonQuery("insert into emailsetting (email) values ('me@agency.test')")
+                       book = OpenContacts(main)
+                       Assert.Equal(3, book.viewAddressBook.RowCount)
+                       book.chkClient.Checked = True
+                       Assert.Equal(1, book.viewAddressBook.RowCount)
+                       Assert.Equal("Acme", book.viewAddressBook.GetRowCellValue(0, "CLNAME"))
+                       book.chkCandidates.Checked = True
+                       Assert.Equal(2, book.viewAddressBook.RowCount)
+                       MyCon.ExecuteNonQuery("insert into contactmaster (cid, refid, fname, lname, email, cflag) values (301, 0, 'Pat Other', 'Advisor', 'pat@mail.test', 1)")
+                       book.cmdReset.PerformClick()
+                       Assert.Equal(4, book.viewAddressBook.RowCount)
+                       Assert.Equal("Total Contacts: 4", book.lblTotal.Text)
+                   End Sub)
+                     End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AddAContactThenEditItByDoubleClick()
+        UiThread.Run(Sub()
+            ProgramFolder.Fresh()
+            ProgramFolder.Connect()
+            MyCon.ExecuteNonQuery("insert into emailsetting (email) values ('me@agency.test')")
+            InMain(Sub(main)
+                       Dim book As frmEmailAddressBook = OpenContacts(main)
+                       hand.Answer(Of frmAddress)(Sub(a)
+                                                      a.txtName.Text = "Olga Other"
+                                                      a.txtJobTitle.Text = "Advisor"
+                                                      a.txtDept.Text = "Legal"
+                                                      a.txtEmail.Text = "olga@mail.test"
+                                                      Click(a.cmdSave)
+                                                  End Sub)
+                       book.cmdAdd.PerformClick()
+                       Assert.Equal("Olga Other", book.viewAddressBook.GetFocusedRowCellValue("FNAME"))
+                       hand.Answer(Of frmAddress)(Sub(a)
+                                                      Assert.Equal("Legal", a.txtDept.Text)
+                                                      a.txtMobile.Text = "07700 900000"
+                                                      Click(a.cmdSave)
+                                                  End Sub)
+                       DoubleClickRow(book.grdAddressBook, book.viewAddressBook.FocusedRowHandle)
+                       Assert.Equal("07700 900000", book.viewAddressBook.GetFocusedRowCellValue("MOBILE"))
+                   End Sub)
+            NoMessages()
+            Assert.Equal("07700 900000", MyCon.ExecuteScalar("select mobile from contactmaster where fname='Olga Other' and cflag=1 and refid=0 and email='olga@mail.test'"))
+                     End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub DeleteAContactUnlessItBelongsToACandidateOrClientOrAnOpenVacancy()
+        UiThread.Run(Sub()
+            ProgramFolder.Fresh()
+            ProgramFolder.Connect()
+            MyCon.ExecuteNonQuery("insert into emailsetting (email) values ('me@agency.test')")
+            NewCandidate(1, "Bob", "Ray")
+            NewClient(1, "Acme", "Jane Doe")
+            MyCon.ExecuteNonQuery("insert into contactmaster (cid, refid, fname, lname, email, cflag) values (300, 0, 'Olga Other', 'Advisor', 'olga@mail.test', 1)")
+            MyCon.ExecuteNonQuery("insert into contactmaster (cid, refid, fname, lname, email, cflag) values (301, 0, 'Pat Other', 'Advisor', 'pat@mail.test', 1)")
+            MyCon.ExecuteNonQuery("insert into vacancy (rqpcode, clcode, rqposition, contactid, dflag) values (1, 1, 'Clerk', 301, 1)")
+            InMain(Sub(main)
+                       Dim book As frmEmailAddressBook = OpenContacts(main)
+                       hand.MessageAnswer = DialogResult.Yes
+                       For Each cid As Integer In {101, 201, 301, 300}
+                           FocusRow(book.viewAddressBook, "CID", cid)
+                           book.cmdDel.PerformClick()
+                       Next
+                       Assert.Equal(3, book.viewAddressBook.RowCount)
+                   End Sub)
+            Assert.Equal({Message("A165"), Message("A118"), Message("A118"), Message("A97")}, hand.Messages)
+            Assert.Equal(3, MyCon.ExecuteScalar("select count(*) from contactmaster where cid in (101, 201, 301)"))
+            Assert.Equal(0, MyCon.ExecuteScalar("select count(*) from contactmaster where cid=300"))
+                     End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub PrintTheContactList()
+        UiThread.Run(Sub()
+            ProgramFolder.Fresh()
+            ProgramFolder.Connect()
+            MyCon.ExecuteNonQuery("insert into emailsetting (email) values ('me@agency.test')")
+            NewClient(1, "Acme", "Jane Doe")
+            MyCon.ExecuteNonQuery("insert into contactmaster (cid, refid, fname, lname, email, cflag) values (300, 0, 'Olga Other', 'Advisor', 'olga@mail.test', 1)")
+            InMain(Sub(main)
+                       Dim book As frmEmailAddressBook = OpenContacts(main)
+                       Dim pages As Integer, text As String = ""
+                       Preview(Sub(n, t)
+                                   pages = n
+                                   text = t
+                               End Sub)
+                       book.cmdPrint.PerformClick()
+                       Assert.Equal(1, pages)
+                       Assert.Contains("Olga Other", text)
                    End Sub)
             NoMessages()
                      End Sub)
