@@ -554,4 +554,32 @@ Public Class CandidateClientContactTests
             NoMessages()
                      End Sub)
     End Sub
+
+    ' The trial counts every row ever added, deleted ones too: at 100 candidates or 10 clients Add says so and opens nothing.
+    <Fact>
+    Public Sub TrialAddsStopAtTheCandidateAndClientLimits()
+        UiThread.Run(Sub()
+            ProgramFolder.Fresh()
+            ProgramFolder.Connect()
+            For i As Integer = 1 To 100
+                MyCon.ExecuteNonQuery("insert into candidate (cntcode, fname, dflag) values (" & i & ", 'C" & i & "', 0)")
+            Next
+            For i As Integer = 1 To 10
+                MyCon.ExecuteNonQuery("insert into client (clcode, clname, dflag) values (" & i & ", 'Client " & i & "', 0)")
+            Next
+            Dim dialogs As Integer = 0
+            InMain(Sub(main)
+                       hand.Answer(Of FrmDialogForm)(Sub(f)
+                                                         dialogs += 1
+                                                         f.Close()
+                                                     End Sub)
+                       main.tbcmdCandidate.PerformClick()
+                       Tab(Of FrmCandidateList)(main).cmdAdd.PerformClick()
+                       main.tbcmdCompany.PerformClick()
+                       Tab(Of frmClientMain)(main).barAdd.PerformClick()
+                   End Sub)
+            Assert.Equal({Message("A161"), Message("A161")}, hand.Messages)
+            Assert.Equal(0, dialogs)
+                     End Sub)
+    End Sub
 End Class
