@@ -133,8 +133,8 @@ Partial Public Class frmCandidate
                         txtResumePath.Text = ""
                         RTFResume.Text = ""
                     Else
-                        If File.Exists(ApplicationPath + " \Data\Resumes\" & TCandCode & ".rtf") = True Then File.Delete(ApplicationPath + " \Data\Resumes\" & TCandCode & ".rtf")
-                        File.Copy(Path.GetTempPath() & "ERIR\tempER.rtf", ApplicationPath + " \Data\Resumes\" & TCandCode & ".rtf")
+                        If File.Exists(ApplicationPath + "\Data\Resumes\" & TCandCode & ".rtf") = True Then File.Delete(ApplicationPath + "\Data\Resumes\" & TCandCode & ".rtf")
+                        File.Copy(Path.GetTempPath() & "ERIR\tempER.rtf", ApplicationPath + "\Data\Resumes\" & TCandCode & ".rtf")
                         RTFResumePath = ApplicationPath + "\Data\Resumes\" & TCandCode & ".rtf"
                     End If
 
@@ -171,8 +171,8 @@ Partial Public Class frmCandidate
                         txtResumePath.Text = ""
                         RTFResume.Text = ""
                     Else
-                        If File.Exists(ApplicationPath + " \Data\Resumes\" & TCandCode & ".rtf") = True Then File.Delete(ApplicationPath + " \Data\Resumes\" & TCandCode & ".rtf")
-                        File.Copy(Path.GetTempPath() & "ERIR\tempER.rtf", ApplicationPath + " \Data\Resumes\" & TCandCode & ".rtf")
+                        If File.Exists(ApplicationPath + "\Data\Resumes\" & TCandCode & ".rtf") = True Then File.Delete(ApplicationPath + "\Data\Resumes\" & TCandCode & ".rtf")
+                        File.Copy(Path.GetTempPath() & "ERIR\tempER.rtf", ApplicationPath + "\Data\Resumes\" & TCandCode & ".rtf")
                         RTFResumePath = ApplicationPath + "\Data\Resumes\" & TCandCode & ".rtf"
                     End If
 

@@ -53,7 +53,11 @@ Public Class CandidateClientContactTests
 
     ' The hosted editor of the next FrmDialogForm gets act.
     Private Sub InDialog(Of T As Control)(ByVal act As Action(Of T))
-        hand.Answer(Of FrmDialogForm)(Sub(f) act(DirectCast(f.MainPnl.Controls(0), T)))
+        hand.Answer(Of FrmDialogForm)(Sub(f)
+                                          act(DirectCast(f.MainPnl.Controls(0), T))
+                                          ' A dialog its save did not close is closed by the user.
+                                          If f.DialogResult = DialogResult.None AndAlso f.Visible Then f.Close()
+                                      End Sub)
     End Sub
 
     ' No message box came up (the text of any that did is shown).
@@ -580,6 +584,31 @@ Public Class CandidateClientContactTests
                    End Sub)
             Assert.Equal({Message("A161"), Message("A161")}, hand.Messages)
             Assert.Equal(0, dialogs)
+                     End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub EditACandidateToAttachAResume()
+        UiThread.Run(Sub()
+            Dim dir As String = ProgramFolder.Fresh()
+            ProgramFolder.Connect()
+            NewCandidate(1, "Bob", "Ray")
+            File.WriteAllText(Path.Combine(dir, "cv.doc"), "{\rtf1\ansi Senior VB developer\par}")
+            InMain(Sub(main)
+                       main.tbcmdCandidate.PerformClick()
+                       Dim list As FrmCandidateList = Tab(Of FrmCandidateList)(main)
+                       InDialog(Of frmCandidate)(Sub(c)
+                                                     ' The file as Browse hands it over (a Windows path).
+                                                     c.txtResumePath.Text = ApplicationPath & "\cv.doc"
+                                                     Click(c.cmdSave)
+                                                 End Sub)
+                       list.cmdEdit.PerformClick()
+                       Assert.Contains("Senior VB developer", list.RTFText.Text)
+                   End Sub)
+            NoMessages()
+            Assert.True(File.Exists(Path.Combine(dir, "Data", "Resumes", "1.rtf")))
+            Assert.Equal(ApplicationPath & "\Data\Resumes\1.rtf", MyCon.ExecuteScalar("select resumepath from candidate where cntcode=1"))
+            Assert.Contains("SENIOR VB DEVELOPER", CStr(MyCon.ExecuteScalar("select restext from candidate_resume where cntcode=1")))
                      End Sub)
     End Sub
 End Class
