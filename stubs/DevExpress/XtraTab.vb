@@ -109,7 +109,6 @@ Namespace DevExpress.XtraTab
         Inherits TabControl
         Implements ISupportInitialize
 
-        Public Property PaintStyleName As String = "Default"
         Private prev As XtraTabPage
         Private pendingSel As XtraTabPage
         Private buttons As TabButtons = TabButtons.Default
