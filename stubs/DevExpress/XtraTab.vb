@@ -119,6 +119,8 @@ Namespace DevExpress.XtraTab
         Public Property BorderStyle As BorderStyles
         Public Property HeaderAutoFill As DefaultBoolean
         Public Property HeaderButtonsShowMode As TabButtonShowMode
+        ' The name of the look the tabs are painted in (only the one look here).
+        Public Property PaintStyleName As String = "Default"
         Public Event SelectedPageChanged As EventHandler(Of TabPageChangedEventArgs)
         Public Event CloseButtonClick As EventHandler
 

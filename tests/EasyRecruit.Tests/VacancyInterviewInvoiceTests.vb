@@ -1,0 +1,104 @@
+Imports System.Reflection
+Imports DevExpress.XtraGrid
+
+' Vacancies, matching, interviews and invoices, as a user works them from the Vacancies and Invoice tabs.
+Public Class VacancyInterviewInvoiceTests
+
+    ' A fresh program folder with the default masters (as the first start copies them), one client
+    ' "Acme" (code 1) and its contact person "Jane Roe" (CID 1).
+    Private Shared Sub Prepare()
+        ProgramFolder.Fresh()
+        ProgramFolder.Connect()
+        MyCon.ExecuteNonQuery("INSERT INTO MISCMST (CATCODE, NAME, CODE, FLAG, DFLAG, DEGREELEVEL,skillcatid) SELECT CATCODE, NAME, CODE, FLAG, DFLAG, DEGREELEVEL,skillcatid FROM MISCMSTDEFAULT")
+        DateFormat = "dd/MM/yyyy"
+        CurrencySymbol = "$"
+        MyCon.ExecuteNonQuery("insert into client (clcode, clname, dflag) values (1, 'Acme', 1)")
+        MyCon.ExecuteNonQuery("insert into contactmaster (cid, refid, fname, cflag) values (1, 1, 'Jane Roe', 0)")
+    End Sub
+
+    ' Hosts a tab's control in a window, as ERMain.ShowControl puts it on a tab page.
+    Private Shared Function Host(ByVal ctl As Control) As Form
+        Dim f As New Form With {.Width = 1000, .Height = 700}
+        ctl.Dock = DockStyle.Fill
+        f.Controls.Add(ctl)
+        f.Show()
+        Application.DoEvents()
+        Return f
+    End Function
+
+    ' The user types one key into an editor.
+    Private Shared Sub Press(ByVal edit As Control, ByVal key As Char)
+        Dim box As Control = edit.Controls(0)
+        GetType(Control).GetMethod("OnKeyPress", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(box, {New KeyPressEventArgs(key)})
+    End Sub
+
+    ' The user clicks (or double-clicks) the cell of a grid row in the given column.
+    Private Shared Sub ClickCell(ByVal grid As GridControl, ByVal row As Integer, ByVal field As String, Optional ByVal twice As Boolean = False)
+        Dim view = CType(grid.MainView, Views.Grid.GridView)
+        Dim dgv As DataGridView = FindGrid(grid)
+        Dim r = dgv.GetCellDisplayRectangle(view.Columns.IndexOf(view.Columns(field)), row, False)
+        Dim e As New MouseEventArgs(MouseButtons.Left, 1, r.X + r.Width \ 2, r.Y + r.Height \ 2, 0)
+        Dim flags = BindingFlags.NonPublic Or BindingFlags.Instance
+        For i As Integer = 1 To If(twice, 2, 1)
+            GetType(DataGridView).GetMethod("OnMouseDown", flags).Invoke(dgv, {e})
+            GetType(DataGridView).GetMethod("OnMouseUp", flags).Invoke(dgv, {e})
+        Next
+        If twice Then GetType(Control).GetMethod("OnDoubleClick", flags).Invoke(dgv, {EventArgs.Empty})
+        Application.DoEvents()
+    End Sub
+
+    Private Shared Function FindGrid(ByVal c As Control) As DataGridView
+        For Each child As Control In c.Controls
+            If TypeOf child Is DataGridView Then Return CType(child, DataGridView)
+            Dim found = FindGrid(child)
+            If found IsNot Nothing Then Return found
+        Next
+        Return Nothing
+    End Function
+
+    Private Shared Sub NoMessages(ByVal hand As UserHand)
+        Assert.True(hand.Messages.Count = 0, String.Join(" | ", hand.Messages))
+    End Sub
+
+    ' Answers the next pick list by choosing the row with this name.
+    Private Shared Sub Pick(ByVal hand As UserHand, ByVal name As String)
+        hand.Answer(Of frmPopUp)(Sub(p)
+                                     For i As Integer = 0 To p.viewPopup.RowCount - 1
+                                         If CStr(p.viewPopup.GetRowCellValue(i, p.viewPopup.Columns(1))) = name Then p.viewPopup.FocusedRowHandle = i
+                                     Next
+                                     p.cmdOK.PerformClick()
+                                 End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AddVacancySavesItsCriteriaAndFeeTerms()
+        UiThread.Run(Sub()
+            Prepare()
+            Using hand As New UserHand
+                Dim list As New FrmPositionList
+                Dim win As Form = Host(list)
+                hand.Answer(Of FrmERPositonEntry)(Sub(f)
+                    Pick(hand, "Acme") : Press(f.txtClName, "A"c)
+                    Pick(hand, "Jane Roe") : Press(f.txtContactPer, "J"c)
+                    f.txtJobTitle.Text = "Tester"
+                    Pick(hand, "Senior Management") : Press(f.txtPositionLevel, "S"c)
+                    Pick(hand, "London") : Press(f.txtLocation, "L"c)
+                    f.txtSalary.Text = "50000"
+                    f.lstWorkType.SetItemChecked(2, True)
+                    f.tbRequirement.SelectedTabPageIndex = 1
+                    Application.DoEvents()
+                    ClickCell(f.grdQual, 0, "STATUS")
+                    f.txtPerAmount.Text = "10"
+                    f.cmbPertype.SelectedIndex = 0
+                    f.cmdSave.PerformClick()
+                End Sub)
+                list.barAdd.PerformClick()
+                win.Close()
+                NoMessages(hand)
+            End Using
+            Assert.Equal("Tester", MyCon.ExecuteScalar("select rqposition from vacancy where clcode=1 and contactid=1 and dflag=1 and jobtype='Permanent,'"))
+            Assert.Equal(1, MyCon.ExecuteScalar("select count(*) from vacancy_edu"))
+            Assert.Equal(10.0, MyCon.ExecuteScalar("select amount from vacancy_invoice where perflag=0 and pertype=0"))
+                     End Sub)
+    End Sub
+End Class
