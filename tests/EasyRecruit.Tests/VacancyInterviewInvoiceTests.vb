@@ -16,6 +16,19 @@ Public Class VacancyInterviewInvoiceTests
         MyCon.ExecuteNonQuery("insert into contactmaster (cid, refid, fname, cflag) values (1, 1, 'Jane Roe', 0)")
     End Sub
 
+    ' Vacancy code for Acme with a qualification (Ph.D.) and a 10 % fee.
+    Private Shared Sub AddVacancy(ByVal code As Integer, ByVal title As String, ByVal positions As Integer)
+        MyCon.ExecuteNonQuery("insert into vacancy (rqpcode, clcode, rqposition, rqposloc, noofpos, rqlevel, posrole, paypackg, posstatus, tenttime, dflag, reqdate, requireskills, paypackunit, jobtype, contactid) values (" & code & ", 1, '" & title & "', 92, " & positions & ", 52, 'role', 50000, 'Still Vacant', current_date, 1, current_date, 'skills', 0, 'Permanent,', 1)")
+        MyCon.ExecuteNonQuery("insert into vacancy_invoice (rqpcode, perflag, amount, pertype) values (" & code & ", 0, 10, 0)")
+        MyCon.ExecuteNonQuery("insert into vacancy_edu (trnno, rqpcode, rqqualf) values (" & code & ", " & code & ", 10)")
+    End Sub
+
+    ' Candidate code shortlisted on vacancy rq with the given status.
+    Private Shared Sub Shortlist(ByVal code As Integer, ByVal rq As Integer, ByVal status As Integer)
+        MyCon.ExecuteNonQuery("insert into candidate (cntcode, prefix, fname, lname, dflag, status, ccity, expctc) values (" & code & ", 'Mr.', 'Cand', 'No" & code & "', 1, 'Available', 92, 60000)")
+        MyCon.ExecuteNonQuery("insert into shortlisted (trnno, clcode, rqclcode, cntcode, curstatus, sldate) values (" & code & ", 1, " & rq & ", " & code & ", " & status & ", current_date)")
+    End Sub
+
     ' Hosts a tab's control in a window, as ERMain.ShowControl puts it on a tab page.
     Private Shared Function Host(ByVal ctl As Control) As Form
         Dim f As New Form With {.Width = 1000, .Height = 700}
@@ -99,6 +112,62 @@ Public Class VacancyInterviewInvoiceTests
             Assert.Equal("Tester", MyCon.ExecuteScalar("select rqposition from vacancy where clcode=1 and contactid=1 and dflag=1 and jobtype='Permanent,'"))
             Assert.Equal(1, MyCon.ExecuteScalar("select count(*) from vacancy_edu"))
             Assert.Equal(10.0, MyCon.ExecuteScalar("select amount from vacancy_invoice where perflag=0 and pertype=0"))
+                     End Sub)
+    End Sub
+
+    ' Double-click a vacancy, rename it and cut its positions to the one already placed: it is saved
+    ' with its criteria and fee kept, and closes itself.
+    <Fact>
+    Public Sub EditVacancyByDoubleClickClosesItWhenAllPositionsArePlaced()
+        UiThread.Run(Sub()
+            Prepare()
+            AddVacancy(1, "Tester", 2)
+            Shortlist(1, 1, 41)
+            Using hand As New UserHand
+                Dim list As New FrmPositionList
+                Dim win As Form = Host(list)
+                Dim shown As String = Nothing
+                hand.Answer(Of FrmERPositonEntry)(Sub(f)
+                    shown = f.txtClName.Text & "/" & f.txtContactPer.Text & "/" & f.txtPositionLevel.Text & "/" & f.txtLocation.Text & "/" & f.txtPerAmount.Text
+                    f.txtJobTitle.Text = "Lead Tester"
+                    f.spNoPos.Value = 1
+                    f.cmdSave.PerformClick()
+                End Sub)
+                ClickCell(list.grdPosition, 0, "RQPOSITION", twice:=True)
+                Assert.Equal("Lead Tester", list.viewPosition.GetRowCellValue(0, "RQPOSITION"))
+                win.Close()
+                NoMessages(hand)
+                Assert.Equal("Acme/Jane Roe/Senior Management/London/10", shown)
+            End Using
+            Assert.Equal("Closed", MyCon.ExecuteScalar("select posstatus from vacancy where rqpcode=1 and noofpos=1 and rqposition='Lead Tester'"))
+            Assert.Equal(10, MyCon.ExecuteScalar("select rqqualf from vacancy_edu where rqpcode=1"))
+            Assert.Equal(10.0, MyCon.ExecuteScalar("select amount from vacancy_invoice where rqpcode=1"))
+                     End Sub)
+    End Sub
+
+    ' Delete: refused while someone is shortlisted on the vacancy, else hidden from the list.
+    <Fact>
+    Public Sub DeleteVacancyIsRefusedWhileCandidatesAreShortlisted()
+        UiThread.Run(Sub()
+            Prepare()
+            AddVacancy(1, "Tester", 1)
+            AddVacancy(2, "Analyst", 1)
+            Shortlist(1, 1, 1)
+            Using hand As New UserHand With {.MessageAnswer = DialogResult.Yes}
+                Dim list As New FrmPositionList
+                Dim win As Form = Host(list)
+                ' Newest first: Analyst, then Tester.
+                ClickCell(list.grdPosition, 1, "RQPOSITION")
+                list.barDelete.PerformClick()
+                Assert.Equal({Message("A120")}, hand.Messages)
+                ClickCell(list.grdPosition, 0, "RQPOSITION")
+                list.barDelete.PerformClick()
+                Assert.Equal({Message("A120"), Message("A97")}, hand.Messages)
+                Assert.Equal(1, list.viewPosition.RowCount)
+                win.Close()
+            End Using
+            Assert.Equal(1, MyCon.ExecuteScalar("select count(*) from vacancy where dflag=1 and rqpcode=1"))
+            Assert.Equal(0, MyCon.ExecuteScalar("select dflag from vacancy where rqpcode=2"))
                      End Sub)
     End Sub
 End Class
