@@ -25,7 +25,7 @@ Public Class VacancyInterviewInvoiceTests
 
     ' Candidate code shortlisted on vacancy rq with the given status.
     Private Shared Sub Shortlist(ByVal code As Integer, ByVal rq As Integer, ByVal status As Integer)
-        MyCon.ExecuteNonQuery("insert into candidate (cntcode, prefix, fname, lname, dflag, status, ccity, expctc) values (" & code & ", 'Mr.', 'Cand', 'No" & code & "', 1, 'Available', 92, 60000)")
+        MyCon.ExecuteNonQuery("insert into candidate (cntcode, prefix, fname, lname, dflag, status, ccity, cstate, expctc) values (" & code & ", 'Mr.', 'Cand', 'No" & code & "', 1, 'Available', 92, 82, 60000)")
         MyCon.ExecuteNonQuery("insert into shortlisted (trnno, clcode, rqclcode, cntcode, curstatus, sldate) values (" & code & ", 1, " & rq & ", " & code & ", " & status & ", current_date)")
     End Sub
 
@@ -46,11 +46,11 @@ Public Class VacancyInterviewInvoiceTests
     End Sub
 
     ' The user clicks (or double-clicks) the cell of a grid row in the given column.
-    Private Shared Sub ClickCell(ByVal grid As GridControl, ByVal row As Integer, ByVal field As String, Optional ByVal twice As Boolean = False)
+    Private Shared Sub ClickCell(ByVal grid As GridControl, ByVal row As Integer, ByVal field As String, Optional ByVal twice As Boolean = False, Optional ByVal button As MouseButtons = MouseButtons.Left)
         Dim view = CType(grid.MainView, Views.Grid.GridView)
         Dim dgv As DataGridView = FindGrid(grid)
         Dim r = dgv.GetCellDisplayRectangle(view.Columns.IndexOf(view.Columns(field)), row, False)
-        Dim e As New MouseEventArgs(MouseButtons.Left, 1, r.X + r.Width \ 2, r.Y + r.Height \ 2, 0)
+        Dim e As New MouseEventArgs(button, 1, r.X + r.Width \ 2, r.Y + r.Height \ 2, 0)
         Dim flags = BindingFlags.NonPublic Or BindingFlags.Instance
         For i As Integer = 1 To If(twice, 2, 1)
             GetType(DataGridView).GetMethod("OnMouseDown", flags).Invoke(dgv, {e})
@@ -59,6 +59,25 @@ Public Class VacancyInterviewInvoiceTests
         If twice Then GetType(Control).GetMethod("OnDoubleClick", flags).Invoke(dgv, {EventArgs.Empty})
         Application.DoEvents()
     End Sub
+
+    ' Text of the report preview that opens while act runs (its lines' texts, in page order); the
+    ' preview is then closed.
+    Private Shared Function PreviewText(ByVal act As Action) As String
+        Dim text As String = Nothing
+        Using t As New Timer With {.Interval = 200}
+            AddHandler t.Tick, Sub()
+                For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                    If Not f.Visible OrElse f.GetType.Name <> "PreviewForm" Then Continue For
+                    Dim pc = f.Controls.OfType(Of DevExpress.XtraPrinting.Control.PrintControl).First()
+                    text = String.Join(" ", pc.PrintingSystem.Pages.SelectMany(Function(p) p.Bricks.OrderBy(Function(b) b.Rect.Top).ThenBy(Function(b) b.Rect.Left).Select(Function(b) b.Text)))
+                    f.Close()
+                Next
+            End Sub
+            t.Start()
+            act()
+        End Using
+        Return text
+    End Function
 
     Private Shared Function FindGrid(ByVal c As Control) As DataGridView
         For Each child As Control In c.Controls
@@ -168,6 +187,69 @@ Public Class VacancyInterviewInvoiceTests
             End Using
             Assert.Equal(1, MyCon.ExecuteScalar("select count(*) from vacancy where dflag=1 and rqpcode=1"))
             Assert.Equal(0, MyCon.ExecuteScalar("select dflag from vacancy where rqpcode=2"))
+                     End Sub)
+    End Sub
+
+    ' Print: the shortlisted candidates of the focused vacancy, only those of the chosen status, with
+    ' their contact details or without them.
+    <Fact>
+    Public Sub PrintShortlistOfAVacancyByStatus()
+        UiThread.Run(Sub()
+            Prepare()
+            AddVacancy(1, "Tester", 2)
+            Shortlist(1, 1, 1)
+            Shortlist(2, 1, 4)
+            MyCon.ExecuteNonQuery("update candidate set cadd1='1 Main St', mobile1='555-0100' where cntcode=2")
+            Using hand As New UserHand
+                Dim list As New FrmPositionList
+                Dim win As Form = Host(list)
+                list.barPrint.PerformClick()
+                list.cmbIntStatus.SelectedIndex = list.cmbIntStatus.Properties.Items.IndexOf("Selected")
+                list.Chkcontactdetail.Checked = True
+                Dim withContacts As String = PreviewText(Sub() list.cmdPreview.PerformClick())
+                list.cmbIntStatus.SelectedIndex = 0
+                list.Chkcontactdetail.Checked = False
+                Dim all As String = PreviewText(Sub() list.cmdPreview.PerformClick())
+                list.cmdCancelPreview.PerformClick()
+                win.Close()
+                NoMessages(hand)
+                Assert.Contains("Acme", withContacts)
+                Assert.Contains("Mr. Cand No2", withContacts)
+                Assert.Contains("1 Main St, London, Greater London", withContacts)
+                Assert.Contains("Mob: 555-0100", withContacts)
+                Assert.DoesNotContain("No1", withContacts)
+                Assert.Contains("Mr. Cand No1", all)
+                Assert.Contains("Mr. Cand No2", all)
+                Assert.Contains("60000", all)
+            End Using
+                     End Sub)
+    End Sub
+
+    ' Right-click a shortlisted candidate, Remove: only one not yet in the interviews leaves the list.
+    <Fact>
+    Public Sub RemoveFromShortlistOnlyBeforeTheInterviews()
+        UiThread.Run(Sub()
+            Prepare()
+            AddVacancy(1, "Tester", 2)
+            Shortlist(1, 1, 1)
+            Shortlist(2, 1, 11)
+            Using hand As New UserHand
+                Dim list As New FrmPositionList
+                Dim win As Form = Host(list)
+                Assert.Equal("First Interview Shortlisted", CStr(list.viewShortlisted.GetRowCellValue(0, "STATUS")).Trim)
+                Assert.Equal("First Interview Pending", CStr(list.viewShortlisted.GetRowCellValue(1, "STATUS")).Trim)
+                For Each row As Integer In {1, 0}
+                    ClickCell(list.grdShortlisted, row, "CNAME", button:=MouseButtons.Right)
+                    Dim menu = list.PopupMenu1.GetMenu()
+                    Assert.True(menu.Visible)
+                    menu.Items.Cast(Of ToolStripItem).First(Function(i) i.Text.Contains("Remove")).PerformClick()
+                    Application.DoEvents()
+                Next
+                Assert.Equal({"This candidate is under interview process"}, hand.Messages)
+                Assert.Equal(1, list.viewShortlisted.RowCount)
+                win.Close()
+            End Using
+            Assert.Equal(2, MyCon.ExecuteScalar("select cntcode from shortlisted"))
                      End Sub)
     End Sub
 End Class
