@@ -29,6 +29,14 @@ Public Class VacancyInterviewInvoiceTests
         MyCon.ExecuteNonQuery("insert into shortlisted (trnno, clcode, rqclcode, cntcode, curstatus, sldate) values (" & code & ", 1, " & rq & ", " & code & ", " & status & ", current_date)")
     End Sub
 
+    ' Candidate code placed on vacancy rq (selected at salary, then joined).
+    Private Shared Sub Place(ByVal code As Integer, ByVal rq As Integer, ByVal salary As Integer)
+        Shortlist(code, rq, 41)
+        MyCon.ExecuteNonQuery("update shortlisted set joinflag=1 where cntcode=" & code)
+        MyCon.ExecuteNonQuery("insert into shortlisted_details (trnno, trndate, salary, salaryunit, status, decision, activeflag) values (" & code & ", current_date, " & salary & ", 0, 4, 4, 1)")
+        MyCon.ExecuteNonQuery("insert into shortlisted_details (trnno, trndate, salary, salaryunit, status, decision, activeflag) values (" & code & ", current_date, " & salary & ", 0, 4, 41, 1)")
+    End Sub
+
     ' Hosts a tab's control in a window, as ERMain.ShowControl puts it on a tab page.
     Private Shared Function Host(ByVal ctl As Control) As Form
         Dim f As New Form With {.Width = 1000, .Height = 700}
@@ -250,6 +258,70 @@ Public Class VacancyInterviewInvoiceTests
                 win.Close()
             End Using
             Assert.Equal(2, MyCon.ExecuteScalar("select cntcode from shortlisted"))
+                     End Sub)
+    End Sub
+
+    ' Invoice: Add for the focused client, tick its vacancy and placed candidate; the fee (10 % of
+    ' the salary) and the sales tax of the invoice settings are billed.
+    <Fact>
+    Public Sub CreateInvoiceForAPlacedCandidate()
+        UiThread.Run(Sub()
+            Prepare()
+            AddVacancy(1, "Tester", 1)
+            Place(1, 1, 50000)
+            MyCon.ExecuteNonQuery("insert into invoicesettings (issalestax, salestaxvalue, salestaxlabel) values (1, 10, 'VAT')")
+            Using hand As New UserHand
+                Dim list As New FrmInvoiceList
+                Dim win As Form = Host(list)
+                Dim total As String = Nothing
+                hand.Answer(Of frmERInvoice)(Sub(f)
+                    ClickCell(f.grdPosition, 0, "SEL")
+                    ClickCell(f.grdCandidate, 0, "SEL")
+                    total = f.txtTotal.Text
+                    f.cmdSave.PerformClick()
+                End Sub)
+                list.cmdAdd.PerformClick()
+                NoMessages(hand)
+                Assert.Equal("5000", total)
+                Assert.Equal(1, list.viewInvoice.RowCount)
+                ClickCell(list.grdInvoice, 0, "INVOICENO")
+                Assert.Equal("Mr. Cand No1", list.viewCandidate.GetRowCellValue(0, "NAME11"))
+                win.Close()
+            End Using
+            Assert.Equal(5500.0, MyCon.ExecuteScalar("select totaltaxamt from invoice where clcode=1 and totalamt=5000 and noofcandidate=1 and taxlabel='VAT'"))
+            Assert.Equal(1, MyCon.ExecuteScalar("select cntcode from invoice_detail where rqpcode=1"))
+                     End Sub)
+    End Sub
+
+    ' Double-click an invoice of two candidates, untick one: the invoice keeps the other and its
+    ' totals, tax included, follow.
+    <Fact>
+    Public Sub EditInvoiceByDoubleClickRebillsTheTickedCandidates()
+        UiThread.Run(Sub()
+            Prepare()
+            AddVacancy(1, "Tester", 2)
+            Place(1, 1, 50000)
+            Place(2, 1, 30000)
+            MyCon.ExecuteNonQuery("insert into invoice (invoiceno, noofcandidate, totalamt, invdate, clcode, totaltaxamt, tax, taxlabel, taxper, servicetax, sertaxper, educationcess, edutaxper) values (1, 2, 8000, current_date, 1, 8800, 1, 'VAT', 10, 0, 0, 0, 0)")
+            MyCon.ExecuteNonQuery("insert into invoice_detail (invcandid, invoiceno, rqpcode, cntcode) values (1, 1, 1, 1)")
+            MyCon.ExecuteNonQuery("insert into invoice_detail (invcandid, invoiceno, rqpcode, cntcode) values (2, 1, 1, 2)")
+            Using hand As New UserHand
+                Dim list As New FrmInvoiceList
+                Dim win As Form = Host(list)
+                Dim before As String = Nothing
+                hand.Answer(Of frmERInvoice)(Sub(f)
+                    before = f.txtTotal.Text
+                    ClickCell(f.grdCandidate, 0, "SEL")
+                    f.cmdSave.PerformClick()
+                End Sub)
+                ClickCell(list.grdInvoice, 0, "INVOICENO", twice:=True)
+                NoMessages(hand)
+                Assert.Equal("8000", before)
+                Assert.Equal(1, list.viewCandidate.RowCount)
+                win.Close()
+            End Using
+            Assert.Equal(3300.0, MyCon.ExecuteScalar("select totaltaxamt from invoice where invoiceno=1 and totalamt=3000 and noofcandidate=1"))
+            Assert.Equal(2, MyCon.ExecuteScalar("select cntcode from invoice_detail where invoiceno=1"))
                      End Sub)
     End Sub
 End Class
