@@ -37,6 +37,17 @@ Public Class VacancyInterviewInvoiceTests
         MyCon.ExecuteNonQuery("insert into shortlisted_details (trnno, trndate, salary, salaryunit, status, decision, activeflag) values (" & code & ", current_date, " & salary & ", 0, 4, 41, 1)")
     End Sub
 
+    ' Invoice 1 for Acme billing candidates 1 (salary 50000) and 2 (30000) on vacancy 1 at 10 %,
+    ' with 10 % VAT.
+    Private Shared Sub Invoice()
+        AddVacancy(1, "Tester", 2)
+        Place(1, 1, 50000)
+        Place(2, 1, 30000)
+        MyCon.ExecuteNonQuery("insert into invoice (invoiceno, noofcandidate, totalamt, invdate, clcode, totaltaxamt, tax, taxlabel, taxper, servicetax, sertaxper, educationcess, edutaxper) values (1, 2, 8000, current_date, 1, 8800, 1, 'VAT', 10, 0, 0, 0, 0)")
+        MyCon.ExecuteNonQuery("insert into invoice_detail (invcandid, invoiceno, rqpcode, cntcode) values (1, 1, 1, 1)")
+        MyCon.ExecuteNonQuery("insert into invoice_detail (invcandid, invoiceno, rqpcode, cntcode) values (2, 1, 1, 2)")
+    End Sub
+
     ' Hosts a tab's control in a window, as ERMain.ShowControl puts it on a tab page.
     Private Shared Function Host(ByVal ctl As Control) As Form
         Dim f As New Form With {.Width = 1000, .Height = 700}
@@ -299,12 +310,7 @@ Public Class VacancyInterviewInvoiceTests
     Public Sub EditInvoiceByDoubleClickRebillsTheTickedCandidates()
         UiThread.Run(Sub()
             Prepare()
-            AddVacancy(1, "Tester", 2)
-            Place(1, 1, 50000)
-            Place(2, 1, 30000)
-            MyCon.ExecuteNonQuery("insert into invoice (invoiceno, noofcandidate, totalamt, invdate, clcode, totaltaxamt, tax, taxlabel, taxper, servicetax, sertaxper, educationcess, edutaxper) values (1, 2, 8000, current_date, 1, 8800, 1, 'VAT', 10, 0, 0, 0, 0)")
-            MyCon.ExecuteNonQuery("insert into invoice_detail (invcandid, invoiceno, rqpcode, cntcode) values (1, 1, 1, 1)")
-            MyCon.ExecuteNonQuery("insert into invoice_detail (invcandid, invoiceno, rqpcode, cntcode) values (2, 1, 1, 2)")
+            Invoice()
             Using hand As New UserHand
                 Dim list As New FrmInvoiceList
                 Dim win As Form = Host(list)
@@ -322,6 +328,48 @@ Public Class VacancyInterviewInvoiceTests
             End Using
             Assert.Equal(3300.0, MyCon.ExecuteScalar("select totaltaxamt from invoice where invoiceno=1 and totalamt=3000 and noofcandidate=1"))
             Assert.Equal(2, MyCon.ExecuteScalar("select cntcode from invoice_detail where invoiceno=1"))
+                     End Sub)
+    End Sub
+
+    ' Print: the invoice's client, candidate lines with salary, rate and fee, the VAT line and the total.
+    <Fact>
+    Public Sub PrintInvoice()
+        UiThread.Run(Sub()
+            Prepare()
+            Invoice()
+            MyCon.ExecuteNonQuery("update client set add1='2 High St', add2='Soho', add3='' where clcode=1")
+            Using hand As New UserHand
+                Dim list As New FrmInvoiceList
+                Dim win As Form = Host(list)
+                Dim text As String = PreviewText(Sub() list.cmdPrint.PerformClick())
+                win.Close()
+                NoMessages(hand)
+                Assert.Contains("Acme", text)
+                Assert.Contains("2 High St Soho", text)
+                Assert.Contains("1 Mr. Cand No1 50000.00 10.00  % 5000.00", text)
+                Assert.Contains("2 Mr. Cand No2 30000.00 10.00  % 3000.00", text)
+                Assert.Contains("Sub Total 8000.00 VAT (10 %) 800.00 Total Amount 8800.00", text)
+            End Using
+                     End Sub)
+    End Sub
+
+    ' Delete: after Yes the invoice and its lines are gone.
+    <Fact>
+    Public Sub DeleteInvoice()
+        UiThread.Run(Sub()
+            Prepare()
+            Invoice()
+            Using hand As New UserHand With {.MessageAnswer = DialogResult.Yes}
+                Dim list As New FrmInvoiceList
+                Dim win As Form = Host(list)
+                ClickCell(list.grdInvoice, 0, "INVOICENO")
+                list.cmdDelete.PerformClick()
+                Assert.Equal({Message("A97")}, hand.Messages)
+                Assert.Equal(0, list.viewInvoice.RowCount)
+                win.Close()
+            End Using
+            Assert.Equal(0, MyCon.ExecuteScalar("select count(*) from invoice"))
+            Assert.Equal(0, MyCon.ExecuteScalar("select count(*) from invoice_detail"))
                      End Sub)
     End Sub
 End Class
