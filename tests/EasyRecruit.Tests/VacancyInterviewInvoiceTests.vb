@@ -372,4 +372,41 @@ Public Class VacancyInterviewInvoiceTests
             Assert.Equal(0, MyCon.ExecuteScalar("select count(*) from invoice_detail"))
                      End Sub)
     End Sub
+
+    ' Interview Schedule: tick a shortlisted candidate, Make Schedule, Save: the first interview is
+    ' booked for that candidate only, with its calendar appointment.
+    <Fact>
+    Public Sub ScheduleFirstInterviewForTickedCandidate()
+        UiThread.Run(Sub()
+            Prepare()
+            AddVacancy(1, "Tester", 2)
+            Shortlist(1, 1, 1)
+            Shortlist(2, 1, 1)
+            Shortlist(3, 1, 11)
+            Using hand As New UserHand
+                Dim list As New FrmPositionList
+                Dim win As Form = Host(list)
+                Dim listed As Integer
+                hand.Answer(Of frmIntSchld)(Sub(f)
+                    listed = f.gvCandidate.RowCount
+                    ClickCell(f.grdCandidate, 0, "STATUS")
+                    hand.Answer(Of frmIntSchldEntry)(Sub(d)
+                        d.memRemark.Text = "Room 4"
+                        d.cmdSave.PerformClick()
+                    End Sub)
+                    f.cmdAdd.PerformClick()
+                    f.cmdCancel.PerformClick()
+                End Sub)
+                Assert.True(list.barInter.Enabled)
+                list.barInter.PerformClick()
+                win.Close()
+                NoMessages(hand)
+                Assert.Equal(2, listed)
+            End Using
+            Assert.Equal(11, MyCon.ExecuteScalar("select curstatus from shortlisted where cntcode=1"))
+            Assert.Equal(1, MyCon.ExecuteScalar("select curstatus from shortlisted where cntcode=2"))
+            Assert.Equal(1, MyCon.ExecuteScalar("select d.cntcode from intschduledet d join intschdulemaster m on m.schid=d.schid where m.curstatus=1 and m.remark='Room 4' and m.rqpclcode=1"))
+            Assert.Equal(1, MyCon.ExecuteScalar("select count(*) from appointments where subject='Interview : First Interview' and flowstatus=1"))
+                     End Sub)
+    End Sub
 End Class
