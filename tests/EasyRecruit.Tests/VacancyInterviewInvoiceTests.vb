@@ -409,4 +409,75 @@ Public Class VacancyInterviewInvoiceTests
             Assert.Equal(1, MyCon.ExecuteScalar("select count(*) from appointments where subject='Interview : First Interview' and flowstatus=1"))
                      End Sub)
     End Sub
+
+    ' Interview Decision: a candidate whose first interview is pending is ticked and Selected at an
+    ' offered salary; the salary unit comes from the vacancy's fee terms.
+    <Fact>
+    Public Sub DecisionSelectsTheTickedCandidate()
+        UiThread.Run(Sub()
+            Prepare()
+            AddVacancy(1, "Tester", 2)
+            Shortlist(1, 1, 11)
+            Shortlist(2, 1, 11)
+            Using hand As New UserHand
+                Dim list As New FrmPositionList
+                Dim win As Form = Host(list)
+                hand.Answer(Of frmIntSchld)(Sub(f)
+                    ClickCell(f.grdCandidate, 1, "STATUS")
+                    hand.Answer(Of frmIntDecision)(Sub(d)
+                        d.rgStatus.SelectedIndex = 0
+                        d.txtSalary.Text = "45000"
+                        d.memSelRemark.Text = "Good"
+                        d.cmdSave.PerformClick()
+                    End Sub)
+                    f.cmdAdd.PerformClick()
+                    f.cmdCancel.PerformClick()
+                End Sub)
+                Assert.True(list.bardecision1.Enabled)
+                list.bardecision1.PerformClick()
+                win.Close()
+                NoMessages(hand)
+            End Using
+            Assert.Equal(4, MyCon.ExecuteScalar("select curstatus from shortlisted where cntcode=2"))
+            Assert.Equal(11, MyCon.ExecuteScalar("select curstatus from shortlisted where cntcode=1"))
+            Assert.Equal(45000.0, MyCon.ExecuteScalar("select salary from shortlisted_details where trnno=2 and status=11 and decision=4 and activeflag=1 and salaryunit=0 and remark='Good'"))
+                     End Sub)
+    End Sub
+
+    ' Interview Decision, Selected candidates: confirming that the selected candidate joined places
+    ' them and closes the vacancy whose positions are now all filled.
+    <Fact>
+    Public Sub PlacementClosesTheFilledVacancy()
+        UiThread.Run(Sub()
+            Prepare()
+            AddVacancy(1, "Tester", 1)
+            Shortlist(1, 1, 4)
+            MyCon.ExecuteNonQuery("insert into shortlisted_details (trnno, trndate, joiningdate, salary, salaryunit, remark, status, decision, activeflag) values (1, current_date, current_date, 45000, 0, 'Good', 11, 4, 1)")
+            Using hand As New UserHand
+                Dim list As New FrmPositionList
+                Dim win As Form = Host(list)
+                Dim salary As String = Nothing
+                hand.Answer(Of frmIntSchld)(Sub(f)
+                    f.PDecRG1.SelectedIndex = 1
+                    ClickCell(f.grdCandidate, 0, "STATUS")
+                    hand.Answer(Of frmIntDecision)(Sub(d)
+                        salary = d.txtSalary.Text
+                        d.chkJoined.Checked = True
+                        d.cmdSave.PerformClick()
+                    End Sub)
+                    f.cmdAdd.PerformClick()
+                    f.cmdCancel.PerformClick()
+                End Sub)
+                list.bardecision1.PerformClick()
+                Assert.Equal("Closed", list.viewPosition.GetRowCellValue(0, "POSSTATUS"))
+                win.Close()
+                NoMessages(hand)
+                Assert.Equal("45000", salary)
+            End Using
+            Assert.Equal(41, MyCon.ExecuteScalar("select curstatus from shortlisted where cntcode=1 and joinflag=1"))
+            Assert.Equal(1, MyCon.ExecuteScalar("select count(*) from shortlisted_details where trnno=1 and decision=41"))
+            Assert.Equal("Placed", MyCon.ExecuteScalar("select status from candidate where cntcode=1"))
+            Assert.Equal("Closed", MyCon.ExecuteScalar("select posstatus from vacancy where rqpcode=1"))
+                     End Sub)
+    End Sub
 End Class
