@@ -480,4 +480,48 @@ Public Class VacancyInterviewInvoiceTests
             Assert.Equal("Closed", MyCon.ExecuteScalar("select posstatus from vacancy where rqpcode=1"))
                      End Sub)
     End Sub
+
+    ' Match Candidates: the vacancy's criteria come pre-ticked; Search lists the available candidates
+    ' who meet them, leaving out those already selected by this client; Shortlist moves the focused
+    ' result to the shortlist pane.
+    <Fact>
+    Public Sub MatchCandidatesToAVacancyAndShortlistOne()
+        UiThread.Run(Sub()
+            Prepare()
+            AddVacancy(1, "Tester", 1)
+            Shortlist(1, 2, 1)
+            Shortlist(2, 2, 1)
+            Shortlist(3, 2, 4)
+            Shortlist(4, 2, 1)
+            MyCon.ExecuteNonQuery("delete from shortlisted where cntcode in (1, 2, 4)")
+            MyCon.ExecuteNonQuery("update candidate set cposlvl=52 where cntcode in (1, 3, 4)")
+            MyCon.ExecuteNonQuery("update candidate set status='Unavailable' where cntcode=4")
+            Using hand As New UserHand
+                Dim list As New FrmPositionList
+                Dim win As Form = Host(list)
+                Dim found As New List(Of String)
+                Dim picked As Object = Nothing
+                Dim left As Integer = -1
+                hand.Answer(Of frmMatchCand)(Sub(f)
+                    f.cmdSearch.PerformClick()
+                    Application.DoEvents()
+                    For i As Integer = 0 To f.viewSearchCandidate.RowCount - 1
+                        found.Add(CStr(f.viewSearchCandidate.GetRowCellValue(i, "NAME")))
+                    Next
+                    ClickCell(f.grdSearchCandidate, 0, "NAME")
+                    f.cmdShortlist.PerformClick()
+                    picked = f.viewShortlisted.GetRowCellValue(0, "CODE")
+                    left = f.viewSearchCandidate.RowCount
+                    f.cmdCancel.PerformClick()
+                End Sub)
+                Assert.True(list.barMatchCand.Enabled)
+                list.barMatchCand.PerformClick()
+                win.Close()
+                NoMessages(hand)
+                Assert.Equal({"Mr. Cand No1"}, found)
+                Assert.Equal(1, picked)
+                Assert.Equal(0, left)
+            End Using
+                     End Sub)
+    End Sub
 End Class
