@@ -22,7 +22,7 @@ Public Class Doc2Rtf
             System.Windows.Forms.Application.DoEvents()
 
             'set the documents directory
-            word_server.ChangeFileOpenDirectory(sInputFile.Substring(0, sInputFile.LastIndexOf("\") + 1))
+            word_server.ChangeFileOpenDirectory(sInputFile.Substring(0, sInputFile.LastIndexOf(System.IO.Path.DirectorySeparatorChar) + 1))
 
             'open the current document from which you need to convert
             word_server.Documents.Open(System.IO.Path.GetFileName(sInputFile))
@@ -34,7 +34,7 @@ Public Class Doc2Rtf
 
 
             'save & close the document again
-            word_server.ActiveDocument.SaveAs(System.IO.Path.GetFileName(sOutputFile), Word.WdSaveFormat.wdFormatRTF)
+            word_server.ActiveDocument.SaveAs(System.IO.Path.GetFileName(sOutputFile.Replace("\", System.IO.Path.DirectorySeparatorChar)), Word.WdSaveFormat.wdFormatRTF)
             ' False closes without saving again, so Word does not prompt.
             word_server.ActiveDocument.Close(False)
 

@@ -119,6 +119,7 @@ Namespace DevExpress.XtraTab
         Public Property BorderStyle As BorderStyles
         Public Property HeaderAutoFill As DefaultBoolean
         Public Property HeaderButtonsShowMode As TabButtonShowMode
+        Public Property PaintStyleName As String
         Public Event SelectedPageChanged As EventHandler(Of TabPageChangedEventArgs)
         Public Event CloseButtonClick As EventHandler
 
