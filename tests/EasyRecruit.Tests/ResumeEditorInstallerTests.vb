@@ -1,4 +1,6 @@
+Imports System.Drawing
 Imports System.Reflection
+Imports System.Text.RegularExpressions
 
 ' Resume import (Candidates ▸ Import Resume), the mail editor's toolbar jobs, and the installer.
 <Collection("start")>
@@ -16,14 +18,18 @@ Public Class ResumeEditorInstallerTests
                                     f.TextEdit2.Text = "admin"
                                     f.cmdOK.PerformClick()
                                 End Sub)
+        Dim failure As Exception = Nothing
         hand.Answer(Of ERMain)(Sub(f)
                                    Try
                                        work(f)
+                                   Catch ex As Exception
+                                       failure = ex
                                    Finally
                                        f.Close()
                                    End Try
                                End Sub)
         MainModule.Main()
+        If failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(failure).Throw()
     End Sub
 
     ' The user picks a file in Mono's open-file dialog.
@@ -85,6 +91,139 @@ Public Class ResumeEditorInstallerTests
                 box.LoadFile(copy)
                 Assert.Contains("Date of Birth: 12 March 1985", box.Text)
             End Using
+                     End Sub)
+    End Sub
+    ' The same person imported again: the program asks (A117) and, on Yes, updates the candidate it has.
+    <Fact>
+    Public Sub ImportingTheSamePersonAgainUpdatesTheExistingCandidate()
+        UiThread.Run(Sub()
+            Using hand As New UserHand
+                InMainWindow(hand, Sub(main)
+                                       main.tbcmdCandidate.PerformClick()
+                                       Dim list = DirectCast(main.ctlMain.XtraTabControl1.SelectedTabPage.Controls(0), FrmCandidateList)
+                                       Dim cv As String = ResumeOnDisk()
+                                       ImportResumeFile(hand, list, cv)
+                                       File.WriteAllText(cv, ResumeRtf.Replace("98765 43210", "91234 56789"))
+                                       hand.MessageAnswer = DialogResult.Yes
+                                       ImportResumeFile(hand, list, cv)
+                                   End Sub)
+                Assert.Equal({Message("A117")}, hand.Messages)
+            End Using
+            Assert.Equal(1, MyCon.ExecuteScalar("select count(*) from candidate"))
+            Assert.Equal("9123456789", MyCon.ExecuteScalar("select mobile1 from candidate"))
+            Assert.Equal(1, MyCon.ExecuteScalar("select count(*) from contactmaster where cflag=2"))
+            Assert.Equal(1, MyCon.ExecuteScalar("select count(*) from candidate_resume"))
+                     End Sub)
+    End Sub
+    ' The compose editor, hosted as frmSendMail hosts HtmlEditor1 (docked in a panel of a shown window).
+    Private Shared Sub InComposer(ByVal work As Action(Of TelteVex.HTMLEditor))
+        Using host As New Form With {.Width = 900, .Height = 400}, ed As New TelteVex.HTMLEditor With {.Dock = DockStyle.Fill}
+            host.Controls.Add(ed)
+            host.Show()
+            Application.DoEvents()
+            work(ed)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TheComposerGivesBackTheHtmlItWasGiven()
+        UiThread.Run(Sub()
+            Dim html As String = Nothing
+            InComposer(Sub(ed)
+                           ed.AssignHTML("<p>Dear <b>Asha</b>,</p><p>Your interview is on <i>Monday</i> at 10.</p>")
+                           html = ed.HTMLCode()
+                       End Sub)
+            Assert.Contains("Dear <B>Asha</B>,", html)
+            Assert.Contains("Your interview is on <I>Monday</I> at 10.", html)
+                     End Sub)
+    End Sub
+
+    ' Select All (right-click menu), then the Bold and Italic buttons.
+    <Fact>
+    Public Sub BoldAndItalicButtonsFormatTheSelection()
+        UiThread.Run(Sub()
+            Dim html As String = Nothing
+            InComposer(Sub(ed)
+                           ed.AssignHTML("<p>Hello team</p>")
+                           ed.tSelectAll.PerformClick()
+                           ed.iBold.PerformClick()
+                           ed.iItalic.PerformClick()
+                           html = ed.HTMLCode()
+                       End Sub)
+            Assert.Matches("<B><I>Hello team</I></B>|<I><B>Hello team</B></I>", html)
+                     End Sub)
+    End Sub
+
+    ' The font colour drop-down: clicking a swatch keeps the colour, closes the popup and colours the selection.
+    <Fact>
+    Public Sub PickingAFontColourColoursTheSelection()
+        UiThread.Run(Sub()
+            Dim html As String = Nothing, opened, open As Boolean
+            InComposer(Sub(ed)
+                           ed.AssignHTML("<p>Urgent</p>")
+                           ed.tSelectAll.PerformClick()
+                           Dim popup = ed.popupControlContainer1
+                           popup.ShowPopup(ed.PointToScreen(Point.Empty))
+                           Application.DoEvents()
+                           opened = popup.GetDropDown().Visible
+                           Dim red As Control = popup.Controls.Cast(Of Control).First(Function(c) c.BackColor = Color.Red)
+                           GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(red, {EventArgs.Empty})
+                           Application.DoEvents()
+                           open = popup.GetDropDown().Visible
+                           html = ed.HTMLCode()
+                       End Sub)
+            Assert.True(opened)
+            Assert.False(open)
+            Assert.Matches("(?i)<FONT color=""?(red|#FF0000)""?>Urgent</FONT>", html)
+                     End Sub)
+    End Sub
+
+    ' Insert Table: the table dialog's rows and columns become the table in the mail.
+    <Fact>
+    Public Sub InsertTableAddsTheTableAsSetInTheDialog()
+        UiThread.Run(Sub()
+            Dim html As String = Nothing
+            Using hand As New UserHand
+                hand.Answer(Of TablePropertyForm)(Sub(f)
+                                                      f.numericRows.EditValue = 2
+                                                      f.numericColumns.EditValue = 4
+                                                      f.bInsert.PerformClick()
+                                                  End Sub)
+                InComposer(Sub(ed)
+                               ed.AssignHTML("<p>Schedule:</p>")
+                               ed.iTable.PerformClick()
+                               html = ed.HTMLCode()
+                           End Sub)
+            End Using
+            Dim table As String = Regex.Match(html, "(?is)<table.*</table>").Value
+            Assert.Equal(2, Regex.Matches(table, "(?i)<tr\b").Count)
+            Assert.Equal(8, Regex.Matches(table, "(?i)<td\b").Count)
+            Assert.Contains("border=""1""", table)
+                     End Sub)
+    End Sub
+
+    ' Page Properties (right-click menu): background colour and margins land on the mail's body.
+    <Fact>
+    Public Sub PagePropertiesSetTheBackgroundAndMargins()
+        UiThread.Run(Sub()
+            Dim html As String = Nothing
+            Using hand As New UserHand
+                hand.Answer(Of Global.HTMLEditor.PagePropertyForm)(Sub(f)
+                                                     DirectCast(f.Controls.Find("numericBorderColor", True)(0), DevExpress.XtraEditors.ColorEdit).Color = Color.Yellow
+                                                     DirectCast(f.Controls.Find("ntop", True)(0), DevExpress.XtraEditors.SpinEdit).EditValue = 20
+                                                     DirectCast(f.Controls.Find("nLeft", True)(0), DevExpress.XtraEditors.SpinEdit).EditValue = 15
+                                                     DirectCast(f.Controls.Find("bInsert", True)(0), Button).PerformClick()
+                                                 End Sub)
+                InComposer(Sub(ed)
+                               ed.AssignHTML("<p>Hello</p>")
+                               ed.tPageProperties.PerformClick()
+                               html = ed.HTMLCode()
+                           End Sub)
+            End Using
+            Dim body As String = Regex.Match(html, "(?i)<body[^>]*>").Value
+            Assert.Matches("(?i)bgcolor=""(yellow|#FFFF00)""", body)
+            Assert.Contains("topmargin=""20""", body)
+            Assert.Contains("leftmargin=""15""", body)
                      End Sub)
     End Sub
 End Class
