@@ -2,7 +2,7 @@ Imports System.Drawing
 Imports System.Reflection
 Imports System.Text.RegularExpressions
 
-' Resume import (Candidates ▸ Import Resume), the mail editor's toolbar jobs, and the installer.
+' Resume import (Candidates ▸ Import Resume) and the mail composer's toolbar jobs. (The installer's trial start is covered by StartTests.)
 <Collection("start")>
 Public Class ResumeEditorInstallerTests
     Private Const ResumeRtf As String = "{\rtf1\ansi{\fonttbl{\f0 Arial;}}\f0 Curriculum Vitae\par Name: Asha Verma\par 12 Park Street, Mumbai, Maharashtra, India\par " &
