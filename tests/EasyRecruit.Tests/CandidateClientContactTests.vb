@@ -598,8 +598,8 @@ Public Class CandidateClientContactTests
                        main.tbcmdCandidate.PerformClick()
                        Dim list As FrmCandidateList = Tab(Of FrmCandidateList)(main)
                        InDialog(Of frmCandidate)(Sub(c)
-                                                     ' The file as Browse hands it over (a Windows path).
-                                                     c.txtResumePath.Text = ApplicationPath & "\cv.doc"
+                                                     ' The file as Browse hands it over.
+                                                     c.txtResumePath.Text = Path.Combine(dir, "cv.doc")
                                                      Click(c.cmdSave)
                                                  End Sub)
                        list.cmdEdit.PerformClick()
