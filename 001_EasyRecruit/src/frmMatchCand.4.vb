@@ -479,4 +479,26 @@ Partial Public Class frmMatchCand
             MyCon.InformationMessage(ex.Message, MessageBoxIcon.Information, MessageBoxButtons.OK, MessageBoxDefaultButton.Button2)
         End Try
     End Sub
+    Private Sub cmdSave_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdSave.Click
+        Try
+            If Me.ds.Tables("ShortlistRsl").Rows.Count <= 0 Then
+                MyCon.InformationMessage(Message("A133"), MessageBoxIcon.Information, MessageBoxButtons.OK, MessageBoxDefaultButton.Button2)
+                Exit Sub
+            End If
+            ' Each candidate of the shortlist pane is inserted for this vacancy (QueryString) and
+            ' client (QueryString2) unless already shortlisted for it, as first-stage status 1.
+            For Each dr As DataRow In Me.ds.Tables("ShortlistRsl").Rows
+                Dim cmd As New FirebirdSql.Data.FirebirdClient.FbCommand("MERGE INTO SHORTLISTED USING RDB$DATABASE ON RQCLCODE = @RQCLCODE AND CNTCODE = @CNTCODE WHEN NOT MATCHED THEN INSERT (TRNNO,CLCODE,RQCLCODE,CNTCODE,CURSTATUS,SLDATE,JOINFLAG) VALUES (@TRNNO,@CLCODE,@RQCLCODE,@CNTCODE,1,CURRENT_DATE,0)", MyCon.mConnection)
+                cmd.Parameters.Add("@TRNNO", MyCon.GetMaximumFromDatabase("SHORTLISTED", "TRNNO"))
+                cmd.Parameters.Add("@CLCODE", Val(QueryString2))
+                cmd.Parameters.Add("@RQCLCODE", Val(QueryString))
+                cmd.Parameters.Add("@CNTCODE", dr.Item("CODE"))
+                cmd.ExecuteNonQuery()
+            Next
+            ChangeInVacancy = True
+            Me.DialogResult = Windows.Forms.DialogResult.OK
+        Catch ex As Exception
+            MyCon.InformationMessage(ex.Message, MessageBoxIcon.Information, MessageBoxButtons.OK, MessageBoxDefaultButton.Button2)
+        End Try
+    End Sub
 End Class
