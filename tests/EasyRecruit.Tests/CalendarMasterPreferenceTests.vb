@@ -1,0 +1,176 @@
+Imports DevExpress.XtraTab
+
+' Main window, masters, task calendar and preferences, as a logged-in user uses them.
+<Collection("start")>
+Public Class CalendarMasterPreferenceTests
+
+    ' Starts the program (licence Continue, login admin/admin) and runs act in the main window, then closes it.
+    Private Shared Function InMain(ByVal act As Action(Of ERMain, UserHand)) As UserHand
+        ProgramFolder.Fresh()
+        Dim hand As New UserHand
+        Dim failure As Exception = New Xunit.Sdk.XunitException("The main window did not open")
+        hand.Answer(Of frmLicense)(Sub(f) f.cmdContinue.PerformClick())
+        hand.Answer(Of ERLogin)(Sub(f)
+                                    f.TextEdit1.Text = "admin"
+                                    f.TextEdit2.Text = "admin"
+                                    f.cmdOK.PerformClick()
+                                End Sub)
+        hand.Answer(Of ERMain)(Sub(f)
+                                   Try
+                                       failure = Nothing
+                                       act(f, hand)
+                                   Catch ex As Exception
+                                       failure = ex
+                                   Finally
+                                       f.Close()
+                                   End Try
+                               End Sub)
+        MainModule.Main()
+        hand.Dispose()
+        If failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(failure).Throw()
+        Return hand
+    End Function
+
+    ' The module hosted in the selected tab.
+    Private Shared Function Shown(Of T As Control)(ByVal main As ERMain) As T
+        Return DirectCast(main.ctlMain.XtraTabControl1.SelectedTabPage.Controls(0), T)
+    End Function
+
+    Private Shared Function Count(ByVal sql As String) As Integer
+        Return CInt(MyCon.ExecuteScalar(sql))
+    End Function
+
+    ' Focuses the row of the master grid that shows this name.
+    Private Shared Sub FocusName(ByVal m As FrmMasterEntry, ByVal name As String)
+        For i = 0 To m.viewMaster.RowCount - 1
+            If CStr(m.viewMaster.GetRowCellValue(i, "NAME")) = name Then m.viewMaster.FocusedRowHandle = i : Return
+        Next
+        Throw New Xunit.Sdk.XunitException(name & " is not in the list")
+    End Sub
+
+    <Fact>
+    Public Sub MasterValueIsAddedEditedAndDeleted()
+        UiThread.Run(Sub()
+            Dim hand = InMain(Sub(main, h)
+                main.miCity.PerformClick()
+                Dim m = Shown(Of FrmMasterEntry)(main)
+                Dim before = m.viewMaster.RowCount
+                m.cmdAdd.PerformClick()
+                m.txtName.Text = "Atlantis"
+                m.cmdSave.PerformClick()
+                Assert.Equal(1, Count("select count(*) from miscmst where catcode='STCT' and name='Atlantis' and flag=1"))
+                Assert.Equal(before + 1, m.viewMaster.RowCount)
+                Dim code = Count("select code from miscmst where name='Atlantis'")
+
+                FocusName(m, "Atlantis")
+                m.cmdEdit.PerformClick()
+                m.txtName.Text = "Lemuria"
+                m.cmdSave.PerformClick()
+                Assert.Equal("Lemuria", MyCon.ExecuteScalar("select name from miscmst where code=" & code))
+
+                FocusName(m, "Lemuria")
+                h.MessageAnswer = DialogResult.Yes
+                m.cmdDelete.PerformClick()
+                Assert.Equal(0, Count("select flag from miscmst where code=" & code))
+                Assert.Equal(before, m.viewMaster.RowCount)
+
+                ' Adding the deleted name again brings back the same entry.
+                m.cmdAdd.PerformClick()
+                m.txtName.Text = "Lemuria"
+                m.cmdSave.PerformClick()
+                Assert.Equal(1, Count("select flag from miscmst where code=" & code))
+                Assert.Equal(1, Count("select count(*) from miscmst where name='Lemuria'"))
+            End Sub)
+            Assert.Equal({Message("A97")}, hand.Messages)
+                     End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ANameAlreadyInTheListIsRefused()
+        UiThread.Run(Sub()
+            Dim hand = InMain(Sub(main, h)
+                main.miQualification.PerformClick()
+                Dim m = Shown(Of FrmMasterEntry)(main)
+                Dim name = CStr(m.viewMaster.GetRowCellValue(0, "NAME"))
+                Dim before = Count("select count(*) from miscmst")
+                m.cmdAdd.PerformClick()
+                m.txtName.Text = name.ToLower
+                m.cmdSave.PerformClick()
+                Assert.Equal(before, Count("select count(*) from miscmst"))
+                Assert.True(m.cmdSave.Enabled)
+
+                ' A new qualification takes the level picked.
+                m.txtName.Text = "Doctor of Magic"
+                m.cmbDegLevel.SelectedIndex = 2
+                m.cmdSave.PerformClick()
+                Assert.Equal(3, Count("select degreelevel from miscmst where catcode='DEGM' and name='Doctor of Magic'"))
+            End Sub)
+            Assert.Equal({Message("A103")}, hand.Messages)
+                     End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TheDefaultCountryIsSet()
+        UiThread.Run(Sub()
+            InMain(Sub(main, h)
+                main.miCountry.PerformClick()
+                Dim m = Shown(Of FrmMasterEntry)(main)
+                Assert.Equal(DevExpress.XtraBars.BarItemVisibility.Always, m.barSetdefault.Visibility)
+                m.viewMaster.FocusedRowHandle = m.viewMaster.RowCount - 1
+                Dim name = CStr(m.viewMaster.GetFocusedRowCellValue("NAME"))
+                m.barSetdefault.PerformClick()
+                Assert.Equal(name, MyCon.ExecuteScalar("select name from miscmst where catcode='COUN' and dflag=1"))
+                Assert.Equal(1, Count("select count(*) from miscmst where catcode='COUN' and dflag=1"))
+                ' The default heads the list.
+                Assert.Equal(name, m.viewMaster.GetRowCellValue(0, "NAME"))
+            End Sub)
+                     End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TheMasterListPrintsToAPreview()
+        UiThread.Run(Sub()
+            Dim texts As New List(Of String)
+            InMain(Sub(main, h)
+                main.miIndustryType.PerformClick()
+                Dim m = Shown(Of FrmMasterEntry)(main)
+                h.Answer(Of Form)(Sub(f)
+                    Dim pc = f.Controls.OfType(Of DevExpress.XtraPrinting.Control.PrintControl).Single
+                    For Each p In pc.PrintingSystem.Pages
+                        texts.AddRange(p.Bricks.Select(Function(b) b.Text))
+                    Next
+                    f.Close()
+                End Sub)
+                m.cmdPrint.PerformClick()
+                Assert.Contains("Industry Type Master", texts)
+                For i = 0 To m.viewMaster.RowCount - 1
+                    Assert.Contains(CStr(m.viewMaster.GetRowCellValue(i, "NAME")), texts)
+                Next
+            End Sub)
+                     End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AValueIsAddedFromThePickList()
+        UiThread.Run(Sub()
+            InMain(Sub(main, h)
+                Dim dlg As New FrmDialogForm
+                Dim uc As New frmEducationEntry("New")
+                dlg.MainPnl.Controls.Add(uc)
+                uc.Dock = DockStyle.Fill
+                h.Answer(Of FrmDialogForm)(Sub(f)
+                    h.Answer(Of frmPopUp)(Sub(p)
+                        p.viewPopup.SetRowCellValue(DevExpress.XtraGrid.GridControl.NewItemRowHandle, "NAME", "Astrobiology")
+                        p.cmdNew.PerformClick()
+                        p.cmdOK.PerformClick()
+                    End Sub)
+                    GetType(frmEducationEntry).GetMethod("txtMajSub_DoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(uc, {uc.txtMajSub, EventArgs.Empty})
+                    f.Close()
+                End Sub)
+                dlg.ShowDialog(main)
+                Assert.Equal("Astrobiology", uc.txtMajSub.Text)
+                Assert.Equal(CStr(MyCon.ExecuteScalar("select code from miscmst where catcode='MJDM' and name='Astrobiology' and flag=1")), CStr(uc.txtMajSub.Tag))
+            End Sub)
+                     End Sub)
+    End Sub
+End Class
