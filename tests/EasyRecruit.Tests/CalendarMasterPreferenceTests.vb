@@ -1,12 +1,14 @@
 Imports DevExpress.XtraTab
+Imports System.Drawing
 
 ' Main window, masters, task calendar and preferences, as a logged-in user uses them.
 <Collection("start")>
 Public Class CalendarMasterPreferenceTests
 
     ' Starts the program (licence Continue, login admin/admin) and runs act in the main window, then closes it.
-    Private Shared Function InMain(ByVal act As Action(Of ERMain, UserHand)) As UserHand
+    Private Shared Function InMain(ByVal act As Action(Of ERMain, UserHand), Optional ByVal seed As String = Nothing) As UserHand
         ProgramFolder.Fresh()
+        If seed IsNot Nothing Then ProgramFolder.Connect() : MyCon.ExecuteNonQuery(seed)
         Dim hand As New UserHand
         Dim failure As Exception = New Xunit.Sdk.XunitException("The main window did not open")
         hand.Answer(Of frmLicense)(Sub(f) f.cmdContinue.PerformClick())
@@ -34,6 +36,12 @@ Public Class CalendarMasterPreferenceTests
     ' The module hosted in the selected tab.
     Private Shared Function Shown(Of T As Control)(ByVal main As ERMain) As T
         Return DirectCast(main.ctlMain.XtraTabControl1.SelectedTabPage.Controls(0), T)
+    End Function
+
+    Private Shared Function Table(ByVal sql As String) As DataTable
+        Dim ds As New DataSet
+        MyCon.FillDataset(ds, sql, "T")
+        Return ds.Tables("T")
     End Function
 
     Private Shared Function Count(ByVal sql As String) As Integer
@@ -171,6 +179,71 @@ Public Class CalendarMasterPreferenceTests
                 Assert.Equal("Astrobiology", uc.txtMajSub.Text)
                 Assert.Equal(CStr(MyCon.ExecuteScalar("select code from miscmst where catcode='MJDM' and name='Astrobiology' and flag=1")), CStr(uc.txtMajSub.Tag))
             End Sub)
+                     End Sub)
+    End Sub
+    ' The user's mouse on a control: a press ("OnMouseDown") or a double-click at a point.
+    Private Shared Sub Mouse(ByVal c As Control, ByVal what As String, ByVal pt As Point, Optional ByVal button As MouseButtons = MouseButtons.Left)
+        c.Refresh()
+        GetType(Control).GetMethod(what, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {New MouseEventArgs(button, If(what = "OnMouseDoubleClick", 2, 1), pt.X, pt.Y, 0)})
+    End Sub
+
+    ' The day view shows yesterday, today and tomorrow from 8:00; this is today's first half-hour slot.
+    Private Shared Function TodayAtEight(ByVal sc As DevExpress.XtraScheduler.SchedulerControl) As Point
+        Return New Point(48 + (sc.ClientSize.Width - 48 - 17) \ 2, 44 + 5)
+    End Function
+
+    <Fact>
+    Public Sub AnAppointmentIsCreatedFromTheCalendar()
+        UiThread.Run(Sub()
+            Dim hand = InMain(Sub(main, h)
+                Dim sc = main.ctlMain.ctl.SchedulerControl1
+                h.Answer(Of FormApp)(Sub(f)
+                    f.txSubject.Text = "Call Ann"
+                    f.memDesc.Text = "About the offer"
+                    f.btnOK.PerformClick()
+                End Sub)
+                Mouse(sc, "OnMouseDoubleClick", TodayAtEight(sc))
+                Dim t = Table("select * from appointments")
+                Assert.Equal(1, t.Rows.Count)
+                Dim r = t.Rows(0)
+                Assert.Equal("Call Ann", r("SUBJECT"))
+                Assert.Equal("About the offer", r("DESCRIPTION"))
+                Assert.Equal(Today.AddHours(8), r("STARTTIME"))
+                Assert.Equal(Today.AddHours(8.5), r("ENDTIME"))
+                Assert.Equal(r("ID"), r("RESOURCEID"))
+            End Sub)
+            Assert.Empty(hand.Messages)
+                     End Sub)
+    End Sub
+    <Fact>
+    Public Sub AnAppointmentIsEditedAndDeleted()
+        UiThread.Run(Sub()
+            Dim seed = "insert into appointments (id, resourceid, eventtype, starttime, endtime, allday, subject, status, label) values (7, 7, 0, '" &
+                       Today.AddHours(10).ToString("yyyy-MM-dd HH:mm") & "', '" & Today.AddHours(11).ToString("yyyy-MM-dd HH:mm") & "', 0, 'Meet Bob', 0, 0)"
+            Dim hand = InMain(Sub(main, h)
+                Dim sc = main.ctlMain.ctl.SchedulerControl1
+                Dim at10 = TodayAtEight(sc) + New Size(0, 4 * 20)
+                h.Answer(Of FormApp)(Sub(f)
+                    Assert.Equal("Meet Bob", f.txSubject.Text)
+                    f.txSubject.Text = "Meet Bob and Ann"
+                    f.edLabel.Label = main.ctlMain.ctl.SchedulerStorage1.Appointments.Labels(2)
+                    f.chkReminder.Checked = True
+                    f.cmbReminder1.SelectedIndex = 6
+                    f.btnOK.PerformClick()
+                End Sub)
+                Mouse(sc, "OnMouseDoubleClick", at10)
+                Dim r = Table("select * from appointments").Rows(0)
+                Assert.Equal("Meet Bob and Ann", r("SUBJECT"))
+                Assert.Equal(2, r("LABEL"))
+                Assert.Equal(Today.AddHours(10), r("STARTTIME"))
+                Assert.Contains("TimeBeforeStart=""00:30:00""", CStr(r("REMINDERINFO")))
+
+                ' Select it and press Delete.
+                Mouse(sc, "OnMouseDown", at10)
+                GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(sc, {New KeyEventArgs(Keys.Delete)})
+                Assert.Equal(0, Count("select count(*) from appointments"))
+            End Sub, seed)
+            Assert.Empty(hand.Messages)
                      End Sub)
     End Sub
 End Class
