@@ -246,4 +246,119 @@ Public Class CalendarMasterPreferenceTests
             Assert.Empty(hand.Messages)
                      End Sub)
     End Sub
+    <Fact>
+    Public Sub TheCalendarSwitchesToTheMonthViewFromItsMenu()
+        UiThread.Run(Sub()
+            InMain(Sub(main, h)
+                Dim sc = main.ctlMain.ctl.SchedulerControl1
+                Mouse(sc, "OnMouseDown", TodayAtEight(sc), MouseButtons.Right)
+                Dim menu = DirectCast(GetType(DevExpress.XtraScheduler.SchedulerControl).GetField("menuStrip", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(sc), ContextMenuStrip)
+                Dim captions = menu.Items.Cast(Of ToolStripItem).Select(Function(it) it.Text).ToList()
+                ' The calendar hides the recurring entries.
+                Assert.DoesNotContain("New Recurring &Appointment", captions)
+                Assert.Contains("New &Appointment", captions)
+                Dim views = DirectCast(menu.Items.Cast(Of ToolStripItem).Single(Function(it) it.Text = "Change View To"), ToolStripMenuItem)
+                views.DropDownItems.Cast(Of ToolStripItem).Single(Function(it) it.Text = "&Month View").PerformClick()
+                menu.Close()
+                Assert.Equal(DevExpress.XtraScheduler.SchedulerViewType.Month, sc.ActiveViewType)
+            End Sub)
+                     End Sub)
+    End Sub
+    ' Opens Tools > Preferences and runs act in it on the page of the tree node with this caption.
+    Private Shared Sub InPreferences(ByVal main As ERMain, ByVal h As UserHand, ByVal page As String, ByVal act As Action(Of frmPref))
+        Dim failure As Exception = Nothing
+        h.Answer(Of frmPref)(Sub(f)
+            Try
+                f.TreeList1.SetFocusedNode(f.TreeList1.GetNodeByVisibleIndex({"General", "Email Server", "User Details", "Backup", "Restore", "Invoice", "Report"}.ToList.IndexOf(page)))
+                act(f)
+            Catch ex As Exception
+                failure = ex
+            Finally
+                If f.Visible Then f.Close()
+            End Try
+        End Sub)
+        main.miPref.PerformClick()
+        If failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(failure).Throw()
+    End Sub
+
+    ' A window of the desktop that refuses Application.Exit (as a form may), so the test outlives the program's exit.
+    Private Class ExitGuard
+        Inherits Form
+        Public ExitAsked As Boolean
+        Protected Overrides Sub OnFormClosing(ByVal e As FormClosingEventArgs)
+            If e.CloseReason = CloseReason.ApplicationExitCall Then ExitAsked = True : e.Cancel = True
+            MyBase.OnFormClosing(e)
+        End Sub
+    End Class
+
+    <Fact(Skip:="Hangs now and then: FirebirdClient's pool clear (DifferentDatabase.CloseConnection) waits for worker threads that never run under Mono")>
+    Public Sub AllDataIsBackedUpAndRestored()
+        UiThread.Run(Sub()
+            ' Application.Exit asks the open windows in the order they first showed; the guard shows first.
+            Dim guard As New ExitGuard With {.ShowInTaskbar = False, .StartPosition = FormStartPosition.Manual, .Location = New Point(-500, -500), .Size = New Size(10, 10)}
+            guard.Show()
+            guard.Hide()
+            Dim folder = Path.Combine(Path.GetTempPath(), "erbak" & Guid.NewGuid.ToString("N"))
+            Directory.CreateDirectory(folder)
+            Dim hand = InMain(Sub(main, h)
+                MyCon.ExecuteNonQuery("update miscmst set name='Before Backup' where code=(select min(code) from miscmst)")
+                InPreferences(main, h, "Backup", Sub(f)
+                    Assert.StartsWith("Easy Recruit Backup ", f.txtBackupNm.Text)
+                    f.txtBackupNm.Text = "monday"
+                    f.txtBackupLoc.Text = folder
+                    f.cmdBackup.PerformClick()
+                End Sub)
+                Assert.True(File.Exists(Path.Combine(folder, "monday.ber")))
+                MyCon.ExecuteNonQuery("update miscmst set name='After Backup' where code=(select min(code) from miscmst)")
+                InPreferences(main, h, "Restore", Sub(f)
+                    f.txtRestore.Text = Path.Combine(folder, "monday.ber")
+                    f.cmdRestore.PerformClick()
+                End Sub)
+            End Sub)
+            Assert.Equal({Message("A126"), Message("A127")}, hand.Messages)
+            Assert.True(guard.ExitAsked)
+            guard.Dispose()
+            ProgramFolder.Connect()
+            Assert.Equal("Before Backup", MyCon.ExecuteScalar("select name from miscmst where code=(select min(code) from miscmst)"))
+                     End Sub)
+    End Sub
+    <Fact>
+    Public Sub GeneralSettingsAreApplied()
+        UiThread.Run(Sub()
+            Dim hand = InMain(Sub(main, h)
+                InPreferences(main, h, "General", Sub(f)
+                    f.cmbDate.Text = "yyyy-MM-dd"
+                    f.cmbCurrency.SelectedIndex = f.cmbCurrency.Properties.Items.Count - 1
+                    f.cmdApply.PerformClick()
+                End Sub)
+                Assert.Equal("yyyy-MM-dd", DateFormat)
+                Assert.Equal("yyyy-MM-dd", MyCon.ExecuteScalar("select dateformat from datemaster where active_flag=1"))
+                Assert.Equal(CurrencyName, MyCon.ExecuteScalar("select currencyname from currencymaster where active_flag=1"))
+                Assert.Equal(1, Count("select count(*) from currencymaster where active_flag=1"))
+            End Sub)
+            Assert.Empty(hand.Messages)
+                     End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub InvoiceTaxIsSetAndARateMustBeANumber()
+        UiThread.Run(Sub()
+            Dim hand = InMain(Sub(main, h)
+                InPreferences(main, h, "Invoice", Sub(f)
+                    f.chkSalesTax.Checked = True
+                    f.cmbLabel.Text = "VAT"
+                    f.txtSalesTax.Text = "ten"
+                    f.cmdApply.PerformClick()
+                    Assert.Equal(0, Count("select count(*) from invoicesettings where issalestax=1"))
+                    f.txtSalesTax.Text = "12.5"
+                    f.cmdApply.PerformClick()
+                End Sub)
+                Dim r = Table("select * from invoicesettings").Rows(0)
+                Assert.Equal(1, CInt(r("ISSALESTAX")))
+                Assert.Equal(12.5, CDbl(r("SALESTAXVALUE")))
+                Assert.Equal("VAT", r("SALESTAXLABEL"))
+            End Sub)
+            Assert.Equal({Message("A143")}, hand.Messages)
+                     End Sub)
+    End Sub
 End Class
