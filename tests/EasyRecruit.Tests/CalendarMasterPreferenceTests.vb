@@ -10,26 +10,8 @@ Public Class CalendarMasterPreferenceTests
         ProgramFolder.Fresh()
         If seed IsNot Nothing Then ProgramFolder.Connect() : MyCon.ExecuteNonQuery(seed)
         Dim hand As New UserHand
-        Dim failure As Exception = New Xunit.Sdk.XunitException("The main window did not open")
-        hand.Answer(Of frmLicense)(Sub(f) f.cmdContinue.PerformClick())
-        hand.Answer(Of ERLogin)(Sub(f)
-                                    f.TextEdit1.Text = "admin"
-                                    f.TextEdit2.Text = "admin"
-                                    f.cmdOK.PerformClick()
-                                End Sub)
-        hand.Answer(Of ERMain)(Sub(f)
-                                   Try
-                                       failure = Nothing
-                                       act(f, hand)
-                                   Catch ex As Exception
-                                       failure = ex
-                                   Finally
-                                       f.Close()
-                                   End Try
-                               End Sub)
-        MainModule.Main()
+        ProgramFolder.InMainWindow(hand, Sub(f) act(f, hand))
         hand.Dispose()
-        If failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(failure).Throw()
         Return hand
     End Function
 

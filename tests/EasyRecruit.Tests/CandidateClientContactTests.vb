@@ -9,26 +9,9 @@ Public Class CandidateClientContactTests
     ' Starts the program as a user does (trial, admin login) and, once the main window is up,
     ' lets act work in it; the window is closed afterwards.
     Private Sub InMain(ByVal act As Action(Of ERMain))
-        Dim failure As Exception = Nothing
         hand = New UserHand
-        hand.Answer(Of frmLicense)(Sub(f) f.cmdContinue.PerformClick())
-        hand.Answer(Of ERLogin)(Sub(f)
-                                    f.TextEdit1.Text = "admin"
-                                    f.TextEdit2.Text = "admin"
-                                    f.cmdOK.PerformClick()
-                                End Sub)
-        hand.Answer(Of ERMain)(Sub(f)
-                                   Try
-                                       act(f)
-                                   Catch ex As Exception
-                                       failure = ex
-                                   Finally
-                                       f.Close()
-                                   End Try
-                               End Sub)
-        MainModule.Main()
+        ProgramFolder.InMainWindow(hand, act)
         hand.Dispose()
-        If failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(failure).Throw()
     End Sub
 
     ' The module control in the selected tab of the main window.

@@ -12,24 +12,7 @@ Public Class ResumeEditorInstallerTests
     ' admin/admin), does the work in the main window, then closes it.
     Private Shared Sub InMainWindow(ByVal hand As UserHand, ByVal work As Action(Of ERMain))
         ProgramFolder.Fresh()
-        hand.Answer(Of frmLicense)(Sub(f) f.cmdContinue.PerformClick())
-        hand.Answer(Of ERLogin)(Sub(f)
-                                    f.TextEdit1.Text = "admin"
-                                    f.TextEdit2.Text = "admin"
-                                    f.cmdOK.PerformClick()
-                                End Sub)
-        Dim failure As Exception = Nothing
-        hand.Answer(Of ERMain)(Sub(f)
-                                   Try
-                                       work(f)
-                                   Catch ex As Exception
-                                       failure = ex
-                                   Finally
-                                       f.Close()
-                                   End Try
-                               End Sub)
-        MainModule.Main()
-        If failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(failure).Throw()
+        ProgramFolder.InMainWindow(hand, work)
     End Sub
 
     ' The user picks a file in Mono's open-file dialog.

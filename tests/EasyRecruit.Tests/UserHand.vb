@@ -25,6 +25,30 @@ Public Module ProgramFolder
         MyCon = New DifferentDatabase(ConnectionString.ToString, "MYCON")
         xmldoc.Load(New StreamReader(GetType(DifferentDatabase).Assembly.GetManifestResourceStream("EasyRecruit.message.xml")))
     End Sub
+
+    ' Starts the program as a user does (licence dialog: continue the trial; login admin/admin), lets
+    ' work act in the main window, then closes it. A failure inside work, or no main window, fails here.
+    Public Sub InMainWindow(ByVal hand As UserHand, ByVal work As Action(Of ERMain))
+        hand.Answer(Of frmLicense)(Sub(f) f.cmdContinue.PerformClick())
+        hand.Answer(Of ERLogin)(Sub(f)
+                                    f.TextEdit1.Text = "admin"
+                                    f.TextEdit2.Text = "admin"
+                                    f.cmdOK.PerformClick()
+                                End Sub)
+        Dim failure As Exception = New Xunit.Sdk.XunitException("The main window did not open")
+        hand.Answer(Of ERMain)(Sub(f)
+                                   Try
+                                       failure = Nothing
+                                       work(f)
+                                   Catch ex As Exception
+                                       failure = ex
+                                   Finally
+                                       f.Close()
+                                   End Try
+                               End Sub)
+        MainModule.Main()
+        If failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(failure).Throw()
+    End Sub
 End Module
 
 Public Class UserHand
