@@ -524,4 +524,49 @@ Public Class VacancyInterviewInvoiceTests
             End Using
                      End Sub)
     End Sub
+
+    ' Match Candidates, Search, Shortlist both results, Save: the new candidate is shortlisted for
+    ' the vacancy (status 1, today) and shows in its shortlist grid; the one already shortlisted
+    ' keeps its row and interview status.
+    <Fact>
+    Public Sub SaveShortlistAddsTheNewCandidatesToTheVacancy()
+        UiThread.Run(Sub()
+            Prepare()
+            MyCon.ExecuteNonQuery("insert into vacancy (rqpcode, clcode, rqposition, rqposloc, noofpos, rqlevel, posrole, paypackg, posstatus, tenttime, dflag, reqdate, requireskills, paypackunit, jobtype, contactid) values (1, 1, 'Tester', 92, 1, 52, 'role', 50000, 'Still Vacant', current_date, 1, current_date, 'skills', 0, 'Permanent,', 1)")
+            MyCon.ExecuteNonQuery("insert into vacancy_invoice (rqpcode, perflag, amount, pertype) values (1, 0, 10, 0)")
+            MyCon.ExecuteNonQuery("insert into vacancy_edu (trnno, rqpcode, rqqualf) values (1, 1, 10)")
+            For Each code As Integer In {1, 2}
+                MyCon.ExecuteNonQuery("insert into candidate (cntcode, prefix, fname, lname, dflag, status, ccity, cstate, expctc, cposlvl) values (" & code & ", 'Mr.', 'Cand', 'No" & code & "', 1, 'Available', 92, 82, 60000, 52)")
+            Next
+            MyCon.ExecuteNonQuery("insert into shortlisted (trnno, clcode, rqclcode, cntcode, curstatus, sldate) values (7, 1, 1, 2, 11, current_date)")
+            Using hand As New UserHand
+                Dim list As New FrmPositionList
+                Dim win As Form = Host(list)
+                Dim found As Integer
+                hand.Answer(Of frmMatchCand)(Sub(f)
+                    f.cmdSearch.PerformClick()
+                    Application.DoEvents()
+                    found = f.viewSearchCandidate.RowCount
+                    ClickCell(f.grdSearchCandidate, 0, "NAME")
+                    f.cmdShortlist.PerformClick()
+                    f.cmdShortlist.PerformClick()
+                    f.cmdSave.PerformClick()
+                    If f.DialogResult <> DialogResult.OK Then f.Close()
+                End Sub)
+                list.barMatchCand.PerformClick()
+                Dim shown As New List(Of String)
+                For i As Integer = 0 To list.viewShortlisted.RowCount - 1
+                    shown.Add(CStr(list.viewShortlisted.GetRowCellValue(i, "CNAME")).Trim)
+                Next
+                win.Close()
+                Assert.True(hand.Messages.Count = 0, String.Join(" | ", hand.Messages))
+                Assert.Equal(2, found)
+                Assert.Contains("Mr. Cand No1", shown)
+                Assert.Equal(2, shown.Count)
+            End Using
+            Assert.Equal(8, MyCon.ExecuteScalar("select trnno from shortlisted where cntcode=1 and rqclcode=1 and clcode=1 and curstatus=1 and joinflag=0 and sldate=current_date"))
+            Assert.Equal(11, MyCon.ExecuteScalar("select curstatus from shortlisted where cntcode=2 and trnno=7"))
+            Assert.Equal(2, MyCon.ExecuteScalar("select count(*) from shortlisted"))
+                     End Sub)
+    End Sub
 End Class
