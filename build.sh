@@ -5,4 +5,5 @@ set -eo pipefail
 cd "$(dirname "$0")"
 dotnet build EasyRecruit.slnx -c Release -nologo -v q -clp:ErrorsOnly
 runner=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe)
-MONO_IOMAP=all xvfb-run -a mono "$runner" tests/EasyRecruit.Tests/bin/Release/net48/EasyRecruit.Tests.dll -noshadow "$@"
+# Mono keeps the file dialog's last folder under ~/.mono: each test run starts from a home of its own.
+HOME=$(mktemp -d) MONO_IOMAP=all xvfb-run -a mono "$runner" tests/EasyRecruit.Tests/bin/Release/net48/EasyRecruit.Tests.dll -noshadow "$@"

@@ -89,12 +89,13 @@ Public Class MailTests
 
     ' The file dialog the program opens: the user types the file's path and presses Open.
     Private Shared Sub PickFile(ByVal hand As UserHand, ByVal file As String)
-        Answer(Of Form)(hand, Sub(f)
-                                 Dim owner As Object = GetType(CommonDialog).GetNestedType("DialogForm", BindingFlags.NonPublic).GetField("owner", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)
-                                 Dim field = Function(n As String) GetType(FileDialog).GetField(n, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(owner)
-                                 DirectCast(field("fileNameComboBox"), ComboBox).Text = file
-                                 DirectCast(field("openSaveButton"), Button).PerformClick()
-                             End Sub, closeAfter:=False)
+        Dim dialogForm As Type = GetType(CommonDialog).GetNestedType("DialogForm", BindingFlags.NonPublic)
+        hand.Answer(dialogForm, Sub(f)
+                                    Dim owner As Object = dialogForm.GetField("owner", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)
+                                    Dim field = Function(n As String) GetType(FileDialog).GetField(n, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(owner)
+                                    DirectCast(field("fileNameComboBox"), ComboBox).Text = file
+                                    DirectCast(field("openSaveButton"), Button).PerformClick()
+                                End Sub)
     End Sub
 
     ' A click on a control that has no PerformClick (a link label).

@@ -68,12 +68,18 @@ Public Class UserHand
 
     ' The next window of type T that opens gets this answer, once.
     Public Sub Answer(Of T As Form)(ByVal act As Action(Of T))
-        answers.Add(New KeyValuePair(Of Type, Action(Of Form))(GetType(T), Sub(f) act(DirectCast(f, T))))
+        Answer(GetType(T), Sub(f) act(DirectCast(f, T)))
+    End Sub
+
+    ' The next window of this type that opens gets this answer, once.
+    Public Sub Answer(ByVal type As Type, ByVal act As Action(Of Form))
+        answers.Add(New KeyValuePair(Of Type, Action(Of Form))(type, act))
     End Sub
 
     Private Sub Look(ByVal sender As Object, ByVal e As EventArgs)
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-            If Not f.Visible OrElse handled.Contains(f) Then Continue For
+            ' A wait dialog is no window to answer: the program closes it itself.
+            If Not f.Visible OrElse handled.Contains(f) OrElse TypeOf f Is DevExpress.Utils.WaitDialogForm Then Continue For
             If f.GetType.Name = "MessageBoxForm" Then
                 handled.Add(f)
                 Messages.Add(CStr(f.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)))
