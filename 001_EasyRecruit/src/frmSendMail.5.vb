@@ -119,7 +119,7 @@ Partial Public Class frmSendMail
 
                 'Create text body.
                 Dim body As MimeEntity = mimeMessage.MainEntity.ChildEntities.Add()
-                body.ContentType = MediaType_enum.Text_plain
+                body.ContentType = MediaType_enum.Text_html
                 body.ContentTransferEncoding = ContentTransferEncoding_enum.QuotedPrintable
 
                 body.DataText = CType(viewSent.GetRowCellValue(tcount - j, "Body"), String)
