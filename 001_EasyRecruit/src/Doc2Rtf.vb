@@ -22,7 +22,7 @@ Public Class Doc2Rtf
             System.Windows.Forms.Application.DoEvents()
 
             'set the documents directory
-            word_server.ChangeFileOpenDirectory(sInputFile.Substring(0, sInputFile.LastIndexOf(System.IO.Path.DirectorySeparatorChar) + 1))
+            word_server.ChangeFileOpenDirectory(System.IO.Path.GetDirectoryName(sInputFile))
 
             'open the current document from which you need to convert
             word_server.Documents.Open(System.IO.Path.GetFileName(sInputFile))
