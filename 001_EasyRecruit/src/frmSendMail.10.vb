@@ -413,6 +413,11 @@ Partial Public Class frmSendMail
         If viewSentItems.FocusedRowHandle < 0 Then Exit Sub
         PrintHtmlSentitem(viewSentItems.GetRowCellValue(viewSentItems.FocusedRowHandle, "Body"), viewSentItems.GetRowCellValue(viewSentItems.FocusedRowHandle, "To"), Replace(Replace(CStr(viewSentItems.GetRowCellValue(viewSentItems.FocusedRowHandle, "Cc")), "<", ""), ">", ""), Replace(Replace(CStr(viewSentItems.GetRowCellValue(viewSentItems.FocusedRowHandle, "From")), "<", ""), ">", ""), viewSentItems.GetRowCellValue(viewSentItems.FocusedRowHandle, viewSentItems.Columns("Attachment")), viewSentItems.GetRowCellValue(viewSentItems.FocusedRowHandle, viewSentItems.Columns("Time")), viewSentItems.GetRowCellValue(viewSentItems.FocusedRowHandle, viewSentItems.Columns("Subject")))
     End Sub
+    Private Sub BarEmailManager1_Email_Print(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarEmailManager1.Email_Print
+        ' Inbox From and Cc carry "Name <addr>"; the brackets are dropped so the page shows the address.
+        If viewInbox.FocusedRowHandle < 0 Then Exit Sub
+        PrintHtmlSentitem(viewInbox.GetRowCellValue(viewInbox.FocusedRowHandle, "Body"), viewInbox.GetRowCellValue(viewInbox.FocusedRowHandle, "To"), Replace(Replace(CStr(viewInbox.GetRowCellValue(viewInbox.FocusedRowHandle, "Cc")), "<", ""), ">", ""), Replace(Replace(CStr(viewInbox.GetRowCellValue(viewInbox.FocusedRowHandle, "From")), "<", ""), ">", ""), viewInbox.GetRowCellValue(viewInbox.FocusedRowHandle, viewInbox.Columns("Attachment")), viewInbox.GetRowCellValue(viewInbox.FocusedRowHandle, viewInbox.Columns("Time")), viewInbox.GetRowCellValue(viewInbox.FocusedRowHandle, viewInbox.Columns("Subject")))
+    End Sub
     Private Sub PrintHtmlSentitem(ByVal Body As String, ByVal ToAddr As String, ByVal Cc As String, ByVal From As String, ByVal Attachment As String, ByVal Time As String, ByVal subject As String)
         Try
             Dim tempPath As String

@@ -105,6 +105,28 @@ Partial Public Class frmSendMail
             viewInbox_Click(Nothing, Nothing)
         End Try
     End Sub
+    Private Sub viewInbox_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles viewInbox.MouseUp
+        Try
+            Dim hitInfo As New DevExpress.XtraGrid.Views.Grid.ViewInfo.GridHitInfo
+            hitInfo = Me.viewInbox.CalcHitInfo(New System.Drawing.Point(e.X, e.Y))
+
+            ' A right-click on a mail's cell or row indicator opens the Import Resume menu.
+            If (hitInfo.RowHandle >= 0) Then
+                If hitInfo.HitTest.ToString = "RowCell" Or hitInfo.HitTest.ToString = "RowIndicator" Then
+                    If e.Button = Windows.Forms.MouseButtons.Right Then
+                        PopupMenu1.ShowPopup(MousePosition)
+                    End If
+                End If
+            End If
+        Catch ex As Exception
+        End Try
+    End Sub
+    Private Sub viewInbox_RowStyle(ByVal sender As Object, ByVal e As DevExpress.XtraGrid.Views.Grid.RowStyleEventArgs) Handles viewInbox.RowStyle
+        ' Unread mails (Flag "0", as InboxMailsStatus counts them) are drawn bold.
+        If CStr(viewInbox.GetRowCellValue(e.RowHandle, "Flag")) = "0" Then
+            e.Appearance.Font = New System.Drawing.Font(DevExpress.Utils.AppearanceObject.DefaultFont, FontStyle.Bold)
+        End If
+    End Sub
     Private Sub BarButtonItem5_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem5.ItemClick
         Try
             If blnRegister = False Then
@@ -303,6 +325,30 @@ Partial Public Class frmSendMail
     End Sub
     Private Sub linkRemoveAttach_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles linkRemoveAttach.Click
         RemoveAttachement()
+    End Sub
+
+    Private Sub listviewAttachment_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles listviewAttachment.KeyDown
+        If e.KeyCode = Keys.Delete Then RemoveAttachement()
+    End Sub
+
+    ''' <summary>
+    ''' To, Cc and Bcc open the address book in a dialog, as frmClient does. Its ticked addresses
+    ''' ("a@x, b@y, ") join the addresses already typed, without the trailing separator that the
+    ''' send check would refuse.
+    ''' </summary>
+    Private Sub lnkTo_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lnkTo.LinkClicked, lnkCC.LinkClicked, lnkBcc.LinkClicked
+        Dim frmDE As New FrmDialogForm
+        Dim tmpEmail As New frmEmailAddressBook(CType(sender, LinkLabel).Text.TrimEnd(":"c))
+        frmDE.MainPnl.Controls.Add(tmpEmail)
+        frmDE.Text = "Address Book"
+        frmDE.Width = tmpEmail.Width + 5
+        frmDE.Height = tmpEmail.Height + 5
+        tmpEmail.Dock = DockStyle.Fill
+        frmDE.ShowDialog(Mainfrm)
+        txtTo.Text = (txtTo.Text & ", " & QueryString).Trim(" "c, ","c)
+        txtcc.Text = (txtcc.Text & ", " & QueryString1).Trim(" "c, ","c)
+        txtBcc.Text = (txtBcc.Text & ", " & QueryString2).Trim(" "c, ","c)
+        frmDE.Dispose()
     End Sub
 
     Private Sub RemoveAttachement()

@@ -222,6 +222,20 @@ Partial Public Class frmSendMail
         Delete = False
     End Sub
 
+    ' The other folders' toolbar Delete goes through each folder's own delete, as the Delete key
+    ' does; viewSentItems_KeyDown and viewDeletedItems_KeyDown read e.KeyCode before the flag.
+    Private Sub barManagerOutbox_Email_Deleted(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles barManagerOutbox.Email_Deleted
+        viewSent_KeyDown(Nothing, New KeyEventArgs(Keys.Delete))
+    End Sub
+
+    Private Sub barManagerSentItems_Email_Deleted(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles barManagerSentItems.Email_Deleted
+        viewSentItems_KeyDown(Nothing, New KeyEventArgs(Keys.Delete))
+    End Sub
+
+    Private Sub barManagerDeleteItems_Email_Deleted(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles barManagerDeleteItems.Email_Deleted
+        viewDeletedItems_KeyDown(Nothing, New KeyEventArgs(Keys.Delete))
+    End Sub
+
     Private Sub ClearSendMail()
         txtcc.Text = ""
         txtBcc.Text = ""
