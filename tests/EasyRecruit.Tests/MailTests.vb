@@ -116,12 +116,12 @@ Public Class MailTests
     End Function
 
     ' A mail from Ann with an HTML body and an attachment, waiting on the server (in the local Maildir).
-    Private Shared Function WaitingMail(ByVal mark As String) As String
+    Private Shared Function WaitingMail(ByVal mark As String, Optional ByVal attachment As String = "resume.txt", Optional ByVal content As String = Nothing) As String
         Dim raw As String = "From: Ann Lee <ann@example.org>" & vbCrLf & "To: " & Account & vbCrLf & "Subject: Application " & mark & vbCrLf &
             "Date: Mon, 14 Dec 2026 09:30:00 +0000" & vbCrLf & "MIME-Version: 1.0" & vbCrLf & "Content-Type: multipart/mixed; boundary=XX" & vbCrLf & vbCrLf &
             "--XX" & vbCrLf & "Content-Type: text/html; charset=utf-8" & vbCrLf & vbCrLf & "<html><body><p>My <b>resume</b> is attached.</p></body></html>" & vbCrLf &
-            "--XX" & vbCrLf & "Content-Type: application/octet-stream" & vbCrLf & "Content-Disposition: attachment; filename=resume.txt" & vbCrLf &
-            "Content-Transfer-Encoding: base64" & vbCrLf & vbCrLf & Convert.ToBase64String(Text.Encoding.ASCII.GetBytes("Resume of Ann " & mark)) & vbCrLf & "--XX--" & vbCrLf
+            "--XX" & vbCrLf & "Content-Type: application/octet-stream" & vbCrLf & "Content-Disposition: attachment; filename=" & attachment & vbCrLf &
+            "Content-Transfer-Encoding: base64" & vbCrLf & vbCrLf & Convert.ToBase64String(Text.Encoding.ASCII.GetBytes(If(content, "Resume of Ann " & mark))) & vbCrLf & "--XX--" & vbCrLf
         Dim waiting As String = Path.Combine(RecruitBox, "new", mark & ".eml")
         File.WriteAllText(waiting, raw)
         Process.Start("chown", "recruit:recruit " & waiting).WaitForExit()
@@ -140,6 +140,49 @@ Public Class MailTests
         ds.ReadXml(Path.Combine(Application.StartupPath, "Data", Account, "Mail.xml"))
         Return If(ds.Tables.Contains(table), ds.Tables(table), New DataTable)
     End Function
+
+    ' Compose: the user types the recipient, the subject and a bold body, then presses Send.
+    Private Shared Sub SendNew(ByVal mail As frmSendMail, ByVal toAddr As String, ByVal subject As String)
+        mail.barManagerOutbox.barComposeMail.PerformClick()
+        mail.txtTo.Text = toAddr
+        mail.rtbsubject.Text = subject
+        Dim box As RichTextBox = mail.HtmlEditor1.MailEditor.Controls.OfType(Of RichTextBox).Single()
+        box.Text = "Please come at ten."
+        box.SelectAll()
+        mail.HtmlEditor1.iBold.PerformClick()
+        mail.cmdSend.PerformClick()
+    End Sub
+
+    ' The menu that the user's right-click opened: the user clicks its "Import Resume".
+    Private Shared Sub ImportResumeFromMenu(ByVal menu As DevExpress.XtraBars.PopupMenu)
+        Assert.True(menu.GetMenu().Visible)
+        menu.GetMenu().Items.Cast(Of ToolStripItem).Single(Function(i) i.Text = "Import Resume").PerformClick()
+    End Sub
+
+    ' The Import Resume window the program opens: once it shows the resume (its load converts the file while the
+    ' window is already up, at most 10 s), the user scans, marks the address line (Address ▸ Address1) and saves.
+    Private Shared Sub SaveImportedResume(ByVal hand As UserHand)
+        hand.Answer(Of ImportResume)(Sub(f)
+                                         Dim wait As New Timer With {.Interval = 100}
+                                         Dim ticks As Integer = 0
+                                         AddHandler wait.Tick, Sub()
+                                                                   ticks += 1
+                                                                   If Not f.cmdSave.Enabled AndAlso ticks < 100 Then Exit Sub
+                                                                   wait.Dispose()
+                                                                   Try
+                                                                       f.miScan.PerformClick()
+                                                                       f.txtres.Select(Math.Max(0, f.txtres.Text.IndexOf("12 Park Street")), 14)
+                                                                       f.miAdd1.PerformClick()
+                                                                       f.cmdSave.PerformClick()
+                                                                   Catch ex As Exception
+                                                                       If failure Is Nothing Then failure = ex
+                                                                   Finally
+                                                                       If f.Visible Then f.Close()
+                                                                   End Try
+                                                               End Sub
+                                         wait.Start()
+                                     End Sub)
+    End Sub
 
     <Fact>
     Public Sub PreferencesSaveTheAccountAndTestAccountReachesBothServers()
@@ -381,6 +424,188 @@ Public Class MailTests
                                             End Sub)
                          hand.Dispose()
                          Assert.Equal({"letter.txt"}, left)
+                     End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub PrintInTheInboxPrintsTheFocusedMail()
+        UiThread.Run(Sub()
+                         Dim hand As UserHand = SetUp()
+                         Dim mark As String = "K16p-" & Guid.NewGuid.ToString("N").Substring(0, 8)
+                         WaitingMail(mark)
+                         Dim page As String = Path.Combine(Path.GetTempPath(), "test.html")
+                         File.Delete(page)
+                         InSimplyMail(hand, Sub(mail)
+                                                ReceiveAndClick(mail, mark)
+                                                mail.BarEmailManager1.barPrint.PerformClick()
+                                            End Sub)
+                         hand.Dispose()
+                         Dim printed As String = File.ReadAllText(page)
+                         Assert.Contains("<B>From:</B>""Ann Lee"" ann@example.org</SPAN>", printed)
+                         Assert.Contains("<B>Subject:</B>Application " & mark, printed)
+                         Assert.Contains("My <b>resume</b> is attached.", printed)
+                     End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ToolbarDeleteEmptiesOutboxSentItemsAndDeletedItems()
+        UiThread.Run(Sub()
+                         Dim hand As UserHand = SetUp()
+                         Dim mark As String = "K16d-" & Guid.NewGuid.ToString("N").Substring(0, 8)
+                         hand.MessageAnswer = DialogResult.Yes
+                         Dim moved As Integer
+                         InSimplyMail(hand, Sub(mail)
+                                                SendNew(mail, "noone@easyrecruit.test", "Offer " & mark)
+                                                SendNew(mail, Account, "Interview " & mark)
+                                                mail.xtratabMailManagement.SelectedTabPageIndex = 3
+                                                mail.barManagerOutbox.barDeleted.PerformClick()
+                                                mail.xtratabMailManagement.SelectedTabPageIndex = 4
+                                                mail.barManagerSentItems.barDeleted.PerformClick()
+                                                mail.xtratabMailManagement.SelectedTabPageIndex = 5
+                                                moved = mail.viewDeletedItems.RowCount
+                                                mail.barManagerDeleteItems.barDeleted.PerformClick()
+                                            End Sub)
+                         hand.Dispose()
+                         Assert.Equal({Message("A140"), Message("A96"), Message("A76")}, hand.Messages)
+                         Assert.Equal(2, moved)
+                         Assert.Equal(0, Store("Outbox").Rows.Count)
+                         Assert.Equal(0, Store("SentItem").Rows.Count)
+                         Assert.Equal(1, Store("DeletedItems").Rows.Count)
+                     End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub DelInTheAttachmentListRemovesTheSelectedFile()
+        UiThread.Run(Sub()
+                         Dim hand As UserHand = SetUp()
+                         Dim cv As String = Path.Combine(Path.GetTempPath(), "k16" & Guid.NewGuid.ToString("N") & ".txt")
+                         File.WriteAllText(cv, "cv")
+                         Dim left As Integer = -1
+                         InSimplyMail(hand, Sub(mail)
+                                                mail.barManagerOutbox.barComposeMail.PerformClick()
+                                                PickFile(hand, cv)
+                                                Click(mail.linkAddAttach)
+                                                mail.listviewAttachment.Items(0).Selected = True
+                                                GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(mail.listviewAttachment, {New KeyEventArgs(Keys.Delete)})
+                                                left = mail.listviewAttachment.Items.Count
+                                            End Sub)
+                         hand.Dispose()
+                         Assert.Equal(0, left)
+                     End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ToCcAndBccPickedFromTheAddressBookAreSentTo()
+        UiThread.Run(Sub()
+                         Dim hand As UserHand = SetUp()
+                         Dim mark As String = "K16a-" & Guid.NewGuid.ToString("N").Substring(0, 8)
+                         MyCon.ExecuteNonQuery("insert into contactmaster (cid, refid, fname, email, cflag) values (1, 0, 'Ann', 'recruit@easyrecruit.test', 1)")
+                         MyCon.ExecuteNonQuery("insert into contactmaster (cid, refid, fname, email, cflag) values (2, 0, 'Ben', 'recruit@mail.easyrecruit.test', 1)")
+                         MyCon.ExecuteNonQuery("insert into contactmaster (cid, refid, fname, email, cflag) values (3, 0, 'Cal', 'recruit@localhost.localdomain', 1)")
+                         hand.Messages.Clear()
+                         InSimplyMail(hand, Sub(mail)
+                                                mail.barManagerOutbox.barComposeMail.PerformClick()
+                                                ' The user ticks Ann in the To column, Ben in Cc and Cal in Bcc, then OK.
+                                                Answer(Of FrmDialogForm)(hand, Sub(d)
+                                                                                   Dim book As frmEmailAddressBook = DirectCast(d.MainPnl.Controls(0), frmEmailAddressBook)
+                                                                                   book.viewAddressBook.SetRowCellValue(0, "TO1", 1)
+                                                                                   book.viewAddressBook.SetRowCellValue(1, "CC", 1)
+                                                                                   book.viewAddressBook.SetRowCellValue(2, "BCC", 1)
+                                                                                   Click(book.cmdOK)
+                                                                               End Sub)
+                                                GetType(LinkLabel).GetMethod("OnLinkClicked", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(mail.lnkCC, {New LinkLabelLinkClickedEventArgs(mail.lnkCC.Links(0))})
+                                                mail.rtbsubject.Text = "Interview " & mark
+                                                mail.cmdSend.PerformClick()
+                                            End Sub)
+                         hand.Dispose()
+                         Assert.Equal({Message("A96")}, hand.Messages)
+                         Dim mails As List(Of String) = Delivered(RecruitBox, "Interview " & mark, 3)
+                         Assert.Equal({"recruit@easyrecruit.test", "recruit@localhost.localdomain", "recruit@mail.easyrecruit.test"},
+                                      mails.Select(Function(m) Text.RegularExpressions.Regex.Match(m, "X-Original-To: (\S+)").Groups(1).Value).OrderBy(Function(s) s).ToArray())
+                         Assert.All(mails, Sub(m) Assert.Contains("Cc: recruit@mail.easyrecruit.test", m))
+                     End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ImportResumeFromAMailAndFromAnAttachmentMakesCandidates()
+        UiThread.Run(Sub()
+                         Dim hand As UserHand = SetUp()
+                         Dim mark As String = "K16r-" & Guid.NewGuid.ToString("N").Substring(0, 8)
+                         WaitingMail(mark & "a", "asha.doc", ResumeEditorInstallerTests.ResumeRtf)
+                         WaitingMail(mark & "b", "ravi.doc", ResumeEditorInstallerTests.ResumeRtf.Replace("Asha Verma", "Ravi Kumar").Replace("asha.verma", "ravi.kumar"))
+                         hand.Messages.Clear()
+                         ' Started as the user starts it (the import form takes the date format that the start reads).
+                         ProgramFolder.InMainWindow(hand, Sub(main)
+                                                main.tbcmdSimplyMail.PerformClick()
+                                                Dim mail = DirectCast(main.ctlMain.XtraTabControl1.SelectedTabPage.Controls(0), frmSendMail)
+                                                ' Right-click on Asha's mail ▸ Import Resume.
+                                                ReceiveAndClick(mail, mark & "a")
+                                                SaveImportedResume(hand)
+                                                VacancyInterviewInvoiceTests.ClickCell(mail.gridInbox, mail.viewInbox.FocusedRowHandle, "Subject", button:=MouseButtons.Right)
+                                                ImportResumeFromMenu(mail.PopupMenu1)
+                                                ' Back in Simply Mail: right-click on Ravi's attachment ▸ Import Resume.
+                                                Mainfrm.tbcmdSimplyMail.PerformClick()
+                                                ReceiveAndClick(mail, mark & "b")
+                                                SaveImportedResume(hand)
+                                                mail.listAttachmentInbox.SelectedIndex = 0
+                                                GetType(Control).GetMethod("OnMouseUp", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(mail.listAttachmentInbox, {New MouseEventArgs(MouseButtons.Right, 1, 5, 5, 0)})
+                                                ImportResumeFromMenu(mail.popupAttachInbox)
+                                            End Sub)
+                         Rethrow()
+                         hand.Dispose()
+                         Assert.Empty(hand.Messages)
+                         Assert.Equal(1, MyCon.ExecuteScalar("select count(*) from candidate where fname='Asha' and email1='asha.verma@mail.test'"))
+                         Assert.Equal(1, MyCon.ExecuteScalar("select count(*) from candidate where fname='Ravi' and email1='ravi.kumar@mail.test'"))
+                     End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub UnreadMailsAreBoldInTheInbox()
+        UiThread.Run(Sub()
+                         Dim hand As UserHand = SetUp()
+                         Dim mark As String = "K16b-" & Guid.NewGuid.ToString("N").Substring(0, 8)
+                         WaitingMail(mark & "a")
+                         WaitingMail(mark & "b")
+                         Dim bold As New List(Of Boolean)
+                         InSimplyMail(hand, Sub(mail)
+                                                ReceiveAndClick(mail, mark & "a")
+                                                ' The grid formats the Subject cell of each row as it paints it.
+                                                Dim dgv As DataGridView = VacancyInterviewInvoiceTests.FindGrid(mail.gridInbox)
+                                                For Each m In {mark & "a", mark & "b"}
+                                                    Dim row As Integer = Enumerable.Range(0, mail.viewInbox.RowCount).Single(Function(h) CStr(mail.viewInbox.GetRowCellValue(h, "Subject")) = "Application " & m)
+                                                    Dim e As New DataGridViewCellFormattingEventArgs(mail.viewInbox.Columns.IndexOf(mail.viewInbox.Columns("Subject")), row, "", GetType(String), New DataGridViewCellStyle)
+                                                    GetType(DataGridView).GetMethod("OnCellFormatting", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(dgv, {e})
+                                                    bold.Add(e.CellStyle.Font IsNot Nothing AndAlso e.CellStyle.Font.Bold)
+                                                Next
+                                            End Sub)
+                         hand.Dispose()
+                         Assert.Equal({False, True}, bold)
+                     End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SendAllSendsAnOutboxMailAsHtml()
+        UiThread.Run(Sub()
+                         Dim hand As UserHand = SetUp()
+                         Dim mark As String = "K16s-" & Guid.NewGuid.ToString("N").Substring(0, 8)
+                         ' No server answers on the SMTP port the user first typed, so the mail waits in the Outbox.
+                         InPreferences(hand, Sub(f)
+                                                 f.txtSmtpPort.Text = "2525"
+                                                 f.cmdApply.PerformClick()
+                                             End Sub)
+                         InSimplyMail(hand, Sub(mail) SendNew(mail, Account, "Offer " & mark))
+                         InPreferences(hand, Sub(f) f.cmdApply.PerformClick())
+                         hand.Messages.Clear()
+                         InSimplyMail(hand, Sub(mail)
+                                                mail.xtratabMailManagement.SelectedTabPageIndex = 3
+                                                mail.barManagerOutbox.barSubSend.PerformClick()
+                                            End Sub)
+                         hand.Dispose()
+                         Assert.Empty(hand.Messages)
+                         Assert.Equal(0, Store("Outbox").Rows.Count)
+                         Dim sent As String = Delivered(RecruitBox, "Subject: Offer " & mark, 1).Single()
+                         Assert.Contains("Content-Type: text/html", sent)
+                         Assert.Matches(New Text.RegularExpressions.Regex("<(b|strong)>Please come at ten\.</(b|strong)>", Text.RegularExpressions.RegexOptions.IgnoreCase), sent)
                      End Sub)
     End Sub
 End Class

@@ -5,7 +5,7 @@ Imports System.Text.RegularExpressions
 ' Resume import (Candidates ▸ Import Resume) and the mail composer's toolbar jobs. (The installer's trial start is covered by StartTests.)
 <Collection("start")>
 Public Class ResumeEditorInstallerTests
-    Private Const ResumeRtf As String = "{\rtf1\ansi{\fonttbl{\f0 Arial;}}\f0 Curriculum Vitae\par Name: Asha Verma\par 12 Park Street, Mumbai, Maharashtra, India\par " &
+    Friend Const ResumeRtf As String = "{\rtf1\ansi{\fonttbl{\f0 Arial;}}\f0 Curriculum Vitae\par Name: Asha Verma\par 12 Park Street, Mumbai, Maharashtra, India\par " &
         "Phone: 022 2345 6789\par Mobile: 98765 43210\par Email: asha.verma@mail.test\par Date of Birth: 12 March 1985\par Female, Single\par Skills: VB.NET, SQL\par}"
 
     ' Starts the program in a fresh folder as a user does (licence dialog: continue the trial; login

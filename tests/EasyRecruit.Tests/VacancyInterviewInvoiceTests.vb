@@ -65,7 +65,7 @@ Public Class VacancyInterviewInvoiceTests
     End Sub
 
     ' The user clicks (or double-clicks) the cell of a grid row in the given column.
-    Private Shared Sub ClickCell(ByVal grid As GridControl, ByVal row As Integer, ByVal field As String, Optional ByVal twice As Boolean = False, Optional ByVal button As MouseButtons = MouseButtons.Left)
+    Friend Shared Sub ClickCell(ByVal grid As GridControl, ByVal row As Integer, ByVal field As String, Optional ByVal twice As Boolean = False, Optional ByVal button As MouseButtons = MouseButtons.Left)
         Dim view = CType(grid.MainView, Views.Grid.GridView)
         Dim dgv As DataGridView = FindGrid(grid)
         Dim r = dgv.GetCellDisplayRectangle(view.Columns.IndexOf(view.Columns(field)), row, False)
@@ -98,7 +98,7 @@ Public Class VacancyInterviewInvoiceTests
         Return text
     End Function
 
-    Private Shared Function FindGrid(ByVal c As Control) As DataGridView
+    Friend Shared Function FindGrid(ByVal c As Control) As DataGridView
         For Each child As Control In c.Controls
             If TypeOf child Is DataGridView Then Return CType(child, DataGridView)
             Dim found = FindGrid(child)
