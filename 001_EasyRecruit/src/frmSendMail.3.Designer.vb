@@ -1109,7 +1109,7 @@ Partial Class frmSendMail
         Me.lnkCC.TabIndex = 0
         Me.lnkCC.TabStop = True
         Me.lnkCC.Text = "Cc:"
-        Me.lnkCC.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.lnkCC.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
         'txtTo
         '
@@ -1150,7 +1150,7 @@ Partial Class frmSendMail
         Me.lnkTo.TabIndex = 0
         Me.lnkTo.TabStop = True
         Me.lnkTo.Text = "To:"
-        Me.lnkTo.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.lnkTo.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
         'Label4
         '
@@ -1169,7 +1169,7 @@ Partial Class frmSendMail
         Me.lnkBcc.TabIndex = 0
         Me.lnkBcc.TabStop = True
         Me.lnkBcc.Text = "Bcc:"
-        Me.lnkBcc.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.lnkBcc.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
         'txtBcc
         '
