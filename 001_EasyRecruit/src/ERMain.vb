@@ -418,7 +418,7 @@ Public Class ERMain
                 proc.Kill()
             End If
         Next
-        System.Diagnostics.Process.Start(ApplicationPath & "/ERHelp.chm")
+        ShellOpen(ApplicationPath & "/ERHelp.chm")
     End Sub
 
     Private Sub ERMain_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
@@ -430,7 +430,7 @@ Public Class ERMain
 
     Private Sub miBuyOnline_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles miBuyOnline.ItemClick
         Try
-            Process.Start("http://www.shop.example/")
+            ShellOpen("http://www.shop.example/")
         Catch ex As Exception
             MsgBox(ex.ToString)
         End Try

@@ -590,9 +590,8 @@ L0:
         Dim sFileName As String = ResumePath & viewCand.GetRowCellValue(viewCand.FocusedRowHandle, "Code".ToUpper) & ".rtf"
         Dim a As New System.IO.FileInfo(sFileName)
         If a.Exists Then
-            ' Process.Start is Shared, so the call works through the unassigned process field. It
-            ' opens the file with its associated program.
-            process.Start(sFileName)
+            ' Opens the file with its associated program.
+            ShellOpen(sFileName)
         Else
             MyCon.InformationMessage(Message("A75"), MessageBoxIcon.Information, MessageBoxButtons.OK, MessageBoxDefaultButton.Button1)
         End If

@@ -892,6 +892,13 @@ Module MainModule
         View.OptionsView.ShowGroupPanel = False
     End Sub
 
+    ' Opens a file or an address with the program that the desktop gives it, as the Windows shell does.
+    ' Mono's Process.Start runs programs only, so elsewhere the desktop's opener, xdg-open, is handed the path.
+    Public Function ShellOpen(ByVal target As String) As Process
+        If Environment.OSVersion.Platform <> PlatformID.Unix Then Return Process.Start(target)
+        Return Process.Start("xdg-open", """" & target.Replace("\", "/") & """")
+    End Function
+
     Public Sub ViewAttachment(ByVal mydata() As Byte, ByVal strname As String)
         Try
             Dim strFile As String = System.IO.Path.Combine(System.IO.Path.GetTempPath, System.IO.Path.GetFileName(strname))
@@ -900,7 +907,7 @@ Module MainModule
             Application.DoEvents()
             strm.Close()
             Application.DoEvents()
-            System.Diagnostics.Process.Start(strFile)
+            ShellOpen(strFile)
             Application.DoEvents()
         Catch ex As Exception
             MyCon.InformationMessage(Message("A136"), MessageBoxIcon.Information)

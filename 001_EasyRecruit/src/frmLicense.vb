@@ -301,7 +301,7 @@ Public Class frmLicense
 
     Private Sub HyperLinkEdit1_OpenLink(ByVal sender As Object, ByVal e As DevExpress.XtraEditors.Controls.OpenLinkEventArgs) Handles HyperLinkEdit1.OpenLink
         If File.Exists(Application.StartupPath & "\license.txt") Then
-            Process.Start(Application.StartupPath & "\license.txt")
+            ShellOpen(Application.StartupPath & "\license.txt")
         Else
             MyCon.InformationMessage(Message("A158"), MessageBoxIcon.Information, MessageBoxButtons.OK, MessageBoxDefaultButton.Button2)
         End If

@@ -284,11 +284,18 @@ Namespace DevExpress.XtraPrinting
                                                    idx = Math.Max(0, doc.PrinterSettings.FromPage - 1) : last = Math.Min(Pages.Count, doc.PrinterSettings.ToPage)
                                                End If
                                            End Sub
+                ' Mono's printer Graphics places and clips text in the wrong unit, so each page is drawn on a
+                ' 200 dpi picture, as the preview draws it, and the picture is printed.
                 AddHandler doc.PrintPage, Sub(s, e)
-                                              Dim g = e.Graphics
-                                              g.PageUnit = GraphicsUnit.Display
-                                              g.TranslateTransform(-e.PageSettings.HardMarginX, -e.PageSettings.HardMarginY)
-                                              Pages(idx).Draw(g, idx + 1, Pages.Count)
+                                              Dim p = Pages(idx)
+                                              Using bmp As New Bitmap(CInt(p.PageSize.Width * 2), CInt(p.PageSize.Height * 2))
+                                                  Using g = Graphics.FromImage(bmp)
+                                                      g.ScaleTransform(2, 2)
+                                                      p.Draw(g, idx + 1, Pages.Count)
+                                                  End Using
+                                                  e.Graphics.PageUnit = GraphicsUnit.Display
+                                                  e.Graphics.DrawImage(bmp, -e.PageSettings.HardMarginX, -e.PageSettings.HardMarginY, p.PageSize.Width, p.PageSize.Height)
+                                              End Using
                                               idx += 1
                                               e.HasMorePages = idx < last
                                           End Sub

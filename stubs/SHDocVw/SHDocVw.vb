@@ -73,20 +73,27 @@ Namespace SHDocVw
             End Try
         End Sub
 
-        ' One page of text lines, each word-wrapped to the margin width.
+        ' One page of text lines, each word-wrapped to the margin width. Mono's printer Graphics places and
+        ' clips text in the wrong unit, so the page is drawn on a 200 dpi picture and the picture is printed.
         Private Sub PrintPage(ByVal sender As Object, ByVal e As PrintPageEventArgs)
-            Using f As New Font("Arial", 10)
-                Dim area As RectangleF = e.MarginBounds
-                Dim y = area.Top
-                Dim fmt As New StringFormat With {.Trimming = StringTrimming.Word}
-                Do While lineNo < lines.Length
-                    Dim t = If(lines(lineNo) = "", " ", lines(lineNo).Replace(vbTab, "    "))
-                    Dim h = e.Graphics.MeasureString(t, f, CInt(area.Width), fmt).Height
-                    If y + h > area.Bottom AndAlso y > area.Top Then Exit Do
-                    e.Graphics.DrawString(t, f, Brushes.Black, New RectangleF(area.Left, y, area.Width, h), fmt)
-                    y += h
-                    lineNo += 1
-                Loop
+            Using f As New Font("Arial", 10), bmp As New Bitmap(e.PageBounds.Width * 2, e.PageBounds.Height * 2)
+                Using g = Graphics.FromImage(bmp)
+                    g.Clear(Color.White)
+                    g.ScaleTransform(2, 2)
+                    Dim area As RectangleF = e.MarginBounds
+                    Dim y = area.Top
+                    Dim fmt As New StringFormat With {.Trimming = StringTrimming.Word}
+                    Do While lineNo < lines.Length
+                        Dim t = If(lines(lineNo) = "", " ", lines(lineNo).Replace(vbTab, "    "))
+                        Dim h = g.MeasureString(t, f, CInt(area.Width), fmt).Height
+                        If y + h > area.Bottom AndAlso y > area.Top Then Exit Do
+                        g.DrawString(t, f, Brushes.Black, New RectangleF(area.Left, y, area.Width, h), fmt)
+                        y += h
+                        lineNo += 1
+                    Loop
+                End Using
+                e.Graphics.PageUnit = GraphicsUnit.Display
+                e.Graphics.DrawImage(bmp, -e.PageSettings.HardMarginX, -e.PageSettings.HardMarginY, e.PageBounds.Width, e.PageBounds.Height)
                 e.HasMorePages = lineNo < lines.Length
             End Using
         End Sub

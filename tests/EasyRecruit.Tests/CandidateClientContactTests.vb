@@ -97,14 +97,18 @@ Public Class CandidateClientContactTests
         Throw New Exception(field & " " & value.ToString & " not listed")
     End Sub
 
-    ' The user clicks a button, first bringing up the tab page it sits on.
-    Private Sub Click(ByVal b As Button)
-        Dim c As Control = b
+    ' The user brings up the tab pages a control sits on.
+    Private Sub ShowPages(ByVal c As Control)
         While c IsNot Nothing
             Dim page = TryCast(c, DevExpress.XtraTab.XtraTabPage)
             If page IsNot Nothing Then DirectCast(page.Parent, DevExpress.XtraTab.XtraTabControl).SelectedTabPage = page
             c = c.Parent
         End While
+    End Sub
+
+    ' The user clicks a button, first bringing up the tab page it sits on.
+    Private Sub Click(ByVal b As Button)
+        ShowPages(b)
         b.Focus()
         b.PerformClick()
     End Sub
@@ -567,6 +571,39 @@ Public Class CandidateClientContactTests
                    End Sub)
             Assert.Equal({Message("A161"), Message("A161")}, hand.Messages)
             Assert.Equal(0, dialogs)
+                     End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TheResumeAndAContractAttachmentAreHandedToTheDesktop()
+        UiThread.Run(Sub()
+            Dim dir As String = ProgramFolder.Fresh()
+            ProgramFolder.Connect()
+            NewCandidate(1, "Bob", "Ray")
+            NewClient(1, "Acme", "Jane Doe")
+            MyCon.ExecuteNonQuery("insert into client_contract (trnno, clcode, contrsign, contrstdt, contrendt, remark, attachnm, attachment) values (1, 1, 201, '2031-01-01', '2031-12-31', 'Framework', 'terms.txt', x'7465726D73')")
+            Directory.CreateDirectory(Path.Combine(dir, "Data", "Resumes"))
+            File.WriteAllText(Path.Combine(dir, "Data", "Resumes", "1.rtf"), "{\rtf1 cv\par}")
+            Using opener As New DesktopOpener
+                InMain(Sub(main)
+                           main.tbcmdCandidate.PerformClick()
+                           Tab(Of FrmCandidateList)(main).cmdOpenResume.PerformClick()
+                           main.tbcmdCompany.PerformClick()
+                           ' In the client's Contracts grid, the user clicks the Attachment cell.
+                           InDialog(Of frmClient)(Sub(c)
+                                                      ShowPages(c.grdContract)
+                                                      Dim dgv As DataGridView = c.grdContract.Controls.OfType(Of Control).SelectMany(Function(x) x.Controls.OfType(Of DataGridView)).First()
+                                                      Dim cell As DataGridViewCell = dgv.Rows(0).Cells.Cast(Of DataGridViewCell).First(Function(x) x.OwningColumn.HeaderText = "Attachment")
+                                                      dgv.CurrentCell = cell
+                                                      Dim r As Rectangle = dgv.GetCellDisplayRectangle(cell.ColumnIndex, 0, False)
+                                                      dgv.GetType.GetMethod("OnMouseUp", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(dgv, {New MouseEventArgs(MouseButtons.Left, 1, r.X + 2, r.Y + 2, 0)})
+                                                  End Sub)
+                           DoubleClickRow(Tab(Of frmClientMain)(main).grdClient, 0)
+                       End Sub)
+                Assert.Equal({dir & "/Data/Resumes/1.rtf", Path.Combine(Path.GetTempPath, "terms.txt")}, opener.Opened(2))
+            End Using
+            NoMessages()
+            Assert.Equal("terms", File.ReadAllText(Path.Combine(Path.GetTempPath, "terms.txt")))
                      End Sub)
     End Sub
 

@@ -88,6 +88,35 @@ Public Class StartTests
     End Sub
 
     <Fact>
+    Public Sub TheLicenceTermsHelpAndBuyOnlineAreHandedToTheDesktop()
+        UiThread.Run(Sub()
+            Dim dir As String = ProgramFolder.Fresh()
+            ' The licence terms as the build ships them, in the folder of the program that runs (here the test runner).
+            Dim terms As String = Path.Combine(Application.StartupPath, "license.txt")
+            File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "license.txt"), terms, True)
+            Using opener As New DesktopOpener, hand As New UserHand
+                ' The licence dialog's "I have read and agree to the license terms." link, double-clicked.
+                hand.Answer(Of frmLicense)(Sub(f)
+                                               Dim link As Control = f.HyperLinkEdit1.Controls(0)
+                                               link.GetType.GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(link, {EventArgs.Empty})
+                                               f.cmdContinue.PerformClick()
+                                           End Sub)
+                ProgramFolder.InMainWindow(hand, Sub(main)
+                                                     main.miHelp.PerformClick()
+                                                     ' F1 once that opener has ended (the help looks through every process).
+                                                     opener.Opened(2)
+                                                     Threading.Thread.Sleep(500)
+                                                     main.GetType.GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(main, {New KeyEventArgs(Keys.F1)})
+                                                     main.miBuyOnline.PerformClick()
+                                                 End Sub)
+                File.Delete(terms)
+                Assert.Equal({terms, dir & "/ERHelp.chm", dir & "/ERHelp.chm", "http://www.shop.example/"}.OrderBy(Function(x) x), opener.Opened(4).OrderBy(Function(x) x))
+                Assert.Empty(hand.Messages)
+            End Using
+                     End Sub)
+    End Sub
+
+    <Fact>
     Public Sub OverTheCandidateLimitTheLicenceDialogSaysSo()
         UiThread.Run(Sub()
             ProgramFolder.Fresh()

@@ -51,6 +51,34 @@ Public Module ProgramFolder
     End Sub
 End Module
 
+' Test helper: the desktop's opener, xdg-open, stood in for by a script that notes each path or address it is handed.
+Public Class DesktopOpener
+    Implements IDisposable
+    Private ReadOnly dir As String = Path.Combine(Path.GetTempPath(), "xo" & Guid.NewGuid.ToString("N"))
+    Private ReadOnly oldPath As String = Environment.GetEnvironmentVariable("PATH")
+
+    Public Sub New()
+        Directory.CreateDirectory(dir)
+        File.WriteAllText(Path.Combine(dir, "xdg-open"), "#!/bin/sh" & vbLf & "echo ""$1"" >> """ & dir & "/opened""" & vbLf)
+        Process.Start("chmod", "+x """ & dir & "/xdg-open""").WaitForExit()
+        Environment.SetEnvironmentVariable("PATH", dir & ":" & oldPath)
+    End Sub
+
+    ' What the opener was handed, once count entries have come (or 5 s have passed).
+    Public Function Opened(ByVal count As Integer) As String()
+        Dim log As String = Path.Combine(dir, "opened")
+        For i As Integer = 1 To 50
+            If File.Exists(log) AndAlso File.ReadAllLines(log).Length >= count Then Exit For
+            Threading.Thread.Sleep(100)
+        Next
+        Return If(File.Exists(log), File.ReadAllLines(log), New String() {})
+    End Function
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Environment.SetEnvironmentVariable("PATH", oldPath)
+    End Sub
+End Class
+
 Public Class UserHand
     Implements IDisposable
     Private ReadOnly ticker As New Timer With {.Interval = 200}
