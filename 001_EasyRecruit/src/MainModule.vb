@@ -404,6 +404,8 @@ Module MainModule
     Public Function ERRunning() As Boolean
         Try
             Dim pcs As Process() = Process.GetProcessesByName(Process.GetCurrentProcess.ProcessName)
+            ' Mono lists another copy as "mono-sgen", with the program's file on its command line.
+            pcs = pcs.Concat(Process.GetProcessesByName("mono-sgen").Where(Function(p) File.ReadAllText("/proc/" & p.Id & "/cmdline").Contains(Path.GetFileName([Assembly].GetExecutingAssembly.Location)))).ToArray()
             If UBound(pcs, 1) > 0 Then
                 ERRunning = True
             Else
