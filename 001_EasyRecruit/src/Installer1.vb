@@ -169,12 +169,10 @@ Public Class Installer1
     Sub Applocation()
         Try
             appPath = System.Reflection.Assembly.GetExecutingAssembly().Location
-            ' Proper case changes only letter case, and Windows paths still resolve. The AppPath
-            ' stored in the registry ends up in this casing.
-            appPath = StrConv(appPath, VbStrConv.ProperCase)
-            ' The trailing backslash is kept, for example "C:\Program Files\App\X.Dll" becomes
+            ' The path keeps its letter case: Mono's file calls tell "Net48" from "net48".
+            ' The trailing separator is kept, for example "C:\Program Files\App\X.dll" becomes
             ' "C:\Program Files\App\", so file names are appended directly.
-            appPath = appPath.Substring(0, appPath.LastIndexOf("\") + 1)
+            appPath = appPath.Substring(0, appPath.LastIndexOf(System.IO.Path.DirectorySeparatorChar) + 1)
         Catch ex As Exception
         End Try
     End Sub
