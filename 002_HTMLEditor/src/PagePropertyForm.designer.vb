@@ -25,7 +25,7 @@ Partial Class PagePropertyForm
     Friend WithEvents Label4 As System.Windows.Forms.Label
     Friend WithEvents bInsert As DevExpress.XtraEditors.SimpleButton
     Friend WithEvents bCancel As DevExpress.XtraEditors.SimpleButton
-    Friend WithEvents ntop As DevExpress.XtraEditors.SpinEdit
+    Public WithEvents ntop As DevExpress.XtraEditors.SpinEdit
     Friend WithEvents nLeft As DevExpress.XtraEditors.SpinEdit
     Friend WithEvents nright As DevExpress.XtraEditors.SpinEdit
     Friend WithEvents nBottom As DevExpress.XtraEditors.SpinEdit
