@@ -2,7 +2,8 @@ Imports System.Drawing
 Imports System.Reflection
 Imports System.Text.RegularExpressions
 
-' Resume import (Candidates ▸ Import Resume) and the mail composer's toolbar jobs. (The installer's trial start is covered by StartTests.)
+' Resume import (Candidates ▸ Import Resume), the mail composer's toolbar jobs, and install/uninstall on a copy of
+' the program. (The installer's trial start is covered by StartTests.)
 <Collection("start")>
 Public Class ResumeEditorInstallerTests
     Private Const ResumeRtf As String = "{\rtf1\ansi{\fonttbl{\f0 Arial;}}\f0 Curriculum Vitae\par Name: Asha Verma\par 12 Park Street, Mumbai, Maharashtra, India\par " &
@@ -98,6 +99,33 @@ Public Class ResumeEditorInstallerTests
             Assert.Equal(1, MyCon.ExecuteScalar("select count(*) from candidate_resume"))
                      End Sub)
     End Sub
+    ' Installer1 as the README runs it, from a fresh copy of the program: AppPath and the shortcuts name that
+    ' copy's file and the default login is shown; Uninstall removes the shortcuts and empties the copy's Data.
+    <Fact>
+    Public Sub InstallPointsTheShortcutsAtTheProgramAndUninstallRemovesThemAndItsData()
+        UiThread.Run(Sub()
+            Dim dir As String = ProgramFolder.Fresh()
+            Dim exe As String = Path.Combine(dir, "Easy Recruit.exe")
+            File.Copy(GetType(Installer1).Assembly.Location, exe)
+            Dim setup = DirectCast(Assembly.LoadFile(exe).CreateInstance("EasyRecruit.Installer1"), System.Configuration.Install.Installer)
+            setup.Context = New System.Configuration.Install.InstallContext()
+            Dim desktop As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Desktop), ComTitle & ".lnk")
+            Dim menu As String = "/" & ComTitle & "/" & ComTitle & ".lnk"
+            Directory.CreateDirectory(Path.GetDirectoryName(desktop))
+            Using hand As New UserHand
+                setup.Install(New Hashtable)
+                Assert.StartsWith("Default user-name=admin and default password=admin.", hand.Messages.Single())
+            End Using
+            Assert.Equal(dir & "/", Microsoft.Win32.Registry.LocalMachine.OpenSubKey("Software\SYSERDK").GetValue("AppPath"))
+            Assert.Contains("Target=" & exe, File.ReadAllLines(desktop))
+            Assert.Contains("Target=" & exe, File.ReadAllLines(menu))
+            setup.Uninstall(Nothing)
+            Assert.False(File.Exists(desktop))
+            Assert.False(File.Exists(menu))
+            Assert.Empty(Directory.GetFileSystemEntries(Path.Combine(dir, "Data")))
+                     End Sub)
+    End Sub
+
     ' The compose editor, hosted as frmSendMail hosts HtmlEditor1 (docked in a panel of a shown window).
     Private Shared Sub InComposer(ByVal work As Action(Of TelteVex.HTMLEditor))
         Using host As New Form With {.Width = 900, .Height = 400}, ed As New TelteVex.HTMLEditor With {.Dock = DockStyle.Fill}

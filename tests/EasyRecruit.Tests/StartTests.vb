@@ -63,6 +63,31 @@ Public Class StartTests
                      End Sub)
     End Sub
 
+    ' A second start while the program runs (both as "mono Easy Recruit.exe" in one folder) ends at once,
+    ' quietly, and the first copy stays up.
+    <Fact>
+    Public Sub ASecondStartEndsQuietlyWhileTheFirstRuns()
+        UiThread.Run(Sub()
+            Dim dir As String = ProgramFolder.Fresh()
+            For Each f As String In Directory.GetFiles(AppDomain.CurrentDomain.BaseDirectory).Where(Function(n) n.EndsWith(".dll") OrElse n.Contains("Easy Recruit.exe"))
+                File.Copy(f, Path.Combine(dir, Path.GetFileName(f)))
+            Next
+            Dim program As New ProcessStartInfo("mono", """Easy Recruit.exe""") With {.WorkingDirectory = dir, .UseShellExecute = False}
+            Dim first As Process = Process.Start(program), second As Process = Nothing
+            Try
+                Threading.Thread.Sleep(3000)
+                second = Process.Start(program)
+                Assert.True(second.WaitForExit(30000), "The second start is still running")
+                Assert.Equal(0, second.ExitCode)
+                Assert.False(first.HasExited)
+            Finally
+                For Each p As Process In {first, second}
+                    If p IsNot Nothing AndAlso Not p.HasExited Then p.Kill()
+                Next
+            End Try
+                     End Sub)
+    End Sub
+
     <Fact>
     Public Sub WrongPasswordIsRefused()
         UiThread.Run(Sub()
