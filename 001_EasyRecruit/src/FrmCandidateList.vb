@@ -498,11 +498,11 @@ L0:
             ' above; for example, handle 5 becomes 4.
             getno = IIf(viewCand.RowCount > 1, viewCand.FocusedRowHandle - 1, 0)
             ' This is a soft delete. The row stays with DFlag = 0, so ShowGridGen no longer lists
-            ' it, but the unregistered count still includes it. The contactmaster rows for the
-            ' code are removed outright.
+            ' it, but the unregistered count still includes it. The candidate's own contactmaster
+            ' row (CFLAG 2) is removed outright.
             sql = "UPDATE CANDIDATE SET DFlag = 0 WHERE (CntCode = " & viewCand.GetRowCellValue(viewCand.FocusedRowHandle, "Code".ToUpper) & ")"
             MyCon.ExecuteNonQuery(sql)
-            sql = "delete from contactmaster where refid= " & viewCand.GetRowCellValue(viewCand.FocusedRowHandle, "Code".ToUpper) & ""
+            sql = "delete from contactmaster where refid= " & viewCand.GetRowCellValue(viewCand.FocusedRowHandle, "Code".ToUpper) & " and cflag = 2"
             MyCon.ExecuteNonQuery(sql)
             ChangeInCandidate = True
             ClearAll()

@@ -642,10 +642,13 @@ Namespace DevExpress.XtraGrid.Views.Grid
             For Each dcol As DataColumn In cols
                 list.Add(New GridColumn With {.FieldName = dcol.ColumnName, .Caption = dcol.ColumnName, .visIdx = list.Count})
             Next
+            Dim filtered = Columns.Any(Function(c) c.FilterText <> "")
             sortCol = Nothing : focusCol = Nothing
             Columns.ReplaceAll(list)
             needReset = True : dirty = True
             EnsureRows()
+            ' The old columns' filter went with them: the view says so, as for any filter change.
+            If filtered Then RaiseEvent ColumnFilterChanged(Me, EventArgs.Empty)
         End Sub
 
         ' Called after columns were added or removed: renumbers visible columns and rebuilds the grid's columns.

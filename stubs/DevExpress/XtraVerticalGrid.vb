@@ -237,7 +237,8 @@ Namespace DevExpress.XtraVerticalGrid
             End If
             Dim ed = repo.CreateEditor()
             ed.Dock = DockStyle.Fill
-            If p.ReadOnly AndAlso p.RowEdit IsNot Nothing Then ed.Enabled = False
+            ' A read-only row's own editor is shown disabled; a hyperlink stays live, as a read-only link still opens.
+            If p.ReadOnly AndAlso p.RowEdit IsNot Nothing AndAlso Not TypeOf ed Is HyperLinkEdit Then ed.Enabled = False
             ed.EditValue = p.Value
             AddHandler ed.EditValueChanged, Sub() If Not r.Showing Then p.SetValue(ed.EditValue)
             AddHandler ed.Enter, Sub() SetFocused(r)

@@ -228,7 +228,8 @@ Public Class CandidateClientContactTests
             ProgramFolder.Connect()
             NewCandidate(1, "Bob", "Ray")
             NewCandidate(2, "Cy", "Fox")
-            MyCon.ExecuteNonQuery("insert into client (clcode, clname, dflag) values (1, 'Acme', 1)")
+            ' Client 1's contact person has the same REFID as candidate 1.
+            NewClient(1, "Acme", "Jane Doe")
             MyCon.ExecuteNonQuery("insert into vacancy (rqpcode, clcode, rqposition, dflag) values (1, 1, 'Clerk', 1)")
             MyCon.ExecuteNonQuery("insert into shortlisted (trnno, clcode, rqclcode, cntcode, curstatus) values (1, 1, 1, 2, 1)")
             InMain(Sub(main)
@@ -246,8 +247,37 @@ Public Class CandidateClientContactTests
                    End Sub)
             Assert.Equal({Message("A124"), Message("A97")}, hand.Messages)
             Assert.Equal(0, MyCon.ExecuteScalar("select dflag from candidate where cntcode=1"))
-            Assert.Equal(0, MyCon.ExecuteScalar("select count(*) from contactmaster where refid=1"))
+            Assert.Equal(0, MyCon.ExecuteScalar("select count(*) from contactmaster where refid=1 and cflag=2"))
+            Assert.Equal("Jane Doe", MyCon.ExecuteScalar("select fname from contactmaster where refid=1 and cflag=0"))
             Assert.Equal(1, MyCon.ExecuteScalar("select dflag from candidate where cntcode=2"))
+                     End Sub)
+    End Sub
+
+    ' Candidate Information: a click on the (read-only) e-mail link opens Simply Mail addressed to the candidate.
+    <Fact>
+    Public Sub TheEmailLinkInACandidatesDetailsOpensAMailToThem()
+        UiThread.Run(Sub()
+            ProgramFolder.Fresh()
+            ProgramFolder.Connect()
+            MyCon.ExecuteNonQuery("insert into emailsetting (smtpserver, pop3server, userid, email, psw, pop3port, smtpport, leaveonserver, usesmarthost, yourname) " &
+                                  "values ('127.0.0.1', '127.0.0.1', 'recruit', 'me@agency.test', '" & StringSecurity("recruit", SecurityMethod.EncryptString) & "', 110, 25, 0, 1, 'Recruit')")
+            NewCandidate(1, "Bob", "Ray")
+            InMain(Sub(main)
+                       main.tbcmdCandidate.PerformClick()
+                       Dim list As FrmCandidateList = Tab(Of FrmCandidateList)(main)
+                       list.XtraTabControl1.SelectedTabPage = list.XtraTabPage2
+                       Dim look As New Queue(Of Control)({list.vgrdUser}), link As DevExpress.XtraEditors.HyperLinkEdit = Nothing
+                       While link Is Nothing
+                           Dim c As Control = look.Dequeue()
+                           link = TryCast(c, DevExpress.XtraEditors.HyperLinkEdit)
+                           For Each k As Control In c.Controls : look.Enqueue(k) : Next
+                       End While
+                       ' The user clicks the link's text; a disabled editor takes no click.
+                       Dim box As TextBox = link.Controls.OfType(Of TextBox).Single()
+                       If box.CanSelect Then box.GetType.GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(box, {EventArgs.Empty})
+                       Assert.Equal("bob@mail.test", Tab(Of frmSendMail)(main).txtTo.Text)
+                   End Sub)
+            NoMessages()
                      End Sub)
     End Sub
 
@@ -402,8 +432,11 @@ Public Class CandidateClientContactTests
                        Assert.Equal("London", list.txtCity.Properties.Value)
                        Assert.Equal("Jane Doe", list.viewContact.GetRowCellValue(0, "FNAME"))
                        NewClient(2, "Initech", "Tom Hill")
+                       ' Refresh drops the filter typed in the list, and the total follows.
+                       list.viewClient.SetRowCellValue(DevExpress.XtraGrid.GridControl.AutoFilterRowHandle, "CLNAME", "Ac")
                        list.cmdReset.PerformClick()
                        Assert.Equal(2, list.viewClient.RowCount)
+                       Assert.Equal("Total Clients:  2", list.lblTotal.Text)
                    End Sub)
             NoMessages()
                      End Sub)
