@@ -107,6 +107,28 @@ Public Class DifferentDatabase
             mycmd.Dispose()
         End Try
     End Function
+    ' The same two with the values as named parameters (@NAME) of the SQL, in the open transaction.
+    Public Function ExecuteScalar(ByVal sSQLQuery As String, ByVal ParamArray Params() As FbParameter)
+        Using mycmd As FbCommand = NewCommand(sSQLQuery, Params)
+            Return mycmd.ExecuteScalar()
+        End Using
+    End Function
+    Public Function ExecuteNonQuery(ByVal sSQLQuery As String, ByVal ParamArray Params() As FbParameter)
+        Try
+            Using mycmd As FbCommand = NewCommand(sSQLQuery, Params)
+                mycmd.ExecuteNonQuery()
+            End Using
+        Catch ex As Exception
+            MyCon.InformationMessage(ex.Message)
+        End Try
+    End Function
+    Private Function NewCommand(ByVal sSQLQuery As String, ByVal Params() As FbParameter) As FbCommand
+        NewCommand = New FbCommand(sSQLQuery, mConnection)
+        If blnTran = True Then
+            NewCommand.Transaction = mytran
+        End If
+        NewCommand.Parameters.AddRange(CType(Params, Array))
+    End Function
     Public Sub FillDataset(ByRef sDs As DataSet, ByVal sSQLQuery As String, ByVal sTableAlias As String)
         Dim mycmd As FbDataAdapter
 

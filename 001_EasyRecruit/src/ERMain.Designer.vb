@@ -197,7 +197,7 @@ Partial Class ERMain
         '
         'popupTools
         '
-        Me.popupTools.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.miPref, True)})
+        Me.popupTools.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.miImportResume), New DevExpress.XtraBars.LinkPersistInfo(Me.miPref, True)})
         Me.popupTools.Manager = Me.BarManager1
         Me.popupTools.Name = "popupTools"
         '

@@ -29,6 +29,16 @@ Partial Public Class ImportResume
         blnmove = False
     End Sub
 
+    ''' <summary>
+    ''' The Insert key puts the selected text into the focused row, as the Insert item does (Ctrl+Insert
+    ''' is that item's own shortcut and is left to it).
+    ''' </summary>
+    Private Sub txtres_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtres.KeyUp
+        If e.KeyCode = Keys.Insert AndAlso Not e.Control AndAlso txtres.SelectedText.Length > 0 Then
+            miInsert_ItemClick(Nothing, Nothing)
+        End If
+    End Sub
+
     Private Sub VGrid_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles VGrid.DragEnter
         e.Effect = DragDropEffects.Copy
     End Sub

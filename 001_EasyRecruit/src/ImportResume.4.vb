@@ -7,6 +7,7 @@ Imports System.io
 Imports DevExpress.XtraBars
 Imports DevExpress.XtraEditors
 Imports System.Text.RegularExpressions
+Imports FirebirdSql.Data.FirebirdClient
 Partial Public Class ImportResume
     Inherits DevExpress.XtraEditors.XtraForm
 
@@ -207,9 +208,9 @@ Partial Public Class ImportResume
     Private Function CandidateExist() As Double
         Dim SqlStr As String
         Dim dummy As Object
-        SqlStr = "Select CntCode From CANDIDATE Where UPPER(FNAME) = '" & ReplaceStr(FirstName.Properties.Value).ToUpper & "' And  UPPER(LNAME) = '" & ReplaceStr(LastName.Properties.Value).ToUpper & "' And UPPER(EMAIL1) = '" & ReplaceStr(Email.Properties.Value).ToUpper _
-        & "' And  DOB = '" & Format(CDate(DOB.Properties.Value), "yyyy/MM/dd") & "' "
-        dummy = MyCon.ExecuteScalar(SqlStr)
+        SqlStr = "Select CntCode From CANDIDATE Where UPPER(FNAME) = @FNAME And  UPPER(LNAME) = @LNAME And UPPER(EMAIL1) = @EMAIL And  DOB = @DOB "
+        dummy = MyCon.ExecuteScalar(SqlStr, New FbParameter("@FNAME", Trim(FirstName.Properties.Value).ToUpper), New FbParameter("@LNAME", Trim(LastName.Properties.Value).ToUpper), _
+                                    New FbParameter("@EMAIL", Trim(Email.Properties.Value).ToUpper), New FbParameter("@DOB", CDate(DOB.Properties.Value).Date))
         If Not IsNothing(dummy) AndAlso Val(dummy) <> 0 Then
             If MyCon.InformationMessage(Message("A117"), MessageBoxIcon.Question, MessageBoxButtons.YesNo, MessageBoxDefaultButton.Button2) = DialogResult.Yes Then
                 Return CDbl(dummy)
@@ -233,11 +234,11 @@ Partial Public Class ImportResume
         Dim LkCodes(3) As Double
         Dim LkCode As Object
         For I = 0 To 3
-            LkCode = MyCon.ExecuteScalar("Select Code From MISCMST Where CatCode = '" & LkCats(I) & "' And UPPER(Name) = '" & ReplaceStr(LkRows(I).Properties.Value).ToUpper & "' Order By Flag Desc")
+            LkCode = MyCon.ExecuteScalar("Select Code From MISCMST Where CatCode = @CATCODE And UPPER(Name) = @NAME Order By Flag Desc", New FbParameter("@CATCODE", LkCats(I)), New FbParameter("@NAME", Trim(LkRows(I).Properties.Value).ToUpper))
             If IsNothing(LkCode) OrElse IsDBNull(LkCode) Then
                 LkCode = MyCon.GetMaximumFromDatabase("MISCMST", "Code")
                 If Val(LkCode) <= 9 Then LkCode = 10
-                MyCon.ExecuteNonQuery("INSERT INTO MISCMST(CATCODE,NAME,CODE,FLAG) VALUES('" & LkCats(I) & "','" & ReplaceStr(LkRows(I).Properties.Value) & "'," & Val(LkCode) & ",1)")
+                MyCon.ExecuteNonQuery("INSERT INTO MISCMST(CATCODE,NAME,CODE,FLAG) VALUES(@CATCODE,@NAME,@CODE,1)", New FbParameter("@CATCODE", LkCats(I)), New FbParameter("@NAME", Trim(LkRows(I).Properties.Value)), New FbParameter("@CODE", Val(LkCode)))
             End If
             LkCodes(I) = Val(LkCode)
         Next
@@ -252,27 +253,27 @@ Partial Public Class ImportResume
         SrcFile = RTFResumePath & CurPos & ".rtf"
         If IO.File.Exists(SrcFile) Then IO.File.Copy(SrcFile, ResFile, True)
 
-        Exist = Val(MyCon.ExecuteScalar("Select Count(*) From CANDIDATE Where CntCode = " & ID)) > 0
+        Exist = Val(MyCon.ExecuteScalar("Select Count(*) From CANDIDATE Where CntCode = @ID", New FbParameter("@ID", ID))) > 0
+        Dim Prms() As FbParameter = {New FbParameter("@ID", ID), New FbParameter("@PREFIX", Trim(Prefix.Properties.Value)), New FbParameter("@FNAME", Trim(FirstName.Properties.Value)), _
+            New FbParameter("@LNAME", Trim(LastName.Properties.Value)), New FbParameter("@DOB", CDate(DOB.Properties.Value).Date), New FbParameter("@GENDER", Trim(Gender.Properties.Value)), _
+            New FbParameter("@MARITAL", Trim(maritalStatus.Properties.Value)), New FbParameter("@ADD1", Trim(Add1.Properties.Value)), New FbParameter("@ADD2", Trim(Add2.Properties.Value)), _
+            New FbParameter("@ADD3", Trim(Add3.Properties.Value)), New FbParameter("@CITY", LkCodes(0)), New FbParameter("@STATE", LkCodes(1)), New FbParameter("@PIN", Trim(Zip.Properties.Value)), _
+            New FbParameter("@COUNTRY", LkCodes(2)), New FbParameter("@HPHONE", Trim(Hphone.Properties.Value)), New FbParameter("@OPHONE", Trim(OPhone.Properties.Value)), _
+            New FbParameter("@MOBILE", Trim(Mobile.Properties.Value)), New FbParameter("@EMAIL", Trim(Email.Properties.Value)), New FbParameter("@CROSSREF", CrossRef), _
+            New FbParameter("@RESUMEPATH", ResFile), New FbParameter("@TOTEXP", Trim(TotExp.Properties.Value)), New FbParameter("@SKILLS", Trim(Skills.Properties.Value)), New FbParameter("@POSLVL", LkCodes(3))}
         If Not Exist Then
             s = "INSERT INTO CANDIDATE (CntCode,Prefix,FName,LNAME,DOB,Gender,MaritalStatus,CAdd1,CAdd2,CAdd3,CCity,CState, " & _
             " CPincode,CCountry,HPhone1,OPhone1,Mobile1,email1,CrossRef,RecDate,Status,ResumePath,TotExpYr,PrtCTC,EXPCTC,DFLAG,mname,cposlvl) " & _
-            " VALUES (" & ID & ",'" & ReplaceStr(Prefix.Properties.Value) & "', " & _
-            " '" & ReplaceStr(FirstName.Properties.Value) & "', '" & ReplaceStr(LastName.Properties.Value) & "' , " & _
-            " '" & Format(CDate(DOB.Properties.Value), "yyyy-MM-dd") & "','" & ReplaceStr(Gender.Properties.Value) & "', " & _
-            " '" & ReplaceStr(maritalStatus.Properties.Value) & "','" & ReplaceStr(Add1.Properties.Value) & "','" & ReplaceStr(Add2.Properties.Value) & "', " & _
-            " '" & ReplaceStr(Add3.Properties.Value) & "'," & LkCodes(0) & "," & LkCodes(1) & ",'" & ReplaceStr(Zip.Properties.Value) & "', " & _
-            " " & LkCodes(2) & ",'" & ReplaceStr(Hphone.Properties.Value) & "','" & ReplaceStr(OPhone.Properties.Value) & "','" & ReplaceStr(Mobile.Properties.Value) & "', " & _
-            " '" & ReplaceStr(Email.Properties.Value) & "','" & ReplaceStr(CrossRef) & "','" & Format(Now.Date, "yyyy-MM-dd") & "', 'Available', " & _
-            " '" & ReplaceStr(ResFile) & "','" & ReplaceStr(TotExp.Properties.Value) & "',0,0,1, '" & ReplaceStr(Skills.Properties.Value) & "'," & LkCodes(3) & " )"
+            " VALUES (@ID,@PREFIX,@FNAME,@LNAME,@DOB,@GENDER,@MARITAL,@ADD1,@ADD2,@ADD3,@CITY,@STATE,@PIN,@COUNTRY,@HPHONE,@OPHONE,@MOBILE, " & _
+            " @EMAIL,@CROSSREF,CURRENT_DATE,'Available',@RESUMEPATH,@TOTEXP,0,0,1,@SKILLS,@POSLVL)"
         Else
             ' Registration date, status and salaries are not on this form and stay as they are.
-            s = "UPDATE CANDIDATE SET Prefix = '" & ReplaceStr(Prefix.Properties.Value) & "', FName = '" & ReplaceStr(FirstName.Properties.Value) & "',  LNAME = '" & ReplaceStr(LastName.Properties.Value) & "' , DOB = '" & Format(CDate(DOB.Properties.Value), "yyyy/MM/dd") & "'," & _
-            " Gender = '" & ReplaceStr(Gender.Properties.Value) & "', MaritalStatus = '" & ReplaceStr(maritalStatus.Properties.Value) & "',  CAdd1 = '" & ReplaceStr(Add1.Properties.Value) & "', CAdd2 = '" & ReplaceStr(Add2.Properties.Value) & "', CAdd3 = '" & ReplaceStr(Add3.Properties.Value) & "',  CCity = " & LkCodes(0) & ", CState = " & LkCodes(1) & ", CPincode = '" & ReplaceStr(Zip.Properties.Value) & "',  CCountry = " & LkCodes(2) & ", HPhone1 = '" & ReplaceStr(Hphone.Properties.Value) & "', OPhone1 = '" & ReplaceStr(OPhone.Properties.Value) & "', " & _
-            " Mobile1 = '" & ReplaceStr(Mobile.Properties.Value) & "', email1 = '" & ReplaceStr(Email.Properties.Value) & "', CrossRef = '" & ReplaceStr(CrossRef) & "', " & _
-            " ResumePath = '" & ReplaceStr(ResFile) & "',  TotExpYr= '" & ReplaceStr(TotExp.Properties.Value) & "', DFLAG = 1, mname='" & ReplaceStr(Skills.Properties.Value) & "',cposlvl=" & LkCodes(3) & " WHERE (CntCode = " & ID & ")"
-            MyCon.ExecuteNonQuery("Delete From CONTACTMASTER Where REFID = " & ID & " And CFLAG = 2 ")
+            s = "UPDATE CANDIDATE SET Prefix = @PREFIX, FName = @FNAME, LNAME = @LNAME, DOB = @DOB, Gender = @GENDER, MaritalStatus = @MARITAL, CAdd1 = @ADD1, CAdd2 = @ADD2, CAdd3 = @ADD3, " & _
+            " CCity = @CITY, CState = @STATE, CPincode = @PIN, CCountry = @COUNTRY, HPhone1 = @HPHONE, OPhone1 = @OPHONE, Mobile1 = @MOBILE, email1 = @EMAIL, CrossRef = @CROSSREF, " & _
+            " ResumePath = @RESUMEPATH, TotExpYr = @TOTEXP, DFLAG = 1, mname = @SKILLS, cposlvl = @POSLVL WHERE (CntCode = @ID)"
+            MyCon.ExecuteNonQuery("Delete From CONTACTMASTER Where REFID = @ID And CFLAG = 2 ", New FbParameter("@ID", ID))
         End If
-        MyCon.ExecuteNonQuery(s)
+        MyCon.ExecuteNonQuery(s, Prms)
 
         ' The candidate's contact entry, replaced on update as frmCandidate does.
         If Val(TotExp.Properties.Value) = 0 Then
@@ -280,16 +281,16 @@ Partial Public Class ImportResume
         Else
             Status = "Experienced"
         End If
-        S1 = "INSERT INTO CONTACTMASTER (CID,REFID,FNAME,LNAME,CONTACTNO,EMAIL,CFLAG,MOBILE) " & _
-        " VALUES ( " & MyCon.GetMaximumFromDatabase("CONTACTMASTER", "CID") & "," & ID & ",  '" & ReplaceStr(Trim(FirstName.Properties.Value) & " " & Trim(LastName.Properties.Value)) & "', '" & Status & "','" & ReplaceStr(Hphone.Properties.Value) & "',  '" & ReplaceStr(Email.Properties.Value) & "',2,'" & ReplaceStr(Mobile.Properties.Value) & "')"
-        MyCon.ExecuteNonQuery(S1)
+        S1 = "INSERT INTO CONTACTMASTER (CID,REFID,FNAME,LNAME,CONTACTNO,EMAIL,CFLAG,MOBILE) VALUES (@CID,@ID,@NAME,@STATUS,@HPHONE,@EMAIL,2,@MOBILE)"
+        MyCon.ExecuteNonQuery(S1, New FbParameter("@CID", MyCon.GetMaximumFromDatabase("CONTACTMASTER", "CID")), New FbParameter("@ID", ID), _
+                              New FbParameter("@NAME", Trim(Trim(FirstName.Properties.Value) & " " & Trim(LastName.Properties.Value))), New FbParameter("@STATUS", Status), _
+                              New FbParameter("@HPHONE", Trim(Hphone.Properties.Value)), New FbParameter("@EMAIL", Trim(Email.Properties.Value)), New FbParameter("@MOBILE", Trim(Mobile.Properties.Value)))
         ChangeInContacts = True
 
         ' Searchable résumé text, upper-cased like the other forms store it.
-        s = " DELETE FROM CANDIDATE_RESUME WHERE(CntCode = " & ID & ")"
-        MyCon.ExecuteNonQuery(s)
-        s = " INSERT INTO CANDIDATE_RESUME (CntCode, ResText, UpedDT, TRNNO) VALUES   (" & ID & ",'" & Replace(txtres.Text.ToUpper(), "'", "''") & "',  '" & Format(Now.Date, "yyyy/MM/dd") & "'," & MyCon.GetMaximumFromDatabase("CANDIDATE_RESUME", "TRNNO") & ")"
-        MyCon.ExecuteNonQuery(s)
+        MyCon.ExecuteNonQuery(" DELETE FROM CANDIDATE_RESUME WHERE(CntCode = @ID)", New FbParameter("@ID", ID))
+        s = " INSERT INTO CANDIDATE_RESUME (CntCode, ResText, UpedDT, TRNNO) VALUES (@ID, @RESTEXT, CURRENT_DATE, @TRNNO)"
+        MyCon.ExecuteNonQuery(s, New FbParameter("@ID", ID), New FbParameter("@RESTEXT", txtres.Text.ToUpper()), New FbParameter("@TRNNO", MyCon.GetMaximumFromDatabase("CANDIDATE_RESUME", "TRNNO")))
 
         EduExpHashTable.Clear()
         EduExpHashTable.Add("CODE", ID)

@@ -167,7 +167,7 @@ Partial Public Class frmExtractResume
             '-----------------------------------------------------------
             'Directory Checking
             '-----------------------------------------------------------
-            DirInfo = New System.IO.DirectoryInfo(ResumePath)
+            DirInfo = New System.IO.DirectoryInfo(MainModule.ResumePath)
             If DirInfo.Exists = False Then
                 DirInfo.Create()
             End If
@@ -181,11 +181,11 @@ Partial Public Class frmExtractResume
                 'Resume File Saving
                 '-----------------------------------------------------------
                 If txtResumePath.Text.Trim <> EMPTYSTR Then
-                    If File.Exists(ApplicationPath & " \Data\Resumes\" & TCandCode & ".rtf") = True Then
-                        File.Delete(ApplicationPath & " \Data\Resumes\" & TCandCode & ".rtf")
+                    If File.Exists(ApplicationPath & "\Data\Resumes\" & TCandCode & ".rtf") = True Then
+                        File.Delete(ApplicationPath & "\Data\Resumes\" & TCandCode & ".rtf")
                     End If
 
-                    File.Copy(System.IO.Path.GetTempPath & "tempER.rtf", ApplicationPath & " \Data\Resumes\" & TCandCode & ".rtf")
+                    File.Copy(System.IO.Path.GetTempPath & "ERIR\tempER.rtf", ApplicationPath & "\Data\Resumes\" & TCandCode & ".rtf")
                     RTFResumePath = ApplicationPath & "\Data\Resumes\" & TCandCode & ".rtf"
                 End If
 
@@ -221,10 +221,10 @@ Partial Public Class frmExtractResume
                 'Resume File saving
                 '-----------------------------------------------------------
                 If EditResumePath <> txtResumePath.Text Then
-                    If File.Exists(ApplicationPath & " \Data\Resumes\" & TCandCode & ".rtf") = True Then
-                        File.Delete(ApplicationPath & " \Data\Resumes\" & TCandCode & ".rtf")
+                    If File.Exists(ApplicationPath & "\Data\Resumes\" & TCandCode & ".rtf") = True Then
+                        File.Delete(ApplicationPath & "\Data\Resumes\" & TCandCode & ".rtf")
                     End If
-                    File.Copy(System.IO.Path.GetTempPath & "tempER.rtf", ApplicationPath & " \Data\Resumes\" & TCandCode & ".rtf")
+                    File.Copy(System.IO.Path.GetTempPath & "ERIR\tempER.rtf", ApplicationPath & "\Data\Resumes\" & TCandCode & ".rtf")
                     RTFResumePath = ApplicationPath & "\Data\Resumes\" & TCandCode & ".rtf"
                 Else
                     RTFResumePath = EditResumePath

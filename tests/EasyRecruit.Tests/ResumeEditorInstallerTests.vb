@@ -16,22 +16,28 @@ Public Class ResumeEditorInstallerTests
     End Sub
 
     ' The user picks a file in Mono's open-file dialog.
-    Private Shared Sub ChooseFile(ByVal dialogForm As Form, ByVal file As String)
+    Friend Shared Sub ChooseFile(ByVal dialogForm As Form, ByVal file As String)
         Dim flags As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
         Dim dlg As Object = dialogForm.GetType.GetField("owner", flags).GetValue(dialogForm)
         DirectCast(GetType(FileDialog).GetField("fileNameComboBox", flags).GetValue(dlg), ComboBox).Text = file
         DirectCast(GetType(FileDialog).GetField("openSaveButton", flags).GetValue(dlg), Button).PerformClick()
     End Sub
 
-    ' Candidates ▸ Import Resume: Browse to the file, Scan, mark the address line (Address ▸ Address1), Save.
-    Private Shared Sub ImportResumeFile(ByVal hand As UserHand, ByVal list As FrmCandidateList, ByVal file As String)
+    ' Candidates ▸ Import Resume: Browse to the file, Scan, mark the address line (Address ▸ Address1, or with the
+    ' Address1 row focused, the Insert key), Save.
+    Private Shared Sub ImportResumeFile(ByVal hand As UserHand, ByVal list As FrmCandidateList, ByVal file As String, Optional ByVal insertKey As Boolean = False)
         hand.Answer(Of ImportResume)(Sub(f)
                                          Try
                                              hand.Answer(Of Form)(Sub(d) ChooseFile(d, file))
                                              f.miBrowse.PerformClick()
                                              f.miScan.PerformClick()
                                              f.txtres.Select(Math.Max(0, f.txtres.Text.IndexOf("12 Park Street")), 14)
-                                             f.miAdd1.PerformClick()
+                                             If insertKey Then
+                                                 f.VGrid.FocusedRow = f.Add1
+                                                 GetType(Control).GetMethod("OnKeyUp", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f.txtres, {New KeyEventArgs(Keys.Insert)})
+                                             Else
+                                                 f.miAdd1.PerformClick()
+                                             End If
                                              f.cmdSave.PerformClick()
                                          Finally
                                              If f.Visible Then f.Close()
@@ -98,6 +104,60 @@ Public Class ResumeEditorInstallerTests
             Assert.Equal(1, MyCon.ExecuteScalar("select count(*) from candidate_resume"))
                      End Sub)
     End Sub
+    <Fact>
+    Public Sub TheInsertKeyPutsTheSelectedTextInTheFocusedRow()
+        UiThread.Run(Sub()
+            Using hand As New UserHand
+                InMainWindow(hand, Sub(main)
+                                       main.tbcmdCandidate.PerformClick()
+                                       ImportResumeFile(hand, DirectCast(main.ctlMain.XtraTabControl1.SelectedTabPage.Controls(0), FrmCandidateList), ResumeOnDisk(), True)
+                                   End Sub)
+                Assert.Empty(hand.Messages)
+            End Using
+            Assert.Equal("12 Park Street", MyCon.ExecuteScalar("select cadd1 from candidate where fname='Asha' and lname='Verma'"))
+                     End Sub)
+    End Sub
+
+    ' Tools ▸ Import Resume (frmExtractResume): the user picks the file, completes the form and saves; the candidate
+    ' is made with the resume copied under Data\Resumes.
+    <Fact>
+    Public Sub ImportResumeFromTheToolsMenuMakesTheCandidate()
+        UiThread.Run(Sub()
+            Using hand As New UserHand
+                InMainWindow(hand, Sub(main)
+                                       Dim pick = Sub(box As Control, name As String)
+                                                      hand.Answer(Of frmPopUp)(Sub(p)
+                                                                                   For i As Integer = 0 To p.viewPopup.RowCount - 1
+                                                                                       If CStr(p.viewPopup.GetRowCellValue(i, p.viewPopup.Columns(1))) = name Then p.viewPopup.FocusedRowHandle = i
+                                                                                   Next
+                                                                                   p.cmdOK.PerformClick()
+                                                                               End Sub)
+                                                      box.GetType.GetMethod("OnDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(box, {EventArgs.Empty})
+                                                  End Sub
+                                       hand.Answer(Of Form)(Sub(d) ChooseFile(d, ResumeOnDisk()))
+                                       hand.Answer(Of FrmDialogForm)(Sub(f)
+                                                                         Dim x = DirectCast(f.MainPnl.Controls(0), frmExtractResume)
+                                                                         x.txtAdd1.Text = "12 Park Street"
+                                                                         pick(x.txtCity1, "London")
+                                                                         x.lstWorkType.SetItemChecked(2, True)
+                                                                         pick(x.txtPosLvl, "Middle Management")
+                                                                         x.txtExperience.Text = "5"
+                                                                         x.cmdSave.PerformClick()
+                                                                         If f.Visible Then f.Close()
+                                                                     End Sub)
+                                       main.popupTools.GetMenu().Items.Cast(Of ToolStripItem).Single(Function(i) i.Text = "Import Resume").PerformClick()
+                                   End Sub)
+                Assert.Empty(hand.Messages)
+            End Using
+            Dim code As Integer = MyCon.ExecuteScalar("select cntcode from candidate where fname='Asha' and lname='Verma' and dflag=1")
+            Assert.Equal(ApplicationPath & "\Data\Resumes\" & code & ".rtf", MyCon.ExecuteScalar("select resumepath from candidate where cntcode=" & code))
+            Using box As New RichTextBox
+                box.LoadFile(Path.Combine(ApplicationPath, "Data", "Resumes", code & ".rtf"))
+                Assert.Contains("Date of Birth: 12 March 1985", box.Text)
+            End Using
+                     End Sub)
+    End Sub
+
     ' The compose editor, hosted as frmSendMail hosts HtmlEditor1 (docked in a panel of a shown window).
     Private Shared Sub InComposer(ByVal work As Action(Of TelteVex.HTMLEditor))
         Using host As New Form With {.Width = 900, .Height = 400}, ed As New TelteVex.HTMLEditor With {.Dock = DockStyle.Fill}
