@@ -75,6 +75,27 @@ Public Class CalendarMasterPreferenceTests
                      End Sub)
     End Sub
 
+    ' Masters > City > Import: the names under the header in column A of Sheet1 of a .xls and of a .xlsx join the list.
+    <Fact>
+    Public Sub CityNamesAreImportedFromExcelWorkbooks()
+        UiThread.Run(Sub()
+            Dim hand = InMain(Sub(main, h)
+                main.miCity.PerformClick()
+                Dim m = Shown(Of FrmMasterEntry)(main)
+                Dim before = m.viewMaster.RowCount
+                For Each book In {"cities.xls", "cities.xlsx"}
+                    h.Answer(Of Form)(Sub(d) ResumeEditorInstallerTests.ChooseFile(d, Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Excel", book)))
+                    m.bar_Import.PerformClick()
+                Next
+                ' What the reading left behind is finalized while the program runs on.
+                GC.Collect() : GC.WaitForPendingFinalizers()
+                Assert.Equal(before + 4, m.viewMaster.RowCount)
+            End Sub)
+            Assert.Equal({"2 record(s) imported.", "2 record(s) imported."}, hand.Messages)
+            Assert.Equal(4, Count("select count(*) from miscmst where catcode='STCT' and flag=1 and name in ('Avalon', 'Brigadoon', 'Camelot', 'Lilliput')"))
+                     End Sub)
+    End Sub
+
     <Fact>
     Public Sub ANameAlreadyInTheListIsRefused()
         UiThread.Run(Sub()
