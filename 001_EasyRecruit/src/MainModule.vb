@@ -404,6 +404,8 @@ Module MainModule
     Public Function ERRunning() As Boolean
         Try
             Dim pcs As Process() = Process.GetProcessesByName(Process.GetCurrentProcess.ProcessName)
+            ' Mono lists another copy as "mono-sgen", with the program's file on its command line.
+            pcs = pcs.Concat(Process.GetProcessesByName("mono-sgen").Where(Function(p) File.ReadAllText("/proc/" & p.Id & "/cmdline").Contains(Path.GetFileName([Assembly].GetExecutingAssembly.Location)))).ToArray()
             If UBound(pcs, 1) > 0 Then
                 ERRunning = True
             Else
@@ -892,6 +894,13 @@ Module MainModule
         View.OptionsView.ShowGroupPanel = False
     End Sub
 
+    ' Opens a file or an address with the program that the desktop gives it, as the Windows shell does.
+    ' Mono's Process.Start runs programs only, so elsewhere the desktop's opener, xdg-open, is handed the path.
+    Public Function ShellOpen(ByVal target As String) As Process
+        If Environment.OSVersion.Platform <> PlatformID.Unix Then Return Process.Start(target)
+        Return Process.Start("xdg-open", """" & target.Replace("\", "/") & """")
+    End Function
+
     Public Sub ViewAttachment(ByVal mydata() As Byte, ByVal strname As String)
         Try
             Dim strFile As String = System.IO.Path.Combine(System.IO.Path.GetTempPath, System.IO.Path.GetFileName(strname))
@@ -900,7 +909,7 @@ Module MainModule
             Application.DoEvents()
             strm.Close()
             Application.DoEvents()
-            System.Diagnostics.Process.Start(strFile)
+            ShellOpen(strFile)
             Application.DoEvents()
         Catch ex As Exception
             MyCon.InformationMessage(Message("A136"), MessageBoxIcon.Information)

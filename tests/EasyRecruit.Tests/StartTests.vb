@@ -63,6 +63,31 @@ Public Class StartTests
                      End Sub)
     End Sub
 
+    ' A second start while the program runs (both as "mono Easy Recruit.exe" in one folder) ends at once,
+    ' quietly, and the first copy stays up.
+    <Fact>
+    Public Sub ASecondStartEndsQuietlyWhileTheFirstRuns()
+        UiThread.Run(Sub()
+            Dim dir As String = ProgramFolder.Fresh()
+            For Each f As String In Directory.GetFiles(AppDomain.CurrentDomain.BaseDirectory).Where(Function(n) n.EndsWith(".dll") OrElse n.Contains("Easy Recruit.exe"))
+                File.Copy(f, Path.Combine(dir, Path.GetFileName(f)))
+            Next
+            Dim program As New ProcessStartInfo("mono", """Easy Recruit.exe""") With {.WorkingDirectory = dir, .UseShellExecute = False}
+            Dim first As Process = Process.Start(program), second As Process = Nothing
+            Try
+                Threading.Thread.Sleep(3000)
+                second = Process.Start(program)
+                Assert.True(second.WaitForExit(30000), "The second start is still running")
+                Assert.Equal(0, second.ExitCode)
+                Assert.False(first.HasExited)
+            Finally
+                For Each p As Process In {first, second}
+                    If p IsNot Nothing AndAlso Not p.HasExited Then p.Kill()
+                Next
+            End Try
+                     End Sub)
+    End Sub
+
     <Fact>
     Public Sub WrongPasswordIsRefused()
         UiThread.Run(Sub()
@@ -84,6 +109,35 @@ Public Class StartTests
             Assert.Equal(1, MyCon.ExecuteScalar("select count(*) from datemaster where active_flag=1"))
             Assert.Equal(MyCon.ExecuteScalar("select skinnm from currentskin where id=1"), CurrentSkin)
             Assert.False(String.IsNullOrEmpty(DateFormat))
+                     End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TheLicenceTermsHelpAndBuyOnlineAreHandedToTheDesktop()
+        UiThread.Run(Sub()
+            Dim dir As String = ProgramFolder.Fresh()
+            ' The licence terms as the build ships them, in the folder of the program that runs (here the test runner).
+            Dim terms As String = Path.Combine(Application.StartupPath, "license.txt")
+            File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "license.txt"), terms, True)
+            Using opener As New DesktopOpener, hand As New UserHand
+                ' The licence dialog's "I have read and agree to the license terms." link, double-clicked.
+                hand.Answer(Of frmLicense)(Sub(f)
+                                               Dim link As Control = f.HyperLinkEdit1.Controls(0)
+                                               link.GetType.GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(link, {EventArgs.Empty})
+                                               f.cmdContinue.PerformClick()
+                                           End Sub)
+                ProgramFolder.InMainWindow(hand, Sub(main)
+                                                     main.miHelp.PerformClick()
+                                                     ' F1 once that opener has ended (the help looks through every process).
+                                                     opener.Opened(2)
+                                                     Threading.Thread.Sleep(500)
+                                                     main.GetType.GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(main, {New KeyEventArgs(Keys.F1)})
+                                                     main.miBuyOnline.PerformClick()
+                                                 End Sub)
+                File.Delete(terms)
+                Assert.Equal({terms, dir & "/ERHelp.chm", dir & "/ERHelp.chm", "http://www.shop.example/"}.OrderBy(Function(x) x), opener.Opened(4).OrderBy(Function(x) x))
+                Assert.Empty(hand.Messages)
+            End Using
                      End Sub)
     End Sub
 
