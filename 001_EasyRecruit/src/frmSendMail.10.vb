@@ -391,11 +391,9 @@ Partial Public Class frmSendMail
     Private Sub listAttachmentInbox_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles listAttachmentInbox.DoubleClick
         Try
             If listAttachmentInbox.SelectedIndex >= 0 Then
-                Dim prcs As Process = New Process()
                 ' htbleValues maps a list index to the attachment's file path, so its keys must
-                ' stay in step with the list order.
-                prcs.StartInfo.FileName = htbleValues(listAttachmentInbox.SelectedIndex)
-                prcs.Start()
+                ' stay in step with the list order. The desktop opens the file in its program.
+                Dim prcs As Process = ShellOpen(htbleValues(listAttachmentInbox.SelectedIndex))
                 ' WaitForExit blocks this control until the opened program exits. Any error here,
                 ' including a missing file, is swallowed.
                 prcs.WaitForExit()

@@ -206,8 +206,7 @@ Partial Public Class frmSendMail
                 Catch ex As Exception
 
                 End Try
-                process.StartInfo.FileName = filename
-                process.Start()
+                process = ShellOpen(filename)
                 process.WaitForExit()
             End If
         Catch xceptn As Exception
