@@ -435,6 +435,9 @@ Public Class MailTests
                          WaitingMail(mark)
                          Dim page As String = Path.Combine(Path.GetTempPath(), "test.html")
                          File.Delete(page)
+                         ' The PDF printer writes each job to ~/PDF of the printing user (the home that /etc/passwd gives).
+                         Dim pdfs As String = Path.Combine(File.ReadAllLines("/etc/passwd").Select(Function(l) l.Split(":"c)).First(Function(p) p(0) = Environment.UserName)(5), "PDF")
+                         Dim since As Date = Now.AddSeconds(-1)
                          InSimplyMail(hand, Sub(mail)
                                                 ReceiveAndClick(mail, mark)
                                                 mail.BarEmailManager1.barPrint.PerformClick()
@@ -444,6 +447,12 @@ Public Class MailTests
                          Assert.Contains("<B>From:</B>""Ann Lee"" ann@example.org</SPAN>", printed)
                          Assert.Contains("<B>Subject:</B>Application " & mark, printed)
                          Assert.Contains("My <b>resume</b> is attached.", printed)
+                         Dim job = Function() Directory.GetFiles(pdfs, "*.pdf").Any(Function(f) File.GetLastWriteTime(f) >= since)
+                         For i As Integer = 1 To 100
+                             If job() Then Exit For
+                             Threading.Thread.Sleep(100)
+                         Next
+                         Assert.True(job(), "no print job in " & pdfs)
                      End Sub)
     End Sub
 
@@ -606,6 +615,30 @@ Public Class MailTests
                          Dim sent As String = Delivered(RecruitBox, "Subject: Offer " & mark, 1).Single()
                          Assert.Contains("Content-Type: text/html", sent)
                          Assert.Matches(New Text.RegularExpressions.Regex("<(b|strong)>Please come at ten\.</(b|strong)>", Text.RegularExpressions.RegexOptions.IgnoreCase), sent)
+                     End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AnInboxAttachmentOpensOnTheDesktop()
+        UiThread.Run(Sub()
+                         Dim hand As UserHand = SetUp()
+                         Dim mark As String = "K16o-" & Guid.NewGuid.ToString("N").Substring(0, 8)
+                         WaitingMail(mark)
+                         Dim received As String = ""
+                         Using opener As New DesktopOpener
+                             InSimplyMail(hand, Sub(mail)
+                                                    ReceiveAndClick(mail, mark)
+                                                    received = CStr(mail.viewInbox.GetRowCellValue(mail.viewInbox.FocusedRowHandle, "Path")).Split(","c)(0)
+                                                    mail.listAttachmentInbox.SelectedIndex = 0
+                                                    ' A double-click on the attachment, then right-click ▸ Open.
+                                                    Dim raise = Sub(name As String, e As EventArgs) GetType(Control).GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(mail.listAttachmentInbox, {e})
+                                                    raise("OnDoubleClick", EventArgs.Empty)
+                                                    raise("OnMouseUp", New MouseEventArgs(MouseButtons.Right, 1, 5, 5, 0))
+                                                    mail.popupAttachInbox.GetMenu().Items.Cast(Of ToolStripItem).Single(Function(i) i.Text = "&Open").PerformClick()
+                                                End Sub)
+                             Assert.Equal({received.Replace("\", "/"), received.Replace("\", "/")}, opener.Opened(2))
+                         End Using
+                         hand.Dispose()
                      End Sub)
     End Sub
 End Class
