@@ -140,7 +140,9 @@ Module MainModule
         ConnectionString.UserID = "sysdba"
         ConnectionString.Password = "masterkey"
         ConnectionString.ServerType = FbServerType.Embedded
-        ConnectionString.Pooling = True
+        ' No pool: clearing one (CloseConnection, before a backup) detaches on thread-pool workers, where the
+        ' embedded engine can hang under Mono; the program keeps its one connection open anyway.
+        ConnectionString.Pooling = False
 
         Try
 

@@ -406,6 +406,8 @@ Partial Public Class frmPref
                 Application.DoEvents()
                 optimizeMemory()
                 Application.Exit()
+                ' Under Mono the main window's modal loop outlives Application.Exit; End ends the process.
+                End
             End If
         Catch ex As Exception
             MyCon.InformationMessage(ex.Message, MessageBoxIcon.Information, MessageBoxButtons.OK, MessageBoxDefaultButton.Button2)

@@ -263,17 +263,16 @@ Public Class CalendarMasterPreferenceTests
         If failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(failure).Throw()
     End Sub
 
-    ' A window of the desktop that refuses Application.Exit (as a form may), so the test outlives the program's exit.
+    ' A window of the desktop that stops Application.Exit (as a closing form may, by throwing), so the test outlives the program's exit.
     Private Class ExitGuard
         Inherits Form
-        Public ExitAsked As Boolean
         Protected Overrides Sub OnFormClosing(ByVal e As FormClosingEventArgs)
-            If e.CloseReason = CloseReason.ApplicationExitCall Then ExitAsked = True : e.Cancel = True
+            If e.CloseReason = CloseReason.ApplicationExitCall Then Throw New OperationCanceledException("exit asked")
             MyBase.OnFormClosing(e)
         End Sub
     End Class
 
-    <Fact(Skip:="Hangs now and then: FirebirdClient's pool clear (DifferentDatabase.CloseConnection) waits for worker threads that never run under Mono")>
+    <Fact>
     Public Sub AllDataIsBackedUpAndRestored()
         UiThread.Run(Sub()
             ' Application.Exit asks the open windows in the order they first showed; the guard shows first.
@@ -286,19 +285,22 @@ Public Class CalendarMasterPreferenceTests
                 MyCon.ExecuteNonQuery("update miscmst set name='Before Backup' where code=(select min(code) from miscmst)")
                 InPreferences(main, h, "Backup", Sub(f)
                     Assert.StartsWith("Easy Recruit Backup ", f.txtBackupNm.Text)
-                    f.txtBackupNm.Text = "monday"
                     f.txtBackupLoc.Text = folder
-                    f.cmdBackup.PerformClick()
+                    ' Three in a row, as a user may.
+                    For Each name In {"saturday", "sunday", "monday"}
+                        f.txtBackupNm.Text = name
+                        f.cmdBackup.PerformClick()
+                        Assert.True(File.Exists(Path.Combine(folder, name & ".ber")))
+                    Next
                 End Sub)
-                Assert.True(File.Exists(Path.Combine(folder, "monday.ber")))
                 MyCon.ExecuteNonQuery("update miscmst set name='After Backup' where code=(select min(code) from miscmst)")
                 InPreferences(main, h, "Restore", Sub(f)
                     f.txtRestore.Text = Path.Combine(folder, "monday.ber")
                     f.cmdRestore.PerformClick()
                 End Sub)
             End Sub)
-            Assert.Equal({Message("A126"), Message("A127")}, hand.Messages)
-            Assert.True(guard.ExitAsked)
+            ' The exit comes after the restore's message; the guard's refusal is shown as the restore's error.
+            Assert.Equal({Message("A126"), Message("A126"), Message("A126"), Message("A127"), "exit asked"}, hand.Messages)
             guard.Dispose()
             ProgramFolder.Connect()
             Assert.Equal("Before Backup", MyCon.ExecuteScalar("select name from miscmst where code=(select min(code) from miscmst)"))

@@ -22,6 +22,7 @@ Public Module ProgramFolder
         ConnectionString.UserID = "sysdba"
         ConnectionString.Password = "masterkey"
         ConnectionString.ServerType = FirebirdSql.Data.FirebirdClient.FbServerType.Embedded
+        ConnectionString.Pooling = False
         MyCon = New DifferentDatabase(ConnectionString.ToString, "MYCON")
         xmldoc.Load(New StreamReader(GetType(DifferentDatabase).Assembly.GetManifestResourceStream("EasyRecruit.message.xml")))
     End Sub
