@@ -325,6 +325,23 @@ Public Class CalendarMasterPreferenceTests
     End Sub
 
     <Fact>
+    Public Sub OkKeepsTheFixedLetterheadOfTheFreshDatabase()
+        UiThread.Run(Sub()
+            Dim hand = InMain(Sub(main, h)
+                ' The picture is the one the database came with; the user does not change it.
+                InPreferences(main, h, "Report", Sub(f)
+                    f.rdHeader.SelectedIndex = 1
+                    f.cmdOk.PerformClick()
+                End Sub)
+                Assert.Equal(1, Count("select count(*) from reportheader where flag=1 and imgfix is not null"))
+                InPreferences(main, h, "Report", Sub(f) Assert.NotNull(f.picFix.Image))
+            End Sub, "insert into emailsetting (yourname, userid, email, psw, smtpserver, pop3server, smtpport, pop3port, usesmarthost, leaveonserver) values ('Recruit', 'recruit', 'recruit@easyrecruit.test', '" &
+                                  StringSecurity("recruit", SecurityMethod.EncryptString) & "', '127.0.0.1', '127.0.0.1', 25, 110, 1, 0)")
+            Assert.Empty(hand.Messages)
+                     End Sub)
+    End Sub
+
+    <Fact>
     Public Sub InvoiceTaxIsSetAndARateMustBeANumber()
         UiThread.Run(Sub()
             Dim hand = InMain(Sub(main, h)
