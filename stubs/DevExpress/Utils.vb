@@ -234,10 +234,27 @@ Namespace DevExpress.Utils
         End Sub
     End Class
 
-    ' Display/edit format: FormatString applied according to FormatType.
+    ' Display/edit format: FormatString applied according to FormatType; its owner listens to Changed.
     Public Class FormatInfo
-        Public Property FormatString As String = ""
+        Private fs As String = ""
+        Private ft As FormatType
+        Public Event Changed As EventHandler
+        Public Property FormatString As String
+            Get
+                Return fs
+            End Get
+            Set(value As String)
+                fs = value : RaiseEvent Changed(Me, EventArgs.Empty)
+            End Set
+        End Property
         Public Property FormatType As FormatType
+            Get
+                Return ft
+            End Get
+            Set(value As FormatType)
+                ft = value : RaiseEvent Changed(Me, EventArgs.Empty)
+            End Set
+        End Property
 
         Public Function GetDisplayText(value As Object) As String
             If value Is Nothing OrElse IsDBNull(value) Then Return ""

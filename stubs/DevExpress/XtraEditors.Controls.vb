@@ -340,9 +340,27 @@ Namespace DevExpress.XtraEditors.Mask
         Custom
     End Enum
 
+    ' The editor's input mask; its owner listens to Changed.
     Public Class MaskProperties
-        Public Property EditMask As String = ""
+        Private em As String = ""
+        Private mt As MaskType
+        Public Event Changed As EventHandler
+        Public Property EditMask As String
+            Get
+                Return em
+            End Get
+            Set(value As String)
+                em = value : RaiseEvent Changed(Me, EventArgs.Empty)
+            End Set
+        End Property
         Public Property MaskType As MaskType
+            Get
+                Return mt
+            End Get
+            Set(value As MaskType)
+                mt = value : RaiseEvent Changed(Me, EventArgs.Empty)
+            End Set
+        End Property
         Public Property IgnoreMaskBlank As Boolean = True
         Public Property ShowPlaceHolders As Boolean = True
         Public Property PlaceHolder As Char = "_"c

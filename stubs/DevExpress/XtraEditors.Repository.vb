@@ -25,6 +25,8 @@ Namespace DevExpress.XtraEditors.Repository
 
         Public Sub New()
             AddHandler Appearance.Changed, Sub() OnPropertiesChanged()
+            AddHandler DisplayFormat.Changed, Sub() OnPropertiesChanged()
+            AddHandler EditFormat.Changed, Sub() OnPropertiesChanged()
         End Sub
 
         Private bs As BorderStyles
@@ -82,6 +84,9 @@ Namespace DevExpress.XtraEditors.Repository
         Inherits RepositoryItem
         Private maxLen As Integer, pwd As Char
         Public ReadOnly Property Mask As New MaskProperties
+        Public Sub New()
+            AddHandler Mask.Changed, Sub() OnPropertiesChanged()
+        End Sub
         Public Property MaxLength As Integer
             Get
                 Return maxLen

@@ -342,6 +342,26 @@ Public Class CalendarMasterPreferenceTests
     End Sub
 
     <Fact>
+    Public Sub TheTaskFormShowsDatesInTheChosenFormat()
+        UiThread.Run(Sub()
+            InMain(Sub(main, h)
+                InPreferences(main, h, "General", Sub(f)
+                    f.cmbDate.Text = "yyyy-MM-dd"
+                    f.cmdApply.PerformClick()
+                End Sub)
+                Dim shown As String = Nothing
+                h.Answer(Of FormApp)(Sub(f)
+                    shown = f.dtStart.Controls.OfType(Of DateTimePicker).Single.Text
+                    f.btnCancel.PerformClick()
+                End Sub)
+                Dim sc = main.ctlMain.ctl.SchedulerControl1
+                Mouse(sc, "OnMouseDoubleClick", TodayAtEight(sc))
+                Assert.Equal(Today.ToString("yyyy-MM-dd"), shown)
+            End Sub)
+                     End Sub)
+    End Sub
+
+    <Fact>
     Public Sub InvoiceTaxIsSetAndARateMustBeANumber()
         UiThread.Run(Sub()
             Dim hand = InMain(Sub(main, h)
