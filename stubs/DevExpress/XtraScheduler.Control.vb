@@ -526,26 +526,30 @@ Namespace DevExpress.XtraScheduler
         End Sub
     End Class
 
-    ' Month calendar that moves the scheduler to the picked date.
+    ' Month grid that moves the scheduler to the clicked day; the arrows in its title turn the month.
+    ' Drawn here rather than by WinForms' MonthCalendar, whose day cells are a font height tall and so
+    ' too small for Mono to draw the day numbers in.
     Public Class DateNavigator
         Inherits Control
         Implements ISupportInitialize
-        Private ReadOnly cal As New MonthCalendar With {.MaxSelectionCount = 1}
         Private m_sc As SchedulerControl
+        Private m_selected As Date = Today
+        Private m_month As Date = Today.AddDays(1 - Today.Day)
         Public Sub New()
-            Controls.Add(cal)
-            AddHandler cal.DateSelected, Sub(s, e) If m_sc IsNot Nothing Then m_sc.Start = e.Start
+            SetStyle(ControlStyles.UserPaint Or ControlStyles.AllPaintingInWmPaint Or ControlStyles.OptimizedDoubleBuffer Or ControlStyles.ResizeRedraw, True)
+            BackColor = SystemColors.Window
         End Sub
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
         End Sub
         Public Sub EndInit() Implements ISupportInitialize.EndInit
         End Sub
+        Private m_weeks As Boolean
         Public Property ShowWeekNumbers As Boolean
             Get
-                Return cal.ShowWeekNumbers
+                Return m_weeks
             End Get
             Set(value As Boolean)
-                cal.ShowWeekNumbers = value
+                m_weeks = value : Invalidate()
             End Set
         End Property
         Public Property SchedulerControl As SchedulerControl
@@ -559,7 +563,46 @@ Namespace DevExpress.XtraScheduler
             End Set
         End Property
         Private Sub SyncDate(sender As Object, e As EventArgs)
-            If cal.SelectionStart <> m_sc.Start Then cal.SetDate(m_sc.Start)
+            m_selected = m_sc.Start.Date : m_month = m_selected.AddDays(1 - m_selected.Day) : Invalidate()
+        End Sub
+        ' Rows: the title, the day names, six weeks; columns: the week number when shown, seven days.
+        Private ReadOnly Property Cell As Size
+            Get
+                Return New Size(Math.Max(1, Width \ (7 + If(m_weeks, 1, 0))), Math.Max(1, Height \ 8))
+            End Get
+        End Property
+        Private Function FirstShown() As Date
+            Dim first = Globalization.CultureInfo.CurrentCulture.DateTimeFormat.FirstDayOfWeek
+            Return m_month.AddDays(-((m_month.DayOfWeek - first + 7) Mod 7))
+        End Function
+        Protected Overrides Sub OnPaint(e As PaintEventArgs)
+            MyBase.OnPaint(e)
+            Dim g = e.Graphics, c = Cell, x0 = If(m_weeks, c.Width, 0), d = FirstShown()
+            g.FillRectangle(SystemBrushes.ActiveCaption, 0, 0, Width, c.Height)
+            TextRenderer.DrawText(g, "<", Font, New Rectangle(0, 0, c.Width, c.Height), SystemColors.ActiveCaptionText)
+            TextRenderer.DrawText(g, m_month.ToString("MMMM yyyy"), Font, New Rectangle(0, 0, Width, c.Height), SystemColors.ActiveCaptionText)
+            TextRenderer.DrawText(g, ">", Font, New Rectangle(Width - c.Width, 0, c.Width, c.Height), SystemColors.ActiveCaptionText)
+            For i = 0 To 6
+                TextRenderer.DrawText(g, Globalization.CultureInfo.CurrentCulture.DateTimeFormat.GetShortestDayName(d.AddDays(i).DayOfWeek), Font, New Rectangle(x0 + i * c.Width, c.Height, c.Width, c.Height), SystemColors.GrayText)
+            Next
+            For i = 0 To 41
+                Dim day = d.AddDays(i), r As New Rectangle(x0 + (i Mod 7) * c.Width, (i \ 7 + 2) * c.Height, c.Width, c.Height)
+                If m_weeks AndAlso i Mod 7 = 0 Then TextRenderer.DrawText(g, Globalization.CultureInfo.CurrentCulture.Calendar.GetWeekOfYear(day, Globalization.CalendarWeekRule.FirstDay, day.DayOfWeek).ToString(), Font, New Rectangle(0, r.Y, c.Width, c.Height), SystemColors.GrayText)
+                If day = m_selected Then g.FillRectangle(SystemBrushes.Highlight, r)
+                If day = Today Then g.DrawRectangle(Pens.Red, r.X, r.Y, r.Width - 1, r.Height - 1)
+                TextRenderer.DrawText(g, day.Day.ToString(), Font, r, If(day = m_selected, SystemColors.HighlightText, If(day.Month = m_month.Month, ForeColor, SystemColors.GrayText)))
+            Next
+        End Sub
+        Protected Overrides Sub OnMouseDown(e As MouseEventArgs)
+            MyBase.OnMouseDown(e)
+            Dim c = Cell, row = e.Y \ c.Height, col = (e.X - If(m_weeks, c.Width, 0)) \ c.Width
+            If row = 0 Then
+                If e.X < c.Width Then m_month = m_month.AddMonths(-1) : Invalidate()
+                If e.X >= Width - c.Width Then m_month = m_month.AddMonths(1) : Invalidate()
+            ElseIf row >= 2 AndAlso row <= 7 AndAlso col >= 0 AndAlso col <= 6 Then
+                m_selected = FirstShown().AddDays((row - 2) * 7 + col) : m_month = m_selected.AddDays(1 - m_selected.Day) : Invalidate()
+                If m_sc IsNot Nothing Then m_sc.Start = m_selected
+            End If
         End Sub
     End Class
 End Namespace

@@ -246,6 +246,19 @@ Public Class CalendarMasterPreferenceTests
             End Sub)
                      End Sub)
     End Sub
+    <Fact>
+    Public Sub ADayPickedInTheNavigatorMovesTheCalendar()
+        UiThread.Run(Sub()
+            InMain(Sub(main, h)
+                Dim nav = main.ctlMain.ctl.DateNavigator1, sc = main.ctlMain.ctl.SchedulerControl1
+                Dim before = sc.Start
+                ' Under the title and the day names, six weeks of seven days: the user picks the first day of the last week.
+                Mouse(nav, "OnMouseDown", New Point(nav.Width \ 14, nav.Height * 15 \ 16))
+                Assert.Equal(Globalization.CultureInfo.CurrentCulture.DateTimeFormat.FirstDayOfWeek, sc.Start.DayOfWeek)
+                Assert.InRange(sc.Start, before.AddDays(1), before.AddDays(42))
+            End Sub)
+                     End Sub)
+    End Sub
     ' Opens Tools > Preferences and runs act in it on the page of the tree node with this caption.
     Private Shared Sub InPreferences(ByVal main As ERMain, ByVal h As UserHand, ByVal page As String, ByVal act As Action(Of frmPref))
         Dim failure As Exception = Nothing
