@@ -267,6 +267,19 @@ Public Class CalendarMasterPreferenceTests
             End Sub)
                      End Sub)
     End Sub
+    <Fact>
+    Public Sub ADayPickedInTheNavigatorMovesTheCalendar()
+        UiThread.Run(Sub()
+            InMain(Sub(main, h)
+                Dim nav = main.ctlMain.ctl.DateNavigator1, sc = main.ctlMain.ctl.SchedulerControl1
+                Dim before = sc.Start
+                ' Under the title and the day names, six weeks of seven days: the user picks the first day of the last week.
+                Mouse(nav, "OnMouseDown", New Point(nav.Width \ 14, nav.Height * 15 \ 16))
+                Assert.Equal(Globalization.CultureInfo.CurrentCulture.DateTimeFormat.FirstDayOfWeek, sc.Start.DayOfWeek)
+                Assert.InRange(sc.Start, before.AddDays(1), before.AddDays(42))
+            End Sub)
+                     End Sub)
+    End Sub
     ' Opens Tools > Preferences and runs act in it on the page of the tree node with this caption.
     Private Shared Sub InPreferences(ByVal main As ERMain, ByVal h As UserHand, ByVal page As String, ByVal act As Action(Of frmPref))
         Dim failure As Exception = Nothing
@@ -284,17 +297,16 @@ Public Class CalendarMasterPreferenceTests
         If failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(failure).Throw()
     End Sub
 
-    ' A window of the desktop that refuses Application.Exit (as a form may), so the test outlives the program's exit.
+    ' A window of the desktop that stops Application.Exit (as a closing form may, by throwing), so the test outlives the program's exit.
     Private Class ExitGuard
         Inherits Form
-        Public ExitAsked As Boolean
         Protected Overrides Sub OnFormClosing(ByVal e As FormClosingEventArgs)
-            If e.CloseReason = CloseReason.ApplicationExitCall Then ExitAsked = True : e.Cancel = True
+            If e.CloseReason = CloseReason.ApplicationExitCall Then Throw New OperationCanceledException("exit asked")
             MyBase.OnFormClosing(e)
         End Sub
     End Class
 
-    <Fact(Skip:="Hangs now and then: FirebirdClient's pool clear (DifferentDatabase.CloseConnection) waits for worker threads that never run under Mono")>
+    <Fact>
     Public Sub AllDataIsBackedUpAndRestored()
         UiThread.Run(Sub()
             ' Application.Exit asks the open windows in the order they first showed; the guard shows first.
@@ -307,19 +319,22 @@ Public Class CalendarMasterPreferenceTests
                 MyCon.ExecuteNonQuery("update miscmst set name='Before Backup' where code=(select min(code) from miscmst)")
                 InPreferences(main, h, "Backup", Sub(f)
                     Assert.StartsWith("Easy Recruit Backup ", f.txtBackupNm.Text)
-                    f.txtBackupNm.Text = "monday"
                     f.txtBackupLoc.Text = folder
-                    f.cmdBackup.PerformClick()
+                    ' Three in a row, as a user may.
+                    For Each name In {"saturday", "sunday", "monday"}
+                        f.txtBackupNm.Text = name
+                        f.cmdBackup.PerformClick()
+                        Assert.True(File.Exists(Path.Combine(folder, name & ".ber")))
+                    Next
                 End Sub)
-                Assert.True(File.Exists(Path.Combine(folder, "monday.ber")))
                 MyCon.ExecuteNonQuery("update miscmst set name='After Backup' where code=(select min(code) from miscmst)")
                 InPreferences(main, h, "Restore", Sub(f)
                     f.txtRestore.Text = Path.Combine(folder, "monday.ber")
                     f.cmdRestore.PerformClick()
                 End Sub)
             End Sub)
-            Assert.Equal({Message("A126"), Message("A127")}, hand.Messages)
-            Assert.True(guard.ExitAsked)
+            ' The exit comes after the restore's message; the guard's refusal is shown as the restore's error.
+            Assert.Equal({Message("A126"), Message("A126"), Message("A126"), Message("A127"), "exit asked"}, hand.Messages)
             guard.Dispose()
             ProgramFolder.Connect()
             Assert.Equal("Before Backup", MyCon.ExecuteScalar("select name from miscmst where code=(select min(code) from miscmst)"))
@@ -340,6 +355,43 @@ Public Class CalendarMasterPreferenceTests
                 Assert.Equal(1, Count("select count(*) from currencymaster where active_flag=1"))
             End Sub)
             Assert.Empty(hand.Messages)
+                     End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub OkKeepsTheFixedLetterheadOfTheFreshDatabase()
+        UiThread.Run(Sub()
+            Dim hand = InMain(Sub(main, h)
+                ' The picture is the one the database came with; the user does not change it.
+                InPreferences(main, h, "Report", Sub(f)
+                    f.rdHeader.SelectedIndex = 1
+                    f.cmdOk.PerformClick()
+                End Sub)
+                Assert.Equal(1, Count("select count(*) from reportheader where flag=1 and imgfix is not null"))
+                InPreferences(main, h, "Report", Sub(f) Assert.NotNull(f.picFix.Image))
+            End Sub, "insert into emailsetting (yourname, userid, email, psw, smtpserver, pop3server, smtpport, pop3port, usesmarthost, leaveonserver) values ('Recruit', 'recruit', 'recruit@easyrecruit.test', '" &
+                                  StringSecurity("recruit", SecurityMethod.EncryptString) & "', '127.0.0.1', '127.0.0.1', 25, 110, 1, 0)")
+            Assert.Empty(hand.Messages)
+                     End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TheTaskFormShowsDatesInTheChosenFormat()
+        UiThread.Run(Sub()
+            InMain(Sub(main, h)
+                InPreferences(main, h, "General", Sub(f)
+                    f.cmbDate.Text = "yyyy-MM-dd"
+                    f.cmdApply.PerformClick()
+                End Sub)
+                Dim shown As String = Nothing
+                h.Answer(Of FormApp)(Sub(f)
+                    shown = f.dtStart.Controls.OfType(Of DateTimePicker).Single.Text
+                    f.btnCancel.PerformClick()
+                End Sub)
+                Dim sc = main.ctlMain.ctl.SchedulerControl1
+                Mouse(sc, "OnMouseDoubleClick", TodayAtEight(sc))
+                Assert.Equal(Today.ToString("yyyy-MM-dd"), shown)
+            End Sub)
                      End Sub)
     End Sub
 
