@@ -349,6 +349,15 @@ Public Class VacancyInterviewInvoiceTests
                 Assert.Contains("1 Mr. Cand No1 50000.00 10.00  % 5000.00", text)
                 Assert.Contains("2 Mr. Cand No2 30000.00 10.00  % 3000.00", text)
                 Assert.Contains("Sub Total 8000.00 VAT (10 %) 800.00 Total Amount 8800.00", text)
+                ' The fixed and the custom letterhead print with the pictures the database came with.
+                For Each flag As Integer In {1, 2}
+                    MyCon.ExecuteNonQuery("update reportheader set flag=" & flag)
+                    list = New FrmInvoiceList
+                    win = Host(list)
+                    Assert.Contains("8800.00", PreviewText(Sub() list.cmdPrint.PerformClick()))
+                    win.Close()
+                    NoMessages(hand)
+                Next
             End Using
                      End Sub)
     End Sub
