@@ -77,7 +77,7 @@ Public Class frmIntSchldEntry
             Me.dtpIntDate.Properties.MinValue = ds.Tables("Date").Rows(0)("Date1")
             Me.dtpRemDate.Properties.MinValue = Me.dtpIntDate.DateTime
             Me.dtpInterviewTime.Time = Date.Now()
-            Me.dtpRemTime.Time = Date.Now()
+            Me.dtpRemTime.Time = Me.dtpInterviewTime.Time
 
         End If
         optimizeMemory()
