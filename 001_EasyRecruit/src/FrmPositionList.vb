@@ -213,8 +213,8 @@ Partial Public Class FrmPositionList
             Dim CountDecision As Integer = 0
             J = 0
             For I = J To viewShortlisted.RowCount - 1
-                ' Counts candidates still at status 1. If every row has it, for example 3 rows all
-                ' at 1, scheduling and decision are both turned off.
+                ' The field is CURSTATUS, and the grid matches field names with case, so
+                ' Columns("CurStatus") is Nothing: no row counts and scheduling and decision stay on.
                 If viewShortlisted.GetRowCellValue(I, viewShortlisted.Columns("CurStatus")) = 1 Then
                     CountDecision += 1
                 End If

@@ -438,7 +438,7 @@ Namespace DevExpress.XtraGrid.Columns
         Friend View As GridView
         Private batch As Boolean
 
-        ' The column bound to fieldName (exact match first, then ignoring case), or Nothing.
+        ' The column bound to fieldName, matched case-sensitively, or Nothing.
         Default Public Overloads ReadOnly Property Item(fieldName As String) As GridColumn
             Get
                 Return ColumnByFieldName(fieldName)
@@ -447,9 +447,6 @@ Namespace DevExpress.XtraGrid.Columns
         Public Function ColumnByFieldName(fieldName As String) As GridColumn
             For Each c In Me
                 If c.FieldName = fieldName Then Return c
-            Next
-            For Each c In Me
-                If String.Equals(c.FieldName, fieldName, StringComparison.OrdinalIgnoreCase) Then Return c
             Next
             Return Nothing
         End Function
