@@ -287,6 +287,12 @@ Namespace DevExpress.XtraGrid.Views.Grid
         Public Sub New()
             DoubleBuffered = True
         End Sub
+        ' Mono's DataGridView scrolls to the focused cell as columns are hidden and keeps drawing from
+        ' that column after they are shown again: back to the first column, as after a resize.
+        Friend Sub ScrollToFirstColumn()
+            For Each sb In Controls.OfType(Of HScrollBar)() : sb.Value = 0 : Next
+            OnResize(EventArgs.Empty)
+        End Sub
     End Class
 
     ' The table view. Rows come from a DataView (main view) or from a master row's child rows (detail level).
@@ -672,6 +678,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
             If v >= 0 Then vis.Insert(Math.Min(v, vis.Count), col) Else col.visIdx = -1
             For i As Integer = 0 To vis.Count - 1 : vis(i).visIdx = i : Next
             ApplyColumnLayout()
+            dgv.ScrollToFirstColumn()
         End Sub
 
         Private Sub RebuildGridColumns()
