@@ -479,6 +479,53 @@ Partial Public Class frmMatchCand
             MyCon.InformationMessage(ex.Message, MessageBoxIcon.Information, MessageBoxButtons.OK, MessageBoxDefaultButton.Button2)
         End Try
     End Sub
+    Private Sub cmdShortlistRemove_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdShortlistRemove.Click
+        ' The reverse of cmdShortlist_Click: the selected shortlist rows go back to the results.
+        Try
+            If (Me.viewShortlisted.RowCount <= 0) Then
+                Exit Sub
+            End If
+            If (Me.viewShortlisted.FocusedRowHandle < 0) Then
+                Exit Sub
+            End If
+            If (Me.viewShortlisted.SelectedRowsCount <= 0) Then
+                Exit Sub
+            End If
+            Dim i, CurRow As Integer
+            CurRow = Me.viewShortlisted.FocusedRowHandle
+            For i = 0 To Me.viewShortlisted.RowCount - 1
+                If Me.viewShortlisted.IsRowSelected(i) = True Then
+                    Me.ds.Tables("SearchRsl").ImportRow(Me.viewShortlisted.GetDataRow(i))
+                End If
+            Next
+            Me.ds.Tables("SearchRsl").AcceptChanges()
+            For i = Me.viewShortlisted.RowCount - 1 To 0 Step -1
+                If Me.viewShortlisted.IsRowSelected(i) = True Then
+                    Me.viewShortlisted.DeleteRow(i)
+                End If
+            Next
+            Me.ds.Tables("ShortlistRsl").AcceptChanges()
+            If CurRow > 0 Then
+                Me.viewShortlisted.FocusedRowHandle = CurRow - 1
+                Me.viewShortlisted.SelectRow(CurRow - 1)
+            ElseIf CurRow = 0 Then
+                Me.viewShortlisted.FocusedRowHandle = CurRow
+                Me.viewShortlisted.SelectRow(CurRow)
+            End If
+            Me.viewShortlisted.Focus()
+        Catch ex As Exception
+            MyCon.InformationMessage(ex.Message, MessageBoxIcon.Information, MessageBoxButtons.OK, MessageBoxDefaultButton.Button2)
+        End Try
+    End Sub
+    Private Sub cmdReset_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdReset.Click
+        ' The criteria as Load set them from the vacancy.
+        SetTextBoxValue()
+        SetGridSelected(viewQualification, "VACANCY_EDU", "VACANCY_EDU.rqPCode=" & MainModule.QueryString & "", "VACANCY_EDU.rqqualf")
+        SetGridSelected(viewMajorSubject, "VACANCY_SUB", "VACANCY_SUB.rqPCode=" & MainModule.QueryString & "", "VACANCY_SUB.rqsubject")
+        SetGridSelected(viewIndustryType, "VACANCY_INDTYPE", "VACANCY_INDTYPE.rqPCode=" & MainModule.QueryString & "", "VACANCY_INDTYPE.rqindutype")
+        SetGridSelected(viewLocation, "VACANCY_LOC", "VACANCY_LOC.rqPCode=" & MainModule.QueryString & "", "VACANCY_LOC.rqlocpref")
+        SetGridSelected(gvPosLvl, "VACANCY", "VACANCY.rqPCode=" & MainModule.QueryString & "", "VACANCY.rqlevel")
+    End Sub
     Private Sub cmdSave_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdSave.Click
         Try
             If Me.ds.Tables("ShortlistRsl").Rows.Count <= 0 Then

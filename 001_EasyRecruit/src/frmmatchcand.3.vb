@@ -12,7 +12,7 @@ Partial Public Class frmMatchCand
     Inherits DevExpress.XtraEditors.XtraForm
     'Variable declaration
 
-    Private Sub rptQualiEss_QueryCheckStateByValue(ByVal sender As Object, ByVal e As DevExpress.XtraEditors.Controls.QueryCheckStateByValueEventArgs) Handles rptQualiEss.QueryCheckStateByValue, rptMajorSubjectEss.QueryCheckStateByValue, rptIndustryTypeEss.QueryCheckStateByValue, rptLocationEss.QueryCheckStateByValue
+    Private Sub rptQualiEss_QueryCheckStateByValue(ByVal sender As Object, ByVal e As DevExpress.XtraEditors.Controls.QueryCheckStateByValueEventArgs) Handles rptQualiEss.QueryCheckStateByValue, rptMajorSubjectEss.QueryCheckStateByValue, rptIndustryTypeEss.QueryCheckStateByValue, rptLocationEss.QueryCheckStateByValue, rptPoslvl.QueryCheckStateByValue
         ' String values
         If e.Value Is Nothing Then Return
         Dim s As String = e.Value.ToString()
@@ -259,6 +259,70 @@ Partial Public Class frmMatchCand
             MyCon.InformationMessage(ex.Message, MessageBoxIcon.Information, MessageBoxButtons.OK, MessageBoxDefaultButton.Button1)
         End Try
 
+    End Sub
+    Private Sub RadioGroup1_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles RadioGroup1.SelectedIndexChanged
+        ' "All" joins the criteria with And, "Any" with Or.
+        If RadioGroup1.SelectedIndex = 0 Then
+            StrAndOr = " And "
+        Else
+            StrAndOr = " Or "
+        End If
+    End Sub
+
+    Private Sub chkPreviewCV_CheckStateChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkPreviewCV.CheckStateChanged, viewSearchCandidate.FocusedRowChanged
+        Dim sfile As String
+        rtfResumeShow.Clear()
+        lblResumeNot.Visible = False
+        If chkPreviewCV.Checked = False Then Exit Sub
+        sfile = ResumePath & viewSearchCandidate.GetRowCellValue(viewSearchCandidate.FocusedRowHandle, "Code".ToUpper) & ".rtf"
+        If viewSearchCandidate.FocusedRowHandle >= 0 And System.IO.File.Exists(sfile) Then
+            rtfResumeShow.LoadFile(sfile, RichTextBoxStreamType.RichText)
+            ShowEfferctOnKeywords()
+        Else
+            lblResumeNot.Visible = True
+        End If
+    End Sub
+
+    Private Sub txtCurrentSalaryMax_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtCurrentSalaryMax.KeyPress, txtCurrentSalaryMin.KeyPress, txtExpectedSalaryMin.KeyPress, txtExpectedSalayMax.KeyPress, txtExpMax.KeyPress, txtExpMin.KeyPress
+        ' Digits, Backspace (8) and a single decimal point.
+        e.Handled = IIf((e.KeyChar >= "0" And e.KeyChar <= "9") Or (Asc(e.KeyChar) = 8) Or ((e.KeyChar = ".") And (InStr(sender.Text, ".", CompareMethod.Text) = 0)), False, True)
+    End Sub
+
+    Private Sub txtExpMax_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtExpMax.Leave, txtExpMin.Leave
+        ' Years.months: one month digit gets a leading zero, so 2.5 becomes 2.05.
+        If InStr(Trim(sender.Text), ".", CompareMethod.Text) <> 0 Then
+            Dim splitstring() As String = Split(sender.Text, ".")
+            If splitstring(1).Length = 1 Then
+                sender.Text = Val(splitstring(0) & ".0" & splitstring(1))
+            End If
+        End If
+    End Sub
+
+    Private Sub txtKeyword_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtKeyword.KeyPress, txtSkill.KeyPress
+        ' The words are split on commas only, so Enter separates them with a comma, not a new line.
+        If Asc(e.KeyChar) = 13 Or Asc(e.KeyChar) = 10 Then e.KeyChar = ","
+    End Sub
+
+    Private Sub viewSearchCandidate_RowCountChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles viewSearchCandidate.RowCountChanged
+        GroupControl3.Text = "Searched Candidates: " & viewSearchCandidate.RowCount
+        cmdShortlist.Enabled = viewSearchCandidate.RowCount > 0
+    End Sub
+
+    Private Sub viewShortlisted_RowCountChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles viewShortlisted.RowCountChanged
+        GroupControl4.Text = "Short Listed Candidates: " & viewShortlisted.RowCount
+        cmdShortlistRemove.Enabled = viewShortlisted.RowCount > 0
+    End Sub
+
+    Private Sub xtratabCriteria_SelectedPageChanged(ByVal sender As Object, ByVal e As DevExpress.XtraTab.TabPageChangedEventArgs) Handles xtratabCriteria.SelectedPageChanged
+        xtratabCriteria.SelectedTabPage.Controls(0).Focus()
+    End Sub
+
+    Private Sub xtratabSearchCriteria_SelectedPageChanged(ByVal sender As Object, ByVal e As DevExpress.XtraTab.TabPageChangedEventArgs) Handles xtratabSearchCriteria.SelectedPageChanged
+        If xtratabSearchCriteria.SelectedTabPageIndex = 0 Then
+            txtKeyword.Focus()
+        Else
+            grdSearchCandidate.Focus()
+        End If
     End Sub
     Function FindMyText(ByVal searchText As String, ByVal searchStart As Integer, ByVal searchEnd As Integer) As Integer
 
