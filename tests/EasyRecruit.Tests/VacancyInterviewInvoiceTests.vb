@@ -58,11 +58,13 @@ Public Class VacancyInterviewInvoiceTests
         Return f
     End Function
 
-    ' The user types one key into an editor.
-    Private Shared Sub Press(ByVal edit As Control, ByVal key As Char)
+    ' The user types one key into an editor; the key as the editor took it (Handled: refused).
+    Private Shared Function Press(ByVal edit As Control, ByVal key As Char) As KeyPressEventArgs
         Dim box As Control = edit.Controls(0)
-        GetType(Control).GetMethod("OnKeyPress", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(box, {New KeyPressEventArgs(key)})
-    End Sub
+        Dim e As New KeyPressEventArgs(key)
+        GetType(Control).GetMethod("OnKeyPress", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(box, {e})
+        Return e
+    End Function
 
     ' The user clicks (or double-clicks) the cell of a grid row in the given column.
     Private Shared Sub ClickCell(ByVal grid As GridControl, ByVal row As Integer, ByVal field As String, Optional ByVal twice As Boolean = False, Optional ByVal button As MouseButtons = MouseButtons.Left)
@@ -119,6 +121,37 @@ Public Class VacancyInterviewInvoiceTests
                                      Next
                                      p.cmdOK.PerformClick()
                                  End Sub)
+    End Sub
+
+    ' Vacancy 1 (Tester, at position level 52) and the available candidates 1 and 2, at level 52
+    ' as given; none is shortlisted.
+    Private Shared Sub PrepareMatch(ByVal levels As String)
+        Prepare()
+        AddVacancy(1, "Tester", 1)
+        Shortlist(1, 1, 1)
+        Shortlist(2, 1, 1)
+        MyCon.ExecuteNonQuery("delete from shortlisted")
+        MyCon.ExecuteNonQuery("update candidate set cposlvl=52 where cntcode in (" & levels & ")")
+    End Sub
+
+    ' Opens Match Candidates on the vacancy from the vacancy list; work acts in it, then it is
+    ' closed. A failure inside work fails here.
+    Private Shared Sub InMatchCandidates(ByVal hand As UserHand, ByVal work As Action(Of frmMatchCand))
+        Dim list As New FrmPositionList
+        Dim win As Form = Host(list)
+        Dim failure As Exception = Nothing
+        hand.Answer(Of frmMatchCand)(Sub(f)
+                                         Try
+                                             work(f)
+                                         Catch ex As Exception
+                                             failure = ex
+                                         Finally
+                                             f.Close()
+                                         End Try
+                                     End Sub)
+        list.barMatchCand.PerformClick()
+        win.Close()
+        If failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(failure).Throw()
     End Sub
 
     <Fact>
@@ -522,6 +555,7 @@ Public Class VacancyInterviewInvoiceTests
                 Assert.Equal(1, picked)
                 Assert.Equal(0, left)
             End Using
+            Assert.Equal(0, MyCon.ExecuteScalar("select count(*) from shortlisted where rqclcode=1"))
                      End Sub)
     End Sub
 
@@ -567,6 +601,295 @@ Public Class VacancyInterviewInvoiceTests
             Assert.Equal(8, MyCon.ExecuteScalar("select trnno from shortlisted where cntcode=1 and rqclcode=1 and clcode=1 and curstatus=1 and joinflag=0 and sldate=current_date"))
             Assert.Equal(11, MyCon.ExecuteScalar("select curstatus from shortlisted where cntcode=2 and trnno=7"))
             Assert.Equal(2, MyCon.ExecuteScalar("select count(*) from shortlisted"))
+                     End Sub)
+    End Sub
+
+    ' "All": a candidate must meet every criterion of the vacancy; "Any": one is enough.
+    <Fact>
+    Public Sub MatchAllOrAnyCriteria()
+        UiThread.Run(Sub()
+            PrepareMatch("1")
+            Using hand As New UserHand
+                Dim all, any As Integer
+                InMatchCandidates(hand, Sub(f)
+                    f.RadioGroup1.SelectedIndex = 0
+                    f.cmdSearch.PerformClick()
+                    all = f.viewSearchCandidate.RowCount
+                    f.xtratabSearchCriteria.SelectedTabPageIndex = 0
+                    f.RadioGroup1.SelectedIndex = 1
+                    f.cmdSearch.PerformClick()
+                    any = f.viewSearchCandidate.RowCount
+                End Sub)
+                NoMessages(hand)
+                Assert.Equal(0, all)
+                Assert.Equal(1, any)
+            End Using
+                     End Sub)
+    End Sub
+
+    ' View Resume: the focused result's resume shows with the keywords in red; a candidate without
+    ' one says so; unticked, the pane is empty.
+    <Fact>
+    Public Sub ViewResumeOfTheFocusedResultHighlightsTheKeywords()
+        UiThread.Run(Sub()
+            PrepareMatch("1, 2")
+            ResumePath = ApplicationPath & "\Data\Resumes\"
+            Directory.CreateDirectory(Path.Combine(ApplicationPath, "Data", "Resumes"))
+            Using box As New RichTextBox With {.Text = "A tester in a lead role."}
+                box.SaveFile(Path.Combine(ApplicationPath, "Data", "Resumes", "1.rtf"))
+            End Using
+            Using hand As New UserHand
+                Dim shown, none, cleared As String
+                Dim red As System.Drawing.Color
+                InMatchCandidates(hand, Sub(f)
+                    f.cmdSearch.PerformClick()
+                    f.chkPreviewCV.Checked = True
+                    shown = f.rtfResumeShow.Text
+                    f.rtfResumeShow.Select(shown.IndexOf("role"), 4)
+                    red = f.rtfResumeShow.SelectionColor
+                    f.viewSearchCandidate.FocusedRowHandle = 1
+                    none = f.lblResumeNot.Visible & f.rtfResumeShow.Text
+                    f.chkPreviewCV.Checked = False
+                    cleared = f.lblResumeNot.Visible & f.rtfResumeShow.Text
+                End Sub)
+                NoMessages(hand)
+                Assert.StartsWith("A tester in a lead role.", shown)
+                Assert.Equal(System.Drawing.Color.Red.ToArgb, red.ToArgb)
+                Assert.Equal("True", none)
+                Assert.Equal("False", cleared)
+            End Using
+                     End Sub)
+    End Sub
+
+    ' "<": the selected shortlisted candidate goes back to the search results.
+    <Fact>
+    Public Sub RemoveFromTheShortlistPaneReturnsTheCandidateToTheResults()
+        UiThread.Run(Sub()
+            PrepareMatch("1, 2")
+            Using hand As New UserHand
+                Dim back As New List(Of String)
+                Dim left As Integer = -1
+                InMatchCandidates(hand, Sub(f)
+                    f.cmdSearch.PerformClick()
+                    ClickCell(f.grdSearchCandidate, 0, "NAME")
+                    f.cmdShortlist.PerformClick()
+                    ClickCell(f.grdShortlisted, 0, "NAME")
+                    f.cmdShortlistRemove.PerformClick()
+                    left = f.viewShortlisted.RowCount
+                    For i As Integer = 0 To f.viewSearchCandidate.RowCount - 1
+                        back.Add(CStr(f.viewSearchCandidate.GetRowCellValue(i, "CODE")))
+                    Next
+                End Sub)
+                NoMessages(hand)
+                Assert.Equal(0, left)
+                Assert.Equal({"1", "2"}, back.OrderBy(Function(c) c))
+            End Using
+                     End Sub)
+    End Sub
+
+    ' Reset: the keywords and the ticks go back to the vacancy's.
+    <Fact>
+    Public Sub ResetPutsBackTheVacancysCriteria()
+        UiThread.Run(Sub()
+            PrepareMatch("1")
+            Using hand As New UserHand
+                Dim keyword As String = Nothing
+                Dim found As Integer
+                InMatchCandidates(hand, Sub(f)
+                    f.txtKeyword.Text = "other"
+                    For i As Integer = 0 To f.gvPosLvl.RowCount - 1
+                        If f.gvPosLvl.GetRowCellValue(i, "CODE") = 52 Then f.gvPosLvl.SetRowCellValue(i, "ESSENTIAL", 0)
+                    Next
+                    f.cmdReset.PerformClick()
+                    keyword = f.txtKeyword.Text
+                    f.cmdSearch.PerformClick()
+                    found = f.viewSearchCandidate.RowCount
+                End Sub)
+                NoMessages(hand)
+                Assert.Equal("role", keyword)
+                Assert.Equal(1, found)
+            End Using
+                     End Sub)
+    End Sub
+
+    ' Position Levels: the vacancy's level shows ticked; unticked, it no longer finds the candidate
+    ' of that level.
+    <Fact>
+    Public Sub TheVacancysPositionLevelShowsTickedAndCanBeUnticked()
+        UiThread.Run(Sub()
+            PrepareMatch("1")
+            Using hand As New UserHand
+                Dim shown As String = Nothing
+                Dim found As Integer = -1
+                InMatchCandidates(hand, Sub(f)
+                    f.xtratabCriteria.SelectedTabPage = f.XtraTabPage7
+                    Application.DoEvents()
+                    Dim row As Integer
+                    For i As Integer = 0 To f.gvPosLvl.RowCount - 1
+                        If f.gvPosLvl.GetRowCellValue(i, "CODE") = 52 Then row = i
+                    Next
+                    shown = f.gvPosLvl.GetRowCellDisplayText(row, "ESSENTIAL")
+                    ClickCell(f.grdPosLvl, row, "ESSENTIAL")
+                    f.cmdSearch.PerformClick()
+                    found = f.viewSearchCandidate.RowCount
+                End Sub)
+                NoMessages(hand)
+                Assert.Equal("Checked", shown)
+                Assert.Equal(0, found)
+            End Using
+                     End Sub)
+    End Sub
+
+    ' Salary and experience boxes take digits, one point and Backspace only.
+    <Fact>
+    Public Sub SalaryAndExperienceBoxesTakeNumbersOnly()
+        UiThread.Run(Sub()
+            PrepareMatch("1")
+            Using hand As New UserHand
+                Dim refused As New List(Of Boolean)
+                InMatchCandidates(hand, Sub(f)
+                    f.txtExpectedSalaryMin.Text = "1.5"
+                    For Each key As Char In {"7"c, ChrW(8), "x"c, "."c}
+                        refused.Add(Press(f.txtExpectedSalaryMin, key).Handled)
+                    Next
+                End Sub)
+                Assert.Equal({False, False, True, True}, refused)
+            End Using
+                     End Sub)
+    End Sub
+
+    ' Leaving an experience box: years.months with one month digit, 2.5, becomes 2.05.
+    <Fact>
+    Public Sub ExperienceOfOneMonthDigitGetsItsLeadingZero()
+        UiThread.Run(Sub()
+            PrepareMatch("1")
+            Using hand As New UserHand
+                Dim shown As String = Nothing
+                InMatchCandidates(hand, Sub(f)
+                    f.txtExpMin.Text = "2.5"
+                    GetType(Control).GetMethod("OnLeave", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f.txtExpMin, {EventArgs.Empty})
+                    shown = f.txtExpMin.Text
+                End Sub)
+                Assert.Equal("2.05", shown)
+            End Using
+                     End Sub)
+    End Sub
+
+    ' Enter in the keyword and skill lists separates the words with a comma.
+    <Fact>
+    Public Sub EnterSeparatesKeywordsWithAComma()
+        UiThread.Run(Sub()
+            PrepareMatch("1")
+            Using hand As New UserHand
+                Dim typed As String = Nothing
+                InMatchCandidates(hand, Sub(f)
+                    typed = Press(f.txtKeyword, ChrW(13)).KeyChar & Press(f.txtSkill, ChrW(13)).KeyChar
+                End Sub)
+                Assert.Equal(",,", typed)
+            End Using
+                     End Sub)
+    End Sub
+
+    ' Each pane counts its candidates; ">" and "<" are on while their pane has any.
+    <Fact>
+    Public Sub PanesCountTheirCandidates()
+        UiThread.Run(Sub()
+            PrepareMatch("1, 2")
+            Using hand As New UserHand
+                Dim shown As String = Nothing
+                InMatchCandidates(hand, Sub(f)
+                    f.cmdSearch.PerformClick()
+                    ClickCell(f.grdSearchCandidate, 0, "NAME")
+                    f.cmdShortlist.PerformClick()
+                    f.cmdShortlist.PerformClick()
+                    Application.DoEvents()
+                    shown = f.GroupControl3.Text & "/" & f.GroupControl4.Text & "/" & f.cmdShortlist.Enabled & "/" & f.cmdShortlistRemove.Enabled
+                End Sub)
+                NoMessages(hand)
+                Assert.Equal("Searched Candidates: 0/Short Listed Candidates: 2/False/True", shown)
+            End Using
+                     End Sub)
+    End Sub
+
+    ' A new tab page puts the focus on its first control.
+    <Fact>
+    Public Sub TabPagesFocusTheirFirstControl()
+        UiThread.Run(Sub()
+            PrepareMatch("1")
+            Using hand As New UserHand
+                Dim focused As New List(Of Boolean)
+                InMatchCandidates(hand, Sub(f)
+                    f.cmdSearch.PerformClick()
+                    focused.Add(f.grdSearchCandidate.ContainsFocus)
+                    f.xtratabSearchCriteria.SelectedTabPageIndex = 0
+                    focused.Add(f.txtKeyword.ContainsFocus)
+                    f.xtratabCriteria.SelectedTabPage = f.XtraTabPage3
+                    focused.Add(f.grdIndustryType.ContainsFocus)
+                End Sub)
+                Assert.Equal({True, True, True}, focused)
+            End Using
+                     End Sub)
+    End Sub
+
+    ' A shortlist saved by Match Candidates (all at status 1) can go on to its first interview.
+    <Fact>
+    Public Sub InterviewScheduleFollowsASavedShortlist()
+        UiThread.Run(Sub()
+            PrepareMatch("1")
+            Using hand As New UserHand
+                Dim list As New FrmPositionList
+                Dim win As Form = Host(list)
+                hand.Answer(Of frmMatchCand)(Sub(f)
+                    f.cmdSearch.PerformClick()
+                    ClickCell(f.grdSearchCandidate, 0, "NAME")
+                    f.cmdShortlist.PerformClick()
+                    f.cmdSave.PerformClick()
+                End Sub)
+                list.barMatchCand.PerformClick()
+                Dim enabled As Boolean = list.barInter.Enabled
+                hand.Answer(Of frmIntSchld)(Sub(f)
+                    ClickCell(f.grdCandidate, 0, "STATUS")
+                    hand.Answer(Of frmIntSchldEntry)(Sub(d) d.cmdSave.PerformClick())
+                    f.cmdAdd.PerformClick()
+                    f.cmdCancel.PerformClick()
+                End Sub)
+                list.barInter.PerformClick()
+                win.Close()
+                NoMessages(hand)
+                Assert.True(enabled)
+            End Using
+            Assert.Equal(11, MyCon.ExecuteScalar("select curstatus from shortlisted where cntcode=1 and rqclcode=1"))
+                     End Sub)
+    End Sub
+
+    ' Second interview: saved with the default times (the reminder at the interview time).
+    <Fact>
+    Public Sub SecondInterviewIsScheduledAtTheDefaultTimes()
+        UiThread.Run(Sub()
+            Prepare()
+            AddVacancy(1, "Tester", 1)
+            Shortlist(1, 1, 2)
+            MyCon.ExecuteNonQuery("insert into intschdulemaster (schid, intdate, curstatus, rqpclcode) values (1, current_date, 1, 1)")
+            MyCon.ExecuteNonQuery("insert into intschduledet (id, schid, rqpclcode, clcode, cntcode) values (1, 1, 1, 1, 1)")
+            Using hand As New UserHand
+                Dim list As New FrmPositionList
+                Dim win As Form = Host(list)
+                hand.Answer(Of frmIntSchld)(Sub(f)
+                    f.PIntRG2.SelectedIndex = 1
+                    ClickCell(f.grdCandidate, 0, "STATUS")
+                    hand.Answer(Of frmIntSchldEntry)(Sub(d)
+                        d.cmdSave.PerformClick()
+                        If d.DialogResult <> DialogResult.OK Then d.Close()
+                    End Sub)
+                    f.cmdAdd.PerformClick()
+                    f.cmdCancel.PerformClick()
+                End Sub)
+                list.barInter.PerformClick()
+                win.Close()
+                NoMessages(hand)
+            End Using
+            Assert.Equal(21, MyCon.ExecuteScalar("select curstatus from shortlisted where cntcode=1"))
+            Assert.Equal(1, MyCon.ExecuteScalar("select count(*) from intschdulemaster where curstatus=2"))
                      End Sub)
     End Sub
 End Class
