@@ -906,7 +906,7 @@ Module MainModule
     Public Sub ViewAttachment(ByVal mydata() As Byte, ByVal strname As String)
         Try
             Dim strFile As String = System.IO.Path.Combine(System.IO.Path.GetTempPath, System.IO.Path.GetFileName(strname))
-            Dim strm As New FileStream(strFile, FileMode.OpenOrCreate, FileAccess.Write)
+            Dim strm As New FileStream(strFile, FileMode.Create, FileAccess.Write)
             strm.Write(mydata, 0, mydata.Length)
             Application.DoEvents()
             strm.Close()

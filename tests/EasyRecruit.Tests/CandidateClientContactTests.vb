@@ -617,6 +617,8 @@ Public Class CandidateClientContactTests
             MyCon.ExecuteNonQuery("insert into client_contract (trnno, clcode, contrsign, contrstdt, contrendt, remark, attachnm, attachment) values (1, 1, 201, '2031-01-01', '2031-12-31', 'Framework', 'terms.txt', x'7465726D73')")
             Directory.CreateDirectory(Path.Combine(dir, "Data", "Resumes"))
             File.WriteAllText(Path.Combine(dir, "Data", "Resumes", "1.rtf"), "{\rtf1 cv\par}")
+            ' An older, longer file of the same name is in the temp folder; the attachment replaces it whole.
+            File.WriteAllText(Path.Combine(Path.GetTempPath, "terms.txt"), "older terms, longer than these")
             Using opener As New DesktopOpener
                 InMain(Sub(main)
                            main.tbcmdCandidate.PerformClick()

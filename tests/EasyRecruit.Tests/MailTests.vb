@@ -447,7 +447,7 @@ Public Class MailTests
                          Assert.Contains("<B>From:</B>""Ann Lee"" ann@example.org</SPAN>", printed)
                          Assert.Contains("<B>Subject:</B>Application " & mark, printed)
                          Assert.Contains("My <b>resume</b> is attached.", printed)
-                         Dim job = Function() Directory.GetFiles(pdfs, "*.pdf").Any(Function(f) File.GetLastWriteTime(f) >= since)
+                         Dim job = Function() Directory.Exists(pdfs) AndAlso Directory.GetFiles(pdfs, "*.pdf").Any(Function(f) File.GetLastWriteTime(f) >= since)
                          For i As Integer = 1 To 100
                              If job() Then Exit For
                              Threading.Thread.Sleep(100)
