@@ -396,11 +396,7 @@ Partial Public Class frmMatchCand
         End Try
     End Sub
 
-    Private Sub cmdSearchCancel_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdSearchCancel.Click
-        Me.DialogResult = Windows.Forms.DialogResult.Cancel
-    End Sub
-
-    Private Sub cmdCancel_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdCancel.Click
+    Private Sub cmdSearchCancel_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdSearchCancel.Click, cmdCancel.Click
         Me.DialogResult = Windows.Forms.DialogResult.Cancel
     End Sub
 
