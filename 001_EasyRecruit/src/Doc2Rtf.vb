@@ -50,7 +50,10 @@ Public Class Doc2Rtf
             System.Windows.Forms.Cursor.Current = Cursors.Default
         Finally
             'clean up MS Word OK from here
-            word_server.Quit()
+            If word_server IsNot Nothing Then
+                word_server.Quit()
+                word_server = Nothing
+            End If
 
         End Try
 
@@ -123,6 +126,7 @@ Public Class Doc2Rtf
 
             Case Else
                 MsgBox("Unknown file extension")
+                WordApp.Quit()
                 ' Unknown suffixes return here with nothing saved.
                 Exit Function
         End Select
@@ -139,6 +143,7 @@ Public Class Doc2Rtf
             OutputFile = .ActiveDocument.Name
             .ActiveDocument.Close()
         End With
+        WordApp.Quit()
 
         ' report success
         MsgBox("Ok")
