@@ -91,7 +91,7 @@ Public Class ERLogin
                 End If
 
                 Dim oldpwd As String
-                oldpwd = MyCon.ExecuteScalar("Select pwd From usermaster Where pwd='" & StringSecurity(txtoldPwd.Text, SecurityMethod.EncryptString) & "'")
+                oldpwd = MyCon.ExecuteScalar("Select pwd From usermaster Where pwd='" & StringSecurity(txtoldPwd.Text, SecurityMethod.EncryptString) & "' and active_flag=1")
                 If Not oldpwd Is Nothing Then
                     If txtNewPass.Text = txtRePass.Text Then
                         MyCon.ExecuteNonQuery("update usermaster set pwd='" & StringSecurity(txtNewPass.Text, SecurityMethod.EncryptString) & "' where active_flag=1")
