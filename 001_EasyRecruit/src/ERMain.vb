@@ -126,6 +126,7 @@ Public Class ERMain
                 ' Tabs are matched by their caption, so these texts must stay equal to the
                 ' TitleBarText used when the tab was opened.
                 If ctlMain.XtraTabControl1.SelectedTabPage.Text.ToUpper = "CONTACTS" And (ChangeInCandidate = True Or ChangeInClient = True) Then
+                    If ctlMain.XtraTabControl1.SelectedTabPage.Controls.Item(0) IsNot sctl Then ctlMain.XtraTabControl1.SelectedTabPage.Controls.Item(0).Dispose()
                     ctlMain.XtraTabControl1.SelectedTabPage.Controls.Clear()
                     ctlMain.XtraTabControl1.SelectedTabPage.Controls.Add(sctl)
                     SetControl(sctl)
@@ -133,6 +134,7 @@ Public Class ERMain
                     If ChangeInClient Then ChangeInClient = False
 
                 ElseIf ctlMain.XtraTabControl1.SelectedTabPage.Text.ToUpper = "CANDIDATES" And (ChangeInSchedule = True Or ChangeInResume = True) Then
+                    If ctlMain.XtraTabControl1.SelectedTabPage.Controls.Item(0) IsNot sctl Then ctlMain.XtraTabControl1.SelectedTabPage.Controls.Item(0).Dispose()
                     ctlMain.XtraTabControl1.SelectedTabPage.Controls.Clear()
                     ctlMain.XtraTabControl1.SelectedTabPage.Controls.Add(sctl)
                     SetControl(sctl)
@@ -140,6 +142,7 @@ Public Class ERMain
 
 
                 ElseIf ctlMain.XtraTabControl1.SelectedTabPage.Text.ToUpper = "CLIENTS" And (ChangeInContacts = True Or ChangeInSchedule = True Or ChangeInVacancy = True) Then
+                    If ctlMain.XtraTabControl1.SelectedTabPage.Controls.Item(0) IsNot sctl Then ctlMain.XtraTabControl1.SelectedTabPage.Controls.Item(0).Dispose()
                     ctlMain.XtraTabControl1.SelectedTabPage.Controls.Clear()
                     ctlMain.XtraTabControl1.SelectedTabPage.Controls.Add(sctl)
                     SetControl(sctl)
@@ -148,6 +151,7 @@ Public Class ERMain
                     If ChangeInVacancy Then ChangeInVacancy = False
 
                 ElseIf ctlMain.XtraTabControl1.SelectedTabPage.Text.ToUpper = "VACANCIES" And (ChangeInCandidate = True Or ChangeInClient = True) Then
+                    If ctlMain.XtraTabControl1.SelectedTabPage.Controls.Item(0) IsNot sctl Then ctlMain.XtraTabControl1.SelectedTabPage.Controls.Item(0).Dispose()
                     ctlMain.XtraTabControl1.SelectedTabPage.Controls.Clear()
                     ctlMain.XtraTabControl1.SelectedTabPage.Controls.Add(sctl)
                     SetControl(sctl)
@@ -155,6 +159,7 @@ Public Class ERMain
                     If ChangeInClient Then ChangeInClient = False
 
                 ElseIf ctlMain.XtraTabControl1.SelectedTabPage.Text.ToUpper = "SIMPLY MAIL" And clcancont Then
+                    If ctlMain.XtraTabControl1.SelectedTabPage.Controls.Item(0) IsNot sctl Then ctlMain.XtraTabControl1.SelectedTabPage.Controls.Item(0).Dispose()
                     ctlMain.XtraTabControl1.SelectedTabPage.Controls.Clear()
                     ctlMain.XtraTabControl1.SelectedTabPage.Controls.Add(sctl)
                     SetControl(sctl)
@@ -236,17 +241,20 @@ Public Class ERMain
                 ' type or path is checked.
                 If FI.Length >= 276480 Then
                     MyCon.InformationMessage(Message("A164"), MessageBoxIcon.Information, MessageBoxButtons.OK, MessageBoxDefaultButton.Button1)
+                    oFileBrowser.Dispose()
                     Exit Sub
                 End If
 
                 If Not System.IO.Path.GetExtension(oFileBrowser.FileName).ToUpper = ".DOC" And Not System.IO.Path.GetExtension(oFileBrowser.FileName).ToUpper = ".DOCX" Then
                     MyCon.InformationMessage(Message("A205"), MessageBoxIcon.Information, MessageBoxButtons.OK, MessageBoxDefaultButton.Button1)
+                    oFileBrowser.Dispose()
                     Exit Sub
                 End If
 
                 ' Paths longer than 255 characters are refused.
                 If oFileBrowser.FileName.Length > 255 Then
                     MyCon.InformationMessage(Message("A206"), MessageBoxIcon.Information, MessageBoxButtons.OK, MessageBoxDefaultButton.Button1)
+                    oFileBrowser.Dispose()
                     Exit Sub
                 End If
 
@@ -270,6 +278,7 @@ Public Class ERMain
                 frm.ShowDialog(Mainfrm)
                 Mainfrm.Enabled = True
                 ctl.Dispose()
+                frm.Dispose()
 
                 ' If the Candidates tab is already open, ShowControl rebuilds it because
                 ' ChangeInResume is set, and then clears that flag.
