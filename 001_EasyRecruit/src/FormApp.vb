@@ -68,6 +68,7 @@ Public Class FormApp
     ''' support.
     ''' </summary>
     Private Sub ShowRecurrenceForm()
+        Dim retried As Boolean = er
         Try
             If Not Me.control.SupportsRecurrence Then
                 Return
@@ -117,11 +118,13 @@ Public Class FormApp
             optimizeMemory()
             UpdateIntervalControls()
         Catch ex As Exception
-            ' On any failure the message is shown and the dialog reopens with er set. If that
-            ' attempt fails too, the same path runs again.
+            ' On any failure the message is shown and the dialog reopens once with er set. If that
+            ' attempt fails too, only the message is shown.
             MyCon.InformationMessage(Message("A209"), MessageBoxIcon.Information, MessageBoxButtons.OK, MessageBoxDefaultButton.Button2)
-            er = True
-            ShowRecurrenceForm()
+            If Not retried Then
+                er = True
+                ShowRecurrenceForm()
+            End If
         End Try
     End Sub
     ''' <summary>
@@ -461,7 +464,7 @@ Public Class FormApp
         If IsIntervalValid() Then
             controller.EndTime = timeEnd.Time.TimeOfDay
         Else
-            Me.timeEnd.EditValue = controller.EndTime
+            Me.timeEnd.Time = DateTime.MinValue.AddTicks(controller.EndTime.Ticks)
         End If
     End Sub
 
@@ -550,6 +553,7 @@ Public Class FormApp
             BarCheckItem15.Checked = False
             BarCheckItem16.Checked = False
             BarCheckItem17.Checked = False
+            barCheckItem18.Checked = False
         End If
         ' The menu opens at the mouse pointer.
         ShowSubType(MousePosition)
