@@ -343,10 +343,10 @@ Public Class FrmCandidateList
             txtAddress.Properties.Value = ff("CADD1") & vbCrLf & ff("CADD2") & vbCrLf & ff("CADD3")
 
             ' IIf evaluates both arguments, so the MiscMST lookup runs even when the code is
-            ' DBNull. Any error there skips the whole assignment through the On Error handler.
-            txtCity.Properties.Value = IIf(IsDBNull(ff("CCITY")), "", MyCon.ExecuteScalar("Select Name From MiscMST Where Code = " & Val(ff("CCITY")) & ""))
-            txtState.Properties.Value = IIf(IsDBNull(ff("CSTATE")), "", MyCon.ExecuteScalar("Select Name From MiscMST Where Code = " & Val(ff("CSTATE")) & ""))
-            txtCountry.Properties.Value = IIf(IsDBNull(ff("CCOUNTRY")), "", MyCon.ExecuteScalar("Select Name From MiscMST Where Code = " & Val(ff("CCOUNTRY")) & ""))
+            ' DBNull; ToString gives Val an empty string then, so the box is cleared.
+            txtCity.Properties.Value = IIf(IsDBNull(ff("CCITY")), "", MyCon.ExecuteScalar("Select Name From MiscMST Where Code = " & Val(ff("CCITY").ToString) & ""))
+            txtState.Properties.Value = IIf(IsDBNull(ff("CSTATE")), "", MyCon.ExecuteScalar("Select Name From MiscMST Where Code = " & Val(ff("CSTATE").ToString) & ""))
+            txtCountry.Properties.Value = IIf(IsDBNull(ff("CCOUNTRY")), "", MyCon.ExecuteScalar("Select Name From MiscMST Where Code = " & Val(ff("CCOUNTRY").ToString) & ""))
 
             txtExpYear.Properties.Value = ff("TOTEXPYR")
             txtHPhone.Properties.Value = ff("HPHONE1")
@@ -356,7 +356,7 @@ Public Class FrmCandidateList
             txtRateSal.Properties.Value = ff("PRTCTC")
             txtExpSal.Properties.Value = ff("EXPCTC")
 
-            txtStatus.Properties.Value = IIf(IsDBNull(ff("CPOSLVL")), "", MyCon.ExecuteScalar("Select Name From MiscMST Where Code = " & Val(ff("CPOSLVL")) & ""))
+            txtStatus.Properties.Value = IIf(IsDBNull(ff("CPOSLVL")), "", MyCon.ExecuteScalar("Select Name From MiscMST Where Code = " & Val(ff("CPOSLVL").ToString) & ""))
 
             txtResumePath.Properties.Value = ff("RESUMEPATH")
         End If
@@ -446,6 +446,8 @@ L0:
             End If
             cmdDelete.Enabled = True
         Catch ex As Exception
+            MyCon.WaitDlg(sWaitDlgStatus.Hide, "Loding...", "Wait")
+            cmdDelete.Enabled = True
             MyCon.InformationMessage("Main" & ex.Message, MessageBoxIcon.Information, MessageBoxButtons.OK, MessageBoxDefaultButton.Button1)
         End Try
     End Sub
@@ -564,6 +566,7 @@ L0:
             Try
                 a.ShowPreviewDialog()
             Catch ex As System.Exception
+                MyCon.InformationMessage(ex.Message, MessageBoxIcon.Information, MessageBoxButtons.OK, MessageBoxDefaultButton.Button1)
             End Try
         End If
     End Sub
@@ -847,7 +850,7 @@ temp:
     End Sub
 
     Private Sub mailhl_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mailhl.Click
-        If txtEmail.Properties.Value.Trim = "" Then Exit Sub
+        If Convert.ToString(txtEmail.Properties.Value).Trim = "" Then Exit Sub
         Try
             If mail.Trim = txtEmail.Properties.Value.Trim Then
                 clcancont = False
