@@ -128,7 +128,7 @@ Partial Public Class FrmERPositonEntry
                              & Format(dtpReqdate.DateTime, "yyyy-MM-dd") & "',   '" & ReplaceStr(memReqSkills.Text) & "','" _
                              & cmbPerAnnum.SelectedIndex & "','" & strWorkType & "'," & Val(txtContactPer.Tag) & ")"
 
-                ElseIf txtMaxExp.Text.Trim <> "" And txtMinEXp.Text.Trim <> "" Then
+                ElseIf txtMaxExp.Text.Trim <> "" Then
                     strSql = _
                  " INSERT INTO VACANCY" & _
                  "(RQPCODE, CLCODE, RQPOSITION, RQPOSLOC, NOOFPOS, RQLEVEL, MINEXPYR, MAXEXPYR, POSROLE," & _
