@@ -136,19 +136,11 @@ Public Class FrmMasterEntry
                 txtName.Focus() : txtName.SelectAll()
                 Return
             End If
-            SCode = MyCon.ExecuteScalar("SELECT CODE FROM MISCMST WHERE (NAME = '" & ReplaceStr(Trim(txtName.Text)) & "') AND CATCODE = '" & Category & "' AND (FLAG = 0) ")
-            If Val(SCode) > 0 Then
-                If Category = "DEGM" Then
-                    MyCon.ExecuteScalar("Update MISCMST SET FLAG = 1,degreelevel=" & CType(cmbDegLevel.SelectedItem, DataItem).GetData & " Where CODE = " & SCode & "")
-                Else
-                    MyCon.ExecuteScalar("Update MISCMST SET FLAG = 1 Where CODE = " & SCode & "")
-                End If
+            ' A rename keeps the edited entry, even when a deleted entry has the new name.
+            If Category = "DEGM" Then
+                MyCon.ExecuteNonQuery("Update MISCMST SET NAME = '" & ReplaceStr(Trim(txtName.Text)) & "',degreelevel=" & CType(cmbDegLevel.SelectedItem, DataItem).GetData & " Where CATCODE = '" & Category & "' AND  NAME = '" & ReplaceStr(viewMaster.GetRowCellValue(viewMaster.FocusedRowHandle, "NAME")) & "' and CODE = '" & viewMaster.GetRowCellValue(viewMaster.FocusedRowHandle, "CODE") & "'")
             Else
-                If Category = "DEGM" Then
-                    MyCon.ExecuteNonQuery("Update MISCMST SET NAME = '" & ReplaceStr(Trim(txtName.Text)) & "',degreelevel=" & CType(cmbDegLevel.SelectedItem, DataItem).GetData & " Where CATCODE = '" & Category & "' AND  NAME = '" & ReplaceStr(viewMaster.GetRowCellValue(viewMaster.FocusedRowHandle, "NAME")) & "' and CODE = '" & viewMaster.GetRowCellValue(viewMaster.FocusedRowHandle, "CODE") & "'")
-                Else
-                    MyCon.ExecuteNonQuery("Update MISCMST SET NAME = '" & ReplaceStr(Trim(txtName.Text)) & "' Where CATCODE = '" & Category & "' AND  NAME = '" & ReplaceStr(viewMaster.GetRowCellValue(viewMaster.FocusedRowHandle, "NAME")) & "' and CODE = '" & viewMaster.GetRowCellValue(viewMaster.FocusedRowHandle, "CODE") & "'")
-                End If
+                MyCon.ExecuteNonQuery("Update MISCMST SET NAME = '" & ReplaceStr(Trim(txtName.Text)) & "' Where CATCODE = '" & Category & "' AND  NAME = '" & ReplaceStr(viewMaster.GetRowCellValue(viewMaster.FocusedRowHandle, "NAME")) & "' and CODE = '" & viewMaster.GetRowCellValue(viewMaster.FocusedRowHandle, "CODE") & "'")
             End If
         End If
         'Reset the Description variable...
@@ -169,7 +161,7 @@ Public Class FrmMasterEntry
             Return False
         Catch ex As Exception
             MyCon.InformationMessage(ex.ToString)
-            Exit Try
+            Return True
         End Try
     End Function
     Private Sub BindingGrid(ByVal Catbind As String)
@@ -404,6 +396,8 @@ Public Class FrmMasterEntry
                     ConString = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source= " & Path & " ;Extended Properties=""Excel 12.0;HDR=YES"";"
                     ExcelCon.ConnectionString = ConString
                     ExcelCon.Open()
+                Else
+                    Throw
                 End If
             End Try
             'according to the the category for each one importing only single column of value
@@ -439,9 +433,10 @@ Public Class FrmMasterEntry
                 End If
             Next
         Catch ex As Exception
+            Throw
         Finally
             ds1.Dispose()
-            DataAdp.Dispose()
+            If DataAdp IsNot Nothing Then DataAdp.Dispose()
             ExcelCon.Dispose()
             ExcelCon.Close()
         End Try
