@@ -138,7 +138,7 @@ Partial Public Class FrmPositionList
             MyCon.FillDataset(ds, str, "Shortlist")
             grdShortlisted.DataSource = ds.Tables("Shortlist").DefaultView
             viewShortlisted.ClearColumnsFilter()
-            viewShortlisted.PopulateColumns(ds.Tables("Cand"))
+            viewShortlisted.PopulateColumns(ds.Tables("Shortlist"))
             viewShortlisted.BestFitColumns()
             viewShortlisted.Columns("CODE").Caption = "Code"
             ' CODE is left-aligned to read like the other text columns.
@@ -203,7 +203,7 @@ Partial Public Class FrmPositionList
             bardecision1.Enabled = False
         Else
             barInter.Enabled = True
-            bardecision1.Enabled = True
+            bardecision1.Enabled = barMatchCand.Enabled
         End If
 
         'Such Type of Code is related with grid, it will be dependent on grid Data
@@ -551,7 +551,7 @@ Partial Public Class FrmPositionList
         barAdd.Enabled = True
         barDelete.Enabled = True
         barEdit.Enabled = True
-        barInterview.Enabled = True
+        barInter.Enabled = True
         bardecision1.Enabled = True
         barMatchCand.Enabled = True
         barPrint.Enabled = True
@@ -784,7 +784,7 @@ Partial Public Class FrmPositionList
                     End If
                     viewShortlisted.SetRowCellValue(viewShortlisted.FocusedRowHandle, "RejectedUndoRejected".ToUpper, 0)
                     If viewShortlisted.GetRowCellValue(viewShortlisted.FocusedRowHandle, "Flag".ToUpper) = 1 Then
-                        ds.Tables("Shorlisted").Rows(viewShortlisted.FocusedRowHandle).Item("Flag".ToUpper) = 0
+                        ds.Tables("Shortlist").Rows(viewShortlisted.FocusedRowHandle).Item("Flag".ToUpper) = 0
                         Call UnRejectByClientCandidate()
                     End If
 
