@@ -350,12 +350,14 @@ Partial Public Class ImportResume
             Mainfrm.Enabled = True
             miBrowse.Enabled = True
             miScan.Enabled = True
+            MyCon.InformationMessage(ex.Message, MessageBoxIcon.Error, MessageBoxButtons.OK, MessageBoxDefaultButton.Button1)
         Finally
             ' Finally runs on every exit, including the early Exit Sub checks, so the bar is
             ' always hidden and the status restored.
             eprogress.EditValue = 0
             eprogress.Visibility = DevExpress.XtraBars.BarItemVisibility.Never
             statReady.Caption = "Ready..."
+            opdlg.Dispose()
             optimizeMemory()
         End Try
     End Sub
