@@ -265,6 +265,7 @@ Partial Public Class ImportResume
             Return RetValArr
         Catch ex As Exception
             MsgBox(ex.ToString)
+            Return New ArrayList
         End Try
     End Function
     Private Function ReturnBirthdate(ByVal str As String) As String
@@ -275,10 +276,10 @@ Partial Public Class ImportResume
             For k = 0 To FilterArr.Length - 1
                 If InStr(str.ToUpper, FilterArr(k), CompareMethod.Text) > 0 Then
                     p = InStr(str.ToUpper, FilterArr(k), CompareMethod.Text)
-                    ' Skips the keyword plus one more character, normally the space after it. For
-                    ' "DOB: 12/03/1985" at position 1, p = 1 + 4 + 1 = 6. Reading then stops at
+                    ' Skips the keyword only, so reading starts right after it. For
+                    ' "DOB: 12/03/1985" at position 1, p = 1 + 4 = 5. Reading then stops at
                     ' the first line feed.
-                    p = p + (FilterArr(k).Length) + 1
+                    p = p + (FilterArr(k).Length)
                     For i As Integer = p To str.Length
                         If Asc(Mid(str, i, 1)) <> 10 Then
                             ExtractStr = ExtractStr & Mid(str, i, 1)
@@ -294,7 +295,7 @@ Partial Public Class ImportResume
         End Try
     End Function
     Private Function ReturnEmail(ByVal str As String, ByVal multiple As Boolean) As ArrayList
-        Dim i As Integer, hire As Int16, RetStr2 As String, ReturnValArr As New ArrayList
+        Dim i As Integer, hire As Integer, RetStr2 As String, ReturnValArr As New ArrayList
         Dim RetStr As String = "", ReturnStr As String = ""
         For i = 1 To str.Length
             If InStr(i, str, "@", CompareMethod.Text) > 0 Then
