@@ -32,13 +32,13 @@ Partial Public Class ImportResume
             ' The file name is the path prefix followed by the position. For example, prefix
             ' "...\res" with CurPos 3 loads "...\res3.rtf".
             Filename = RTFResumePath + CStr(CurPos) + ".rtf"
-            txtres.LoadFile(Filename)
 
             ' For example, "3 of 10 resume".
             statPage.Caption = CStr(CurPos) + " of " + CStr(ResumeImported) & " resume"
             ReadExtractedval()
+            txtres.LoadFile(Filename)
         Catch ex As Exception
-
+            MyCon.InformationMessage(ex.Message, MessageBoxIcon.Error, MessageBoxButtons.OK, MessageBoxDefaultButton.Button1)
         End Try
     End Sub
 
@@ -194,8 +194,9 @@ Partial Public Class ImportResume
         Catch ex As Exception
             If trnflg = True Then MyCon.RollbackTran()
             ' The rollback has already run, so the repeated save starts fresh. Validation,
-            ' CandidateExist and a new transaction all run again.
-            If InStr(ex.Message, "#23000Duplicate entry", CompareMethod.Text) > 0 Then
+            ' CandidateExist and a new transaction all run again. The save is repeated only
+            ' once; a second duplicate error is reported.
+            If InStr(ex.Message, "#23000Duplicate entry", CompareMethod.Text) > 0 AndAlso sender IsNot Nothing Then
                 cmdSave_Click(Nothing, Nothing)
             Else
                 MyCon.InformationMessage(ex.Message, MessageBoxIcon.Error, MessageBoxButtons.OK, MessageBoxDefaultButton.Button1)
