@@ -39,6 +39,7 @@ Public Class HTMLEditor
             _ReadOnly = True
         End If
         MailEditor.ExecCommand(DHTMLEDITCMDID.DECMD_LOCK_ELEMENT, , Nothing)
+        Return _ReadOnly
     End Function
 
     ''' <summary>
@@ -402,6 +403,7 @@ Public Class HTMLEditor
             CType(MailEditor.DOM.body, Object).leftMargin = theForm.nLeft.Value
             CType(MailEditor.DOM.body, Object).rightMargin = theForm.nright.Value
         End If
+        theForm.Dispose()
     End Sub
 
 End Class

@@ -46,6 +46,7 @@ Namespace Global.TelteVex
 
             End If
             MailEditor.ExecCommand(DHTMLEDLib.DHTMLEDITCMDID.DECMD_LOCK_ELEMENT, 0, Nothing)
+            Return _ReadOnly
         End Function
 #End Region
 
@@ -75,7 +76,6 @@ Namespace Global.TelteVex
 #Region "Italic"
         Private Sub iItalic_ItemClick(ByVal sender As Object, ByVal e As ItemClickEventArgs) Handles iItalic.ItemClick
             Try
-                MailEditor.ExecCommand(DHTMLEDLib.DHTMLEDITCMDID.DECMD_PROPERTIES, 0, Nothing)
                 MailEditor.ExecCommand(DHTMLEDLib.DHTMLEDITCMDID.DECMD_ITALIC, 0, Nothing)
             Catch ex As Exception
             End Try
@@ -467,6 +467,7 @@ Namespace Global.TelteVex
                 MailEditor.DOM.body.leftMargin = Page.nLeft.Value
                 MailEditor.DOM.body.rightMargin = Page.nright.Value
             End If
+            Page.Dispose()
         End Sub
         Private Sub MailEditor_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MailEditor.Disposed
             Try
