@@ -99,7 +99,7 @@ Public Class frmAddress
       Catch Exp As Exception
          MyCon.InformationMessage(Exp.ToString, MessageBoxIcon.Information, MessageBoxButtons.OK, MessageBoxDefaultButton.Button2)
       Finally
-         rs.Close()
+         If rs IsNot Nothing Then rs.Close()
       End Try
    End Sub
 #End Region
@@ -139,7 +139,7 @@ Public Class frmAddress
                            "','" & ReplaceStr(Trim(Me.txtJobTitle.Text)) & _
                            "','" & ReplaceStr(Trim(Me.txtPhone.Text)) & _
                            "','" & ReplaceStr(Trim(Me.txtDept.Text)) & _
-                           "',  '" & ReplaceStr(Me.txtEmail.Text) & _
+                           "',  '" & ReplaceStr(Trim(Me.txtEmail.Text)) & _
                            "'," & Val(Me.cmbContactType.SelectedIndex) & _
                            ",'" & ReplaceStr(Trim(Me.txtMobile.Text)) & "')"
          Else
