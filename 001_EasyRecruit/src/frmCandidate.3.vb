@@ -55,6 +55,7 @@ Partial Public Class frmCandidate
                 ' The dialog is modal and owned by Mainfrm. The table is read only after it
                 ' returns.
                 frm.ShowDialog(Mainfrm)
+                frm.Dispose()
 
                 ' The entry dialog hands its result back through EduExpHashTable. An empty table
                 ' after the dialog closes leaves the grid untouched.
@@ -131,6 +132,7 @@ Partial Public Class frmCandidate
 
                 MyCon.WaitDlg(DifferentDatabase.sWaitDlgStatus.Hide, "Loding...", "Wait")
                 frm.ShowDialog(Mainfrm)
+                frm.Dispose()
                 If Not EduExpHashTable.Count = 0 Then
 
                     viewEducation.SetRowCellValue(iAddRowItem, "Degr".ToUpper, EduExpHashTable.Item("QuaVal"))
@@ -178,6 +180,7 @@ Partial Public Class frmCandidate
 
                 MyCon.WaitDlg(DifferentDatabase.sWaitDlgStatus.Hide, "Loding...", "Wait")
                 frm.ShowDialog(Mainfrm)
+                frm.Dispose()
                 If Not EduExpHashTable.Count = 0 Then
 
                     viewExperience.AddNewRow()
@@ -199,6 +202,7 @@ Partial Public Class frmCandidate
 
                 End If
             Catch ex As Exception
+                MyCon.InformationMessage(ex.Message, MessageBoxIcon.Error, MessageBoxButtons.OK, MessageBoxDefaultButton.Button1)
             End Try
         Else
 
@@ -235,6 +239,7 @@ Partial Public Class frmCandidate
                 MyCon.WaitDlg(DifferentDatabase.sWaitDlgStatus.Hide, "Loding...", "Wait")
 
                 frm.ShowDialog(Mainfrm)
+                frm.Dispose()
                 ' An empty table after the dialog leaves the focused row unchanged.
                 If Not EduExpHashTable.Count = 0 Then
 
