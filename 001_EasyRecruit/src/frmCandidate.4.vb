@@ -77,6 +77,7 @@ Partial Public Class frmCandidate
 Err_Proc:
         If Err.Number = 13 Then Resume Next
         MyCon.InformationMessage(Err.Number & " " & Err.Description, MessageBoxIcon.Stop, MessageBoxButtons.OK, MessageBoxDefaultButton.Button2)
+        If Not ds Is Nothing AndAlso Not ds.IsClosed Then ds.Close()
 
     End Sub
 #End Region
@@ -118,6 +119,7 @@ Err_Proc:
 
             viewEducation.Columns("TRNNO".ToUpper).VisibleIndex = -1
         Catch ex As Exception
+            MyCon.InformationMessage(ex.Message, MessageBoxIcon.Stop, MessageBoxButtons.OK, MessageBoxDefaultButton.Button2)
         End Try
 
     End Sub
@@ -166,6 +168,7 @@ Err_Proc:
 
 
         Catch ex As Exception
+            MyCon.InformationMessage(ex.Message, MessageBoxIcon.Stop, MessageBoxButtons.OK, MessageBoxDefaultButton.Button2)
         End Try
     End Sub
 #End Region
@@ -232,6 +235,7 @@ Err_Proc:
                     MyCon.ExecuteNonQuery(ss)
                 Next
             End With
+            SaveEducationInfo = True
 
         Catch ex As Exception
             MyCon.InformationMessage(ex.Message, MessageBoxIcon.Stop, MessageBoxButtons.OK, MessageBoxDefaultButton.Button2)
@@ -303,6 +307,7 @@ Err_Proc:
                 Next
 
             End With
+            SaveExperienceInfo = True
 
 
         Catch ex As Exception
