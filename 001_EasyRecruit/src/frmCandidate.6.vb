@@ -16,7 +16,7 @@ Partial Public Class frmCandidate
                 End If
             End If
         Catch ex As Exception
-
+            MyCon.InformationMessage(ex.Message, MessageBoxIcon.Information, MessageBoxButtons.OK, MessageBoxDefaultButton.Button2)
         End Try
 
     End Sub
