@@ -433,15 +433,16 @@ FinalExit:
             End If
 
             Dim SQLInsByPass As String
-            ' A code of 0 means the client is not stored yet. Once set here, a second save on the
+            Dim NewCode As String = TClientCode
+            ' A code of 0 means the client is not stored yet. Once the insert succeeds, a second save on the
             ' same screen takes the UPDATE branch. ENTRYDT is written only on insert.
             If TClientCode = 0 Then
-                TClientCode = MyCon.GetMaximumFromDatabase("CLIENT", "ClCODE")
+                NewCode = MyCon.GetMaximumFromDatabase("CLIENT", "ClCODE")
                 ' Lookup fields are saved from their Tag, which holds the code and not the shown
                 ' name. A Tag cleared by backspace is saved as 0.
                 SQLInsByPass = "INSERT INTO CLIENT (CLCODE,CLNAME,INDTYPCD,ADD1,ADD2,ADD3,CITY,STATE,COUNTRY,PINCODE,PHONE1, " & _
                 " FAX,EMAIL1,WEBSITE,ENTRYDT,DFLAG) VALUES (" & _
-                TClientCode & ",@CLNAME," & Val(txtIndustryType.Tag) & ", " & _
+                NewCode & ",@CLNAME," & Val(txtIndustryType.Tag) & ", " & _
                 " @ADD1,@ADD2,@ADD3," & Val(txtCity.Tag) & ",  " & _
                 Val(txtState.Tag) & "," & Val(txtCountry.Tag) & ",@PINCODE," & _
                 "@PHONE1, " & _
@@ -466,6 +467,7 @@ FinalExit:
             cmdClient.Parameters.Add("@EMAIL1", FbDbType.VarChar).Value = txtEmail.Text
             cmdClient.Parameters.Add("@WEBSITE", FbDbType.VarChar).Value = txtWebSite.Text
             cmdClient.ExecuteNonQuery()
+            TClientCode = NewCode
             ' The new or existing client code is handed back to the caller through the shared
             ' table.
             EduExpHashTable.Clear()
