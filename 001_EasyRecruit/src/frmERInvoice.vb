@@ -22,6 +22,8 @@ Public Class frmERInvoice
     Dim ds As New DataSet
     Dim Inv As New DataTable("Inv")
     Dim iInvoice As Integer
+    Private Shared ReadOnly BoldRowFont As New System.Drawing.Font(DevExpress.Utils.AppearanceObject.DefaultFont, FontStyle.Bold)
+    Private Shared ReadOnly RegularRowFont As New System.Drawing.Font(DevExpress.Utils.AppearanceObject.DefaultFont, FontStyle.Regular)
 
     ''' <summary>
     ''' Code is the client code when Mode is "New" and the invoice number otherwise. It is stored in
@@ -611,6 +613,7 @@ Public Class frmERInvoice
         Catch ex As Exception
             MyCon.InformationMessage(ex.Message, MessageBoxIcon.Information, MessageBoxButtons.OK, MessageBoxDefaultButton.Button1)
         Finally
+            If dr IsNot Nothing AndAlso Not dr.IsClosed Then dr.Close()
             optimizeMemory()
         End Try
     End Sub
@@ -828,11 +831,13 @@ Public Class frmERInvoice
 
         ' Select All shows checked only when every candidate is ticked and there is at least one
         ' row.
+        RemoveHandler chkCand.CheckStateChanged, AddressOf chkCand_CheckStateChanged
         If cnt.Find(0) < 0 And cnt.Find(1) >= 0 Then
             chkCand.Checked = True
         Else
             chkCand.Checked = False
         End If
+        AddHandler chkCand.CheckStateChanged, AddressOf chkCand_CheckStateChanged
         j = viewCandidate.RowCount + 2
     End Sub
 
@@ -900,9 +905,9 @@ Public Class frmERInvoice
             PrintTag = viewCandidate.GetRowCellValue(e.RowHandle, "BOLDTAG")
 
             If PrintTag = "1" Then
-                e.Appearance.Font = New System.Drawing.Font(DevExpress.Utils.AppearanceObject.DefaultFont, FontStyle.Bold)
+                e.Appearance.Font = BoldRowFont
             ElseIf PrintTag = "0" Then
-                e.Appearance.Font = New System.Drawing.Font(DevExpress.Utils.AppearanceObject.DefaultFont, FontStyle.Regular)
+                e.Appearance.Font = RegularRowFont
             End If
         Catch ex As Exception
             MyCon.InformationMessage(ex.Message, MessageBoxIcon.Information, MessageBoxButtons.OK, MessageBoxDefaultButton.Button1)
