@@ -90,17 +90,17 @@ Partial Public Class FrmERPositonEntry
                     dtpReqdate.DateTime = .Item("REQDATE")
                     dtpTentativeDate.Properties.MinValue = dtpReqdate.EditValue
                     txtJobTitle.Text = .Item("RQPOSITION")
-                    txtPositionLevel.Text = .Item("RqLevelNM".ToUpper)
+                    txtPositionLevel.Text = .Item("RqLevelNM".ToUpper).ToString
                     ' The level code is looked up again by display name among active (Flag 1) POSL
                     ' entries. A name with no active match leaves the Tag as Nothing.
                     txtPositionLevel.Tag = MyCon.ExecuteScalar("SELECT  Code  FROM   MiscMST  WHERE     (Flag = 1) AND (CatCode = 'POSL') and (Name =  '" & ReplaceStr(txtPositionLevel.Text) & "')")
-                    txtLocation.Text = .Item("RqPosLocNM".ToUpper)
+                    txtLocation.Text = .Item("RqPosLocNM".ToUpper).ToString
                     txtLocation.Tag = MyCon.ExecuteScalar("SELECT Code  FROM   MiscMST  WHERE     (Flag = 1) AND (CatCode = 'STCT') and (Name =  '" & ReplaceStr(txtLocation.Text) & "') ")
-                    txtSalary.Text = .Item("PAYPACKG".ToUpper)
+                    txtSalary.Text = .Item("PAYPACKG".ToUpper).ToString
                     ' Only the experience fields turn DBNull into an empty string.
                     txtMinEXp.Text = IIf(IsDBNull(.Item("MINEXPYR".ToUpper)), "", .Item("MINEXPYR".ToUpper))
                     txtMaxExp.Text = IIf(IsDBNull(.Item("MAXEXPYR".ToUpper)), "", .Item("MAXEXPYR".ToUpper))
-                    memReqSkills.Text = .Item("REQUIRESKILLS".ToUpper)
+                    memReqSkills.Text = .Item("REQUIRESKILLS".ToUpper).ToString
                     memSearch.Text = .Item("POSROLE".ToUpper)
 
                     SQLstr = "select count(SHORTLISTED.Cntcode) from SHORTLISTED where SHORTLISTED.clcode=" & ClCode & " and SHORTLISTED.rqclcode= " & Rqpcode & " and  SHORTLISTED.curstatus in(4,41) "
@@ -297,9 +297,8 @@ Partial Public Class FrmERPositonEntry
                 dr("CODE") = code
                 ds.Tables(Catcode).Rows.Add(dr)
             ElseIf ds.Tables.Contains(Catcode) And ds.Tables(Catcode).Columns.Count - 1 < 1 Then
-                dt.Columns.Add("NAME")
-                dt.Columns.Add("CODE")
-                ds.Tables.Add(dt)
+                If Not ds.Tables(Catcode).Columns.Contains("NAME") Then ds.Tables(Catcode).Columns.Add("NAME")
+                If Not ds.Tables(Catcode).Columns.Contains("CODE") Then ds.Tables(Catcode).Columns.Add("CODE")
                 Dim dr As DataRow = ds.Tables(Catcode).NewRow
                 dr("NAME") = name
                 dr("CODE") = code
