@@ -385,6 +385,7 @@ Public Class frmEmailAddressBook
             End If
         Catch ex As Exception
             MyCon.WaitDlg(DifferentDatabase.sWaitDlgStatus.Hide, "Loding...", "Wait")
+            MyCon.InformationMessage(ex.Message, MessageBoxIcon.Information, MessageBoxButtons.OK, MessageBoxDefaultButton.Button1)
         End Try
     End Sub
     Private Sub cmdEdit_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles cmdEdit.ItemClick
@@ -398,16 +399,16 @@ Public Class frmEmailAddressBook
                 If MyContact.ShowDialog = Windows.Forms.DialogResult.OK Then
                     LoadContacts()
                     SetCursorOnEditedRow(Me.viewAddressBook, "CID", MyContact.NewCID)
-                    MyContact.Dispose()
                 End If
+                MyContact.Dispose()
             ElseIf Me.viewAddressBook.GetRowCellValue(Me.viewAddressBook.FocusedRowHandle, "CFLAG") = 0 Then
                 Dim MyContact As New frmAddress("E", "Client", Me.viewAddressBook.GetRowCellValue(Me.viewAddressBook.FocusedRowHandle, "REFID"), Me.viewAddressBook.GetRowCellValue(Me.viewAddressBook.FocusedRowHandle, "CID"))
                 MyContact.Text = "Edit - Contact"
                 If MyContact.ShowDialog = Windows.Forms.DialogResult.OK Then
                     LoadContacts()
                     SetCursorOnEditedRow(Me.viewAddressBook, "CID", MyContact.NewCID)
-                    MyContact.Dispose()
                 End If
+                MyContact.Dispose()
             Else
                 If tMode = "tCompany" Then
                     Dim MyContact As New frmAddress("E", "tCompany", Me.viewAddressBook.GetRowCellValue(Me.viewAddressBook.FocusedRowHandle, "REFID"), Me.viewAddressBook.GetRowCellValue(Me.viewAddressBook.FocusedRowHandle, "CID"))
@@ -415,8 +416,8 @@ Public Class frmEmailAddressBook
                     If MyContact.ShowDialog = Windows.Forms.DialogResult.OK Then
                         LoadContacts()
                         SetCursorOnEditedRow(Me.viewAddressBook, "CID", MyContact.NewCID)
-                        MyContact.Dispose()
                     End If
+                    MyContact.Dispose()
                 Else
                     Dim MyContact As New frmAddress("E", "Other", Me.viewAddressBook.GetRowCellValue(Me.viewAddressBook.FocusedRowHandle, "REFID"), Me.viewAddressBook.GetRowCellValue(Me.viewAddressBook.FocusedRowHandle, "CID"))
 
@@ -424,12 +425,13 @@ Public Class frmEmailAddressBook
                     If MyContact.ShowDialog = Windows.Forms.DialogResult.OK Then
                         LoadContacts()
                         SetCursorOnEditedRow(Me.viewAddressBook, "CID", MyContact.NewCID)
-                        MyContact.Dispose()
                     End If
+                    MyContact.Dispose()
                 End If
             End If
         Catch ex As Exception
             MyCon.WaitDlg(DifferentDatabase.sWaitDlgStatus.Hide, "Loding...", "Wait")
+            MyCon.InformationMessage(ex.Message, MessageBoxIcon.Information, MessageBoxButtons.OK, MessageBoxDefaultButton.Button1)
         End Try
     End Sub
     Private Sub cmdDel_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles cmdDel.ItemClick
@@ -543,7 +545,7 @@ Public Class frmEmailAddressBook
 
                         Mainfrm.ShowControl(MyInvoice, "Simply Mail", Mainfrm.imgTabTitle.Images(5))
                     Catch ex As Exception
-
+                        MyCon.InformationMessage(ex.Message, MessageBoxIcon.Information, MessageBoxButtons.OK, MessageBoxDefaultButton.Button1)
                     End Try
                 End If
             End If
@@ -559,13 +561,13 @@ Public Class frmEmailAddressBook
         ' row still print.
         report.DataSource = ds
         report.DataMember = "Address"
-        report.xrName.DataBindings.Add("Text", ds, "CM.FNAME")
-        report.xrJobTitle.DataBindings.Add("Text", ds, "CM.LNAME")
-        report.xrDept.DataBindings.Add("Text", ds, "CM.DNAME")
-        report.xrEmail.DataBindings.Add("Text", ds, "CM.EMAIL")
-        report.xrPhone.DataBindings.Add("Text", ds, "CM.CONTACTNO")
-        report.xrMobile.DataBindings.Add("Text", ds, "CM.MOBILE")
-        report.xrCompany.DataBindings.Add("Text", ds, "ClName")
+        report.xrName.DataBindings.Add("Text", ds, "Address.FNAME")
+        report.xrJobTitle.DataBindings.Add("Text", ds, "Address.LNAME")
+        report.xrDept.DataBindings.Add("Text", ds, "Address.DNAME")
+        report.xrEmail.DataBindings.Add("Text", ds, "Address.EMAIL")
+        report.xrPhone.DataBindings.Add("Text", ds, "Address.CONTACTNO")
+        report.xrMobile.DataBindings.Add("Text", ds, "Address.MOBILE")
+        report.xrCompany.DataBindings.Add("Text", ds, "Address.ClName")
         If ds.Tables.Contains("Header") Then
             ds.Tables("Header").Clear()
         End If
