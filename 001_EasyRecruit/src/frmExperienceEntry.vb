@@ -74,7 +74,7 @@ Public Class frmExperienceEntry
         Try
             ' If LeaveDT is not a date, CDate throws and cmbTillDate stays blank, which also skips
             ' loading dtpLeaveDate below.
-            cmbTillDate.Text = Format(CDate(EduExpHashTable("LeaveDT")), "dd / MM / yyyy")
+            If EduExpHashTable("LeaveDT") IsNot Nothing Then cmbTillDate.Text = Format(CDate(EduExpHashTable("LeaveDT")), "dd / MM / yyyy")
         Catch ex As Exception
 
         End Try
