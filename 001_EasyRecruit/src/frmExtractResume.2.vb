@@ -14,7 +14,7 @@ Partial Public Class frmExtractResume
                     Dim strind As Integer = InStr(str.ToUpper, (strword(II)), CompareMethod.Text) + strword(II).Length
                     Dim SI As Integer
                     If InStr(strind, str.ToUpper, ":", CompareMethod.Text) > 0 Then
-                        SI = InStr(strind, str.ToUpper, (strword(II)), CompareMethod.Text) + 2 + strind
+                        SI = InStr(strind, str.ToUpper, ":", CompareMethod.Text) + 1
                     Else
                         ' Skips the two characters right after "NAME", such as ": ".
                         SI = strind + 2
@@ -39,7 +39,11 @@ Partial Public Class frmExtractResume
                         strA = ReplaceStrWithJunk(Replace(Mid(str, txtRes.Find("Name", RichTextBoxFinds.WholeWord) + 5, 38), ":", " ", 1, -1, CompareMethod.Text)).Split(" ")
                     End If
                 Else
-                    strA = ReplaceStrWithJunk(Replace(Mid(str, txtRes.Find("Name", RichTextBoxFinds.WholeWord) + 5, 38), ":", " ", 1, -1, CompareMethod.Text)).Split(" ")
+                    If txtRes.Find("Name", RichTextBoxFinds.WholeWord) >= 0 Then
+                        strA = ReplaceStrWithJunk(Replace(Mid(str, txtRes.Find("Name", RichTextBoxFinds.WholeWord) + 5, 38), ":", " ", 1, -1, CompareMethod.Text)).Split(" ")
+                    Else
+                        strA = New String() {}
+                    End If
                 End If
             Next
             If strA.Length >= 2 Then
@@ -78,7 +82,7 @@ Partial Public Class frmExtractResume
             If (Mid(str, KK, 1) = "@") Then
                 ' For each "@", takes the 15 characters before it and the 15 starting at it, one
                 ' per line; an "@" at position 20 yields characters 5 to 34.
-                ReturnEmail1 = ReturnEmail1 + Trim(Mid(str, KK - 15, 15) & Mid(str, KK, 15)) & vbCrLf
+                ReturnEmail1 = ReturnEmail1 + Trim(Mid(str, Math.Max(1, KK - 15), Math.Min(15, KK - 1)) & Mid(str, KK, 15)) & vbCrLf
             End If
         Next
         ReturnEmail1 = ReplaceStr(ReturnEmail1)
@@ -203,6 +207,11 @@ Partial Public Class frmExtractResume
             MyCon.InformationMessage(ex.Message(), MessageBoxIcon.Information, MessageBoxButtons.OK, MessageBoxDefaultButton.Button2)
         End Try
     End Function
+    Private Function PhoneSlice(ByVal txt As System.Windows.Forms.RichTextBox, ByVal label As String) As String
+        Dim pos As Integer = txt.Find(label, RichTextBoxFinds.WholeWord)
+        If pos < 0 Then Return ""
+        Return ReplaceStrWithJunk(Replace(Mid(txt.Text, pos + 6, 40), ":", " ", 1, -1, CompareMethod.Text))
+    End Function
     Private Function PhoneStr(ByVal txt As System.Windows.Forms.RichTextBox)
         Dim Mob As String
         Dim Mob1 As String
@@ -210,11 +219,11 @@ Partial Public Class frmExtractResume
         Dim Mob3 As String
         ' Every label gets the same +6 offset, so each 40-character slice starts five characters
         ' after the label's first letter, and longer labels leave part of the label in the slice.
-        ' When Find returns -1, the slice starts at the fifth character of the text.
-        Mob = ReplaceStrWithJunk(Replace(Mid(txt.Text, txt.Find("Phone No", RichTextBoxFinds.WholeWord) + 6, 40), ":", " ", 1, -1, CompareMethod.Text))
-        Mob1 = ReplaceStrWithJunk(Replace(Mid(txt.Text, txt.Find("Phone", RichTextBoxFinds.WholeWord) + 6, 40), ":", " ", 1, -1, CompareMethod.Text))
-        Mob2 = ReplaceStrWithJunk(Replace(Mid(txt.Text, txt.Find("Ph No.", RichTextBoxFinds.WholeWord) + 6, 40), ":", " ", 1, -1, CompareMethod.Text))
-        Mob3 = ReplaceStrWithJunk(Replace(Mid(txt.Text, txt.Find("Contact No.", RichTextBoxFinds.WholeWord) + 6, 40), ":", " ", 1, -1, CompareMethod.Text))
+        ' When Find returns -1, the slice is blank.
+        Mob = PhoneSlice(txt, "Phone No")
+        Mob1 = PhoneSlice(txt, "Phone")
+        Mob2 = PhoneSlice(txt, "Ph No.")
+        Mob3 = PhoneSlice(txt, "Contact No.")
         ' The first non-blank slice wins, in the order Phone No, Phone, Ph No., Contact No.; if
         ' all are blank the result is Nothing.
         If Trim(Mob) <> "" Then
@@ -307,6 +316,7 @@ Partial Public Class frmExtractResume
             If FillRtf(ResumePath, txtRes) = False Then
                 MyCon.InformationMessage(Message("A166"), MessageBoxIcon.Information, MessageBoxButtons.OK, MessageBoxDefaultButton.Button2)
                 Me.ParentForm.Close()
+                Exit Sub
             End If
             Try
                 ' ReturnName separates first and last name with "@"; a result without "@" goes
