@@ -64,6 +64,7 @@ Partial Public Class frmExtractResume
                 ' entry dialog closes.
                 MyCon.WaitDlg(DifferentDatabase.sWaitDlgStatus.Hide, "Loding...", "Wait")
                 frm.ShowDialog(Mainfrm)
+                frm.Dispose()
 
                 ' The entry dialog returns its values through the shared EduExpHashTable. A
                 ' non-empty table after it closes is written out as a new row; an empty table adds
@@ -131,6 +132,7 @@ Partial Public Class frmExtractResume
 
                 MyCon.WaitDlg(DifferentDatabase.sWaitDlgStatus.Hide, "Loding...", "Wait")
                 frm.ShowDialog(Mainfrm)
+                frm.Dispose()
 
                 ' The write-back uses the same key-to-column pairs as the load above. A key or
                 ' column renamed in one place must be renamed in the other.
@@ -179,6 +181,7 @@ Partial Public Class frmExtractResume
 
                 MyCon.WaitDlg(DifferentDatabase.sWaitDlgStatus.Hide, "Loding...", "Wait")
                 frm.ShowDialog(Mainfrm)
+                frm.Dispose()
 
                 If EduExpHashTable.Count <> 0 Then
                     ' FocusedRowHandle is read after AddNewRow, so the values go into the new row.
@@ -199,7 +202,8 @@ Partial Public Class frmExtractResume
                     Me.viewExperience.SetRowCellValue(rowHandle, "EXPAREA".ToUpper, EduExpHashTable.Item("ExpAreaVal"))
                 End If
             Catch ex As Exception
-
+                MyCon.WaitDlg(DifferentDatabase.sWaitDlgStatus.Hide, "Loding...", "Wait")
+                MyCon.InformationMessage(ex.Message, MessageBoxIcon.Error, MessageBoxButtons.OK, MessageBoxDefaultButton.Button1)
             End Try
         Else
             Dim rowHandle As Integer = 0
@@ -235,6 +239,7 @@ Partial Public Class frmExtractResume
 
                 MyCon.WaitDlg(DifferentDatabase.sWaitDlgStatus.Hide, "Loding...", "Wait")
                 frm.ShowDialog(Mainfrm)
+                frm.Dispose()
 
                 ' An empty table after the dialog closes leaves the row unchanged. Otherwise each
                 ' column is overwritten from its matching key.
