@@ -83,6 +83,7 @@ L0:
         If Err.Number = 13 Then
             Resume Next
         End If
+        If Not dr Is Nothing AndAlso Not dr.IsClosed Then dr.Close()
         MyCon.InformationMessage(Err.Number & " " & Err.Description, MessageBoxIcon.Error, MessageBoxButtons.OK, MessageBoxDefaultButton.Button2)
     End Sub
 
@@ -120,6 +121,7 @@ L0:
             viewEducation.Columns("TRNNO".ToUpper).VisibleIndex = -1
 
         Catch ex As Exception
+            MyCon.InformationMessage(ex.Message, MessageBoxIcon.Error, MessageBoxButtons.OK, MessageBoxDefaultButton.Button2)
 
         End Try
     End Sub
@@ -156,6 +158,7 @@ L0:
             viewExperience.Columns("TRNNO".ToUpper).VisibleIndex = -1
 
         Catch ex As Exception
+            MyCon.InformationMessage(ex.Message, MessageBoxIcon.Error, MessageBoxButtons.OK, MessageBoxDefaultButton.Button2)
 
         End Try
     End Sub
