@@ -14,7 +14,7 @@ Partial Public Class frmExtractResume
 
             XtraTabControl1.SelectedTabPageIndex = 0
         Catch ex As Exception
-
+            MyCon.InformationMessage(ex.Message, MessageBoxIcon.Error, MessageBoxButtons.OK, MessageBoxDefaultButton.Button1)
         End Try
     End Sub
 
@@ -45,7 +45,7 @@ Partial Public Class frmExtractResume
     End Sub
 
     Private Sub txtMobile_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles txtMobile.DragEnter
-        e.Effect = DragDropEffects.Copy
+        If e.Data.GetDataPresent(DataFormats.Text) Then e.Effect = DragDropEffects.Copy
     End Sub
 
     Private Sub txtMobile1_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles txtMobile.DragDrop
@@ -54,7 +54,7 @@ Partial Public Class frmExtractResume
     End Sub
 
     Private Sub txtPin1_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles txtPin1.DragEnter
-        e.Effect = DragDropEffects.Copy
+        If e.Data.GetDataPresent(DataFormats.Text) Then e.Effect = DragDropEffects.Copy
     End Sub
 
     Private Sub txtPin1_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles txtPin1.DragDrop
@@ -62,7 +62,7 @@ Partial Public Class frmExtractResume
     End Sub
 
     Private Sub txtAdd1_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles txtAdd1.DragEnter
-        e.Effect = DragDropEffects.Copy
+        If e.Data.GetDataPresent(DataFormats.Text) Then e.Effect = DragDropEffects.Copy
     End Sub
 
     Private Sub txtAdd1_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles txtAdd1.DragDrop
@@ -70,7 +70,7 @@ Partial Public Class frmExtractResume
     End Sub
 
     Private Sub txtAdd2_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles txtAdd2.DragEnter
-        e.Effect = DragDropEffects.Copy
+        If e.Data.GetDataPresent(DataFormats.Text) Then e.Effect = DragDropEffects.Copy
     End Sub
 
     Private Sub txtAdd2_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles txtAdd2.DragDrop
@@ -78,7 +78,7 @@ Partial Public Class frmExtractResume
     End Sub
 
     Private Sub txtAdd3_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles txtAdd3.DragEnter
-        e.Effect = DragDropEffects.Copy
+        If e.Data.GetDataPresent(DataFormats.Text) Then e.Effect = DragDropEffects.Copy
     End Sub
 
     Private Sub txtAdd3_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles txtAdd3.DragDrop
@@ -86,7 +86,7 @@ Partial Public Class frmExtractResume
     End Sub
 
     Private Sub txtHphone_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles txtHphone.DragEnter
-        e.Effect = DragDropEffects.Copy
+        If e.Data.GetDataPresent(DataFormats.Text) Then e.Effect = DragDropEffects.Copy
     End Sub
 
     Private Sub txtHphone_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles txtHphone.DragDrop
@@ -94,7 +94,7 @@ Partial Public Class frmExtractResume
     End Sub
 
     Private Sub txtOphone_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles txtOphone.DragEnter
-        e.Effect = DragDropEffects.Copy
+        If e.Data.GetDataPresent(DataFormats.Text) Then e.Effect = DragDropEffects.Copy
     End Sub
 
     Private Sub txtOphone_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles txtOphone.DragDrop
@@ -102,7 +102,7 @@ Partial Public Class frmExtractResume
     End Sub
 
     Private Sub txtFName_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles txtFName.DragEnter
-        e.Effect = DragDropEffects.Copy
+        If e.Data.GetDataPresent(DataFormats.Text) Then e.Effect = DragDropEffects.Copy
     End Sub
 
     Private Sub txtFName_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles txtFName.DragDrop
@@ -110,7 +110,7 @@ Partial Public Class frmExtractResume
     End Sub
 
     Private Sub txtLName_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles txtLName.DragEnter
-        e.Effect = DragDropEffects.Copy
+        If e.Data.GetDataPresent(DataFormats.Text) Then e.Effect = DragDropEffects.Copy
     End Sub
 
     Private Sub txtLName_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles txtLName.DragDrop
@@ -118,7 +118,7 @@ Partial Public Class frmExtractResume
     End Sub
 
     Private Sub txtEmail_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles txtEmail.DragEnter
-        e.Effect = DragDropEffects.Copy
+        If e.Data.GetDataPresent(DataFormats.Text) Then e.Effect = DragDropEffects.Copy
     End Sub
 
     Private Sub txtEmail_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles txtEmail.DragDrop
@@ -127,7 +127,7 @@ Partial Public Class frmExtractResume
     End Sub
 
     Private Sub txtExperience_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs)
-        e.Effect = DragDropEffects.Copy
+        If e.Data.GetDataPresent(DataFormats.Text) Then e.Effect = DragDropEffects.Copy
     End Sub
 
     Private Sub txtExperience_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs)
@@ -135,7 +135,7 @@ Partial Public Class frmExtractResume
     End Sub
 
     Private Sub txtExpSal_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles txtExpSal.DragEnter
-        e.Effect = DragDropEffects.Copy
+        If e.Data.GetDataPresent(DataFormats.Text) Then e.Effect = DragDropEffects.Copy
     End Sub
 
     Private Sub txtExpSal_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles txtExpSal.DragDrop
@@ -143,7 +143,7 @@ Partial Public Class frmExtractResume
     End Sub
 
     Private Sub txtSalary_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles txtSalary.DragEnter
-        e.Effect = DragDropEffects.Copy
+        If e.Data.GetDataPresent(DataFormats.Text) Then e.Effect = DragDropEffects.Copy
     End Sub
 
     Private Sub txtSalary_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles txtSalary.DragDrop
@@ -151,7 +151,7 @@ Partial Public Class frmExtractResume
     End Sub
 
     Private Sub txtSkills_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles txtSkills.DragEnter
-        e.Effect = DragDropEffects.Copy
+        If e.Data.GetDataPresent(DataFormats.Text) Then e.Effect = DragDropEffects.Copy
     End Sub
 
     Private Sub txtSkills_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles txtSkills.DragDrop
