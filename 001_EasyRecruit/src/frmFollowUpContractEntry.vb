@@ -243,7 +243,11 @@ Public Class frmFollowUpContractEntry
                 End If
 
             Else
-                If Mode = "ConNew" Then Me.ButtonEdit1.Text = ""
+                If Mode = "ConNew" Then
+                    Me.ButtonEdit1.Text = ""
+                    MyData = Nothing
+                    strAtachnm = ""
+                End If
             End If
         Catch ex As Exception
             MyCon.InformationMessage(ex.Message, MessageBoxIcon.Information, MessageBoxButtons.OK, MessageBoxDefaultButton.Button2)
