@@ -22,6 +22,7 @@ Public Class frmIntDecision
         rqpcode = rqpcode1
         rej = rejected
         InitializeComponent()
+        IntializeSecurity(Me, False, "")
     End Sub
 
     Private Sub rgStatus_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rgStatus.SelectedIndexChanged
@@ -228,7 +229,7 @@ Public Class frmIntDecision
                         MyCon.InformationMessage(ex.Message, MessageBoxIcon.Information, MessageBoxButtons.OK, MessageBoxDefaultButton.Button1)
                         Return
                     Finally
-                        RS.Close()
+                        If RS IsNot Nothing Then RS.Close()
                     End Try
 
                 End If
@@ -401,10 +402,10 @@ Public Class frmIntDecision
                         If rej Then
                             str = "delete from  SHORTLISTED_DETAILS WHERE SHORTLISTED_DETAILS.trnno =" & trnno & " AND SHORTLISTED_DETAILS.decision= 5 "
                             MyCon.ExecuteNonQuery(str)
-                            str = "insert into SHORTLISTED_DETAILS (TRNNO,TRNDATE,JOININGDATE,SALARY,SALARYUNIT,REMARK,STATUS,DECISION,ACTIVEFLAG) values(" & trnno & ",'" & Format(Now.Date, "yyyy/MM/dd") & "','" & Format(dtpJoindate.DateTime, "yyyy/MM/dd") & "','" & txtSalary.Text & "'," & cmbPerAnnum.SelectedIndex & ",'" & ReplaceStr(memSelRemark.Text) & "'," & IntNo & "," & setintno & ",1)"
+                            str = "insert into SHORTLISTED_DETAILS (TRNNO,TRNDATE,JOININGDATE,SALARY,SALARYUNIT,REMARK,STATUS,DECISION,ACTIVEFLAG) values(" & trnno & ",'" & Format(Now.Date, "yyyy/MM/dd") & "','" & Format(dtpJoindate.DateTime, "yyyy/MM/dd") & "','" & ReplaceStr(txtSalary.Text) & "'," & cmbPerAnnum.SelectedIndex & ",'" & ReplaceStr(memSelRemark.Text) & "'," & IntNo & "," & setintno & ",1)"
                             MyCon.ExecuteNonQuery(str)
                         Else
-                            str = "insert into SHORTLISTED_DETAILS (TRNNO,TRNDATE,JOININGDATE,SALARY,SALARYUNIT,REMARK,STATUS,DECISION,ACTIVEFLAG) values(" & trnno & ",'" & Format(Now.Date, "yyyy/MM/dd") & "','" & Format(dtpJoindate.DateTime, "yyyy/MM/dd") & "','" & txtSalary.Text & "'," & cmbPerAnnum.SelectedIndex & ",'" & ReplaceStr(memSelRemark.Text) & "'," & IntNo & "," & setintno & ",1)"
+                            str = "insert into SHORTLISTED_DETAILS (TRNNO,TRNDATE,JOININGDATE,SALARY,SALARYUNIT,REMARK,STATUS,DECISION,ACTIVEFLAG) values(" & trnno & ",'" & Format(Now.Date, "yyyy/MM/dd") & "','" & Format(dtpJoindate.DateTime, "yyyy/MM/dd") & "','" & ReplaceStr(txtSalary.Text) & "'," & cmbPerAnnum.SelectedIndex & ",'" & ReplaceStr(memSelRemark.Text) & "'," & IntNo & "," & setintno & ",1)"
                             MyCon.ExecuteNonQuery(str)
                         End If
 
