@@ -24,16 +24,15 @@ Partial Public Class frmIntSchld
 
             ' Candidates decided ('4') here who also sit at status 41 on another vacancy are
             ' subtracted. Example: 3 positions, 1 at '41', 3 at '4' of whom 1 is 41 elsewhere
-            ' gives 1 + 3 - 1 = 3, so scheduling stops. Only exact equality stops here.
-            If Combined_list_count + Short_list_count - intcode = NumofPos Then
+            ' gives 1 + 3 - 1 = 3, so scheduling stops. Any total at or above that stops here.
+            If Combined_list_count + Short_list_count - intcode >= NumofPos Then
                 MyCon.InformationMessage("All candidates are already selected for this position.", MessageBoxIcon.Information, MessageBoxButtons.OK, MessageBoxDefaultButton.Button2)
                 Return
             End If
             Dim alst As New ArrayList
-            ' Loops over the grid's row count but reads rows of the "V_ShortListed1" table by the
-            ' same index. This assumes grid rows and table rows line up one to one and in the same
-            ' order. A Status of 1 marks a ticked row.
-            For i As Integer = 0 To gvCandidate.RowCount - 1
+            ' Loops over the rows of the "V_ShortListed1" table itself, so sorting or filtering
+            ' the grid does not change which rows are read. A Status of 1 marks a ticked row.
+            For i As Integer = 0 To ds.Tables("V_ShortListed1").Rows.Count - 1
                 If ds.Tables("V_ShortListed1").Rows(i).Item("Status") = 1 Then
                     alst.Add(ds.Tables("V_ShortListed1").Rows(i).Item("Cntcode"))
                 End If
@@ -101,11 +100,14 @@ Partial Public Class frmIntSchld
             ' lookups below therefore use alst(0) as the single candidate.
             If PDecRG1.SelectedIndex = 2 Then
                 alst.Clear()
-                alst.Add(gvCandidate.GetRowCellValue(gvCandidate.FocusedRowHandle, "CNTCODE"))
+                Dim focusedCode As Object = gvCandidate.GetRowCellValue(gvCandidate.FocusedRowHandle, "CNTCODE")
+                If focusedCode IsNot Nothing AndAlso Not IsDBNull(focusedCode) Then
+                    alst.Add(focusedCode)
+                End If
             End If
 
             ' Also reached when option 2 adds the focused row, so an empty list here means no
-            ' ticks in options 0 and 1.
+            ' ticks in options 0 and 1, or no valid focused row in option 2.
             If alst.Count = 0 Then
                 MyCon.InformationMessage(Message("A133"), MessageBoxIcon.Information, MessageBoxButtons.OK, MessageBoxDefaultButton.Button2)
                 Return
