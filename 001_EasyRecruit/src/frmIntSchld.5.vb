@@ -43,6 +43,7 @@ Partial Public Class frmIntSchld
                     If curstatus = 11 Then
                         DeleteDecision(Cntcode, 1, 1)
                     ElseIf curstatus = 1 Then
+                        DeleteDecision(Cntcode, 1, 1)
                         DeleteSchedule(Cntcode, 1, 1)
                     End If
                 Case "Short Listed (2nd Interview)"
