@@ -160,7 +160,7 @@ Public Class frmIntSchldEntry
             ClientSummary = ""
             ClientSummary = "Client : " + companyName + vbCrLf + _
                             "Candidates : " + ShortlistedName + vbCrLf + _
-                            "Remark : " + ReplaceStr(Me.memRemark.Text)
+                            "Remark : " + Me.memRemark.Text
 
 
             If Insertint = 11 Then
