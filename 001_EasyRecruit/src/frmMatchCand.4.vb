@@ -25,7 +25,7 @@ Partial Public Class frmMatchCand
                                 ' nothing.
                                 For j = 0 To rtfResumeShow.Text.Length
                                     If StartIndex >= 0 Then
-                                        If StartIndex = 0 Then
+                                        If j = 0 Then
                                             StartIndex = FindMyText(arrayKeyWord(i), 0 + StartIndex, rtfResumeShow.Text.Length)
                                         Else
                                             ' Later searches start just past the previous match,
@@ -58,7 +58,7 @@ Partial Public Class frmMatchCand
                                 StartIndex = 0
                                 For j = 0 To rtfResumeShow.Text.Length
                                     If StartIndex >= 0 Then
-                                        If StartIndex = 0 Then
+                                        If j = 0 Then
                                             StartIndex = FindMyText(arrayKeyWord(i), 0 + StartIndex, rtfResumeShow.Text.Length)
                                         Else
                                             StartIndex = FindMyText(arrayKeyWord(i), 0 + StartIndex + arrayKeyWord(i).Length, rtfResumeShow.Text.Length)
@@ -83,7 +83,7 @@ Partial Public Class frmMatchCand
                             ' included.
                             For i = 0 To rtfResumeShow.Text.Length
                                 If StartIndex >= 0 Then
-                                    If StartIndex = 0 Then
+                                    If i = 0 Then
                                         StartIndex = FindMyText(txtKeyword.Text.Trim(), 0 + StartIndex, rtfResumeShow.Text.Length)
                                     Else
                                         StartIndex = FindMyText(txtKeyword.Text.Trim(), 0 + StartIndex + txtKeyword.Text.Trim().Length, rtfResumeShow.Text.Length)
@@ -121,6 +121,7 @@ Partial Public Class frmMatchCand
             Me.viewShortlisted.PopulateColumns(ds.Tables("ShortlistRsl"))
             VisibilityShortlistedCandidate()
         Catch ex As Exception
+            MyCon.InformationMessage(ex.Message, MessageBoxIcon.Information, MessageBoxButtons.OK, MessageBoxDefaultButton.Button2)
         End Try
     End Sub
     ''' <summary>
@@ -307,6 +308,7 @@ Partial Public Class frmMatchCand
             viewGrid.RefreshData()
 
         Catch ex As Exception
+            MyCon.InformationMessage(ex.Message, MessageBoxIcon.Information, MessageBoxButtons.OK, MessageBoxDefaultButton.Button2)
         End Try
     End Sub
     Private Sub SetTextBoxValue()
@@ -352,7 +354,7 @@ Partial Public Class frmMatchCand
             End If
             dr.Close()
         Catch ex As Exception
-            dr.Close()
+            If dr IsNot Nothing Then dr.Close()
         Finally
         End Try
 
