@@ -27,7 +27,7 @@ Public Class frmPopUp
     ' Minimum code for seleted value by user
     Private Sub OK()
         If viewPopup.IsFilterRow(viewPopup.FocusedRowHandle) Then Exit Sub
-        Me.TextValue = CType(Me.viewPopup.GetRowCellValue(Me.viewPopup.FocusedRowHandle, Me.viewPopup.Columns(1)), String)
+        Me.TextValue = CType(Me.viewPopup.GetRowCellValue(Me.viewPopup.FocusedRowHandle, Me.viewPopup.Columns(If(CheckBoxFlag, 2, 1))), String)
         Me.TagValue = CType(Me.viewPopup.GetRowCellValue(Me.viewPopup.FocusedRowHandle, Me.viewPopup.Columns(UniqueField.ToUpper)), String)
         Me.DialogResult = System.Windows.Forms.DialogResult.OK
     End Sub
@@ -121,7 +121,7 @@ Public Class frmPopUp
                         Call FillPopUpGrid()
                         ChangeInContacts = True
                     Catch ex As Exception
-
+                        MyCon.InformationMessage(ex.ToString, MessageBoxIcon.Information, MessageBoxButtons.OK, MessageBoxDefaultButton.Button2)
                     End Try
                 Else
                     If Trim(CType(Me.viewPopup.GetRowCellValue(DevExpress.XtraGrid.GridControl.NewItemRowHandle, Me.viewPopup.Columns("NAME")), String)) = "" Then Exit Select
@@ -149,6 +149,7 @@ Public Class frmPopUp
             End If
         Catch ex As Exception
             MyCon.InformationMessage(ex.ToString, MessageBoxIcon.Information, MessageBoxButtons.OK, MessageBoxDefaultButton.Button2)
+            Return True
         End Try
     End Function
 
@@ -233,7 +234,7 @@ Public Class frmPopUp
         Me.CheckBoxFlag = dCheckBox
         Me.myRefID = RefID
         If Me.CheckBoxFlag = True Then
-            Me.SQLQuery = Replace(Me.SQLQuery.ToUpper, "Select ", "Select 0 As Sel, ", , , CompareMethod.Text)
+            Me.SQLQuery = Replace(Me.SQLQuery, "Select ", "Select 0 As Sel, ", , , CompareMethod.Text)
             Me.TagString = dTagString
         End If
         Me.cmdNew.Visible = dNewEntryButton
