@@ -183,32 +183,41 @@ Partial Public Class frmPref
                 Exit Sub
             End If
             ' EmailSetting is kept as a single row: the old row is deleted and this one inserted.
-            MyCon.ExecuteNonQuery("Delete  from EmailSetting")
-            Dim usesmart As Integer
-            If chkSmartHost.Checked Then
-                usesmart = 1
-            ElseIf chkSmartHost.Checked = False Then
-                usesmart = 0
-            End If
+            Dim emailTx As FbTransaction = MyCon.mConnection.BeginTransaction()
+            Try
+                Dim delCommand As New FbCommand("Delete  from EmailSetting", MyCon.mConnection, emailTx)
+                delCommand.ExecuteNonQuery()
+                Dim usesmart As Integer
+                If chkSmartHost.Checked Then
+                    usesmart = 1
+                ElseIf chkSmartHost.Checked = False Then
+                    usesmart = 0
+                End If
 
-            ' Quote escaping is applied to the password before encryption, so the stored value is
-            ' the encryption of the escaped text. Val reads leading digits only, so "25a" stores
-            ' 25 and "abc" stores 0.
-            strSQL = "Insert into EmailSetting(SMTPSERVER,POP3SERVER,USERID,EMAIL,PSW,POP3PORT,SMTPPORT,LEAVEONSERVER,DNSSERVER,USESMARTHOST,YOURNAME) " & _
-                  " VALUES(" _
-                  & "'" & ReplaceStr(txtSmtp.Text.Trim()) & "','" _
-                  & ReplaceStr(txtPop3.Text.Trim()) & "','" _
-                  & ReplaceStr(txtFromEmailName.Text.Trim()) & "','" _
-                  & ReplaceStr(txtFromEmailAdd.Text.Trim()) & "','" _
-                  & StringSecurity(ReplaceStr(txtEmailPassword.Text.Trim()), SecurityMethod.EncryptString) & "'," _
-                  & Val(ReplaceStr(txtPop3Port.Text.Trim())) & "," _
-                  & Val(ReplaceStr(txtSmtpPort.Text.Trim())) & ",'" _
-                  & IIf(Chk_Leave.Checked = True, 1, 0) & "' ,'" _
-                  & ReplaceStr(txtdnsServer.Text.Trim()) & "'," _
-                  & usesmart & ",'" _
-                  & ReplaceStr(txtyrname.Text.Trim()) & "' ) "
+                ' The password is encrypted first and its quotes escaped afterwards, so the stored value
+                ' is the encryption of the typed text. Val reads leading digits only, so "25a" stores
+                ' 25 and "abc" stores 0.
+                strSQL = "Insert into EmailSetting(SMTPSERVER,POP3SERVER,USERID,EMAIL,PSW,POP3PORT,SMTPPORT,LEAVEONSERVER,DNSSERVER,USESMARTHOST,YOURNAME) " & _
+                      " VALUES(" _
+                      & "'" & ReplaceStr(txtSmtp.Text.Trim()) & "','" _
+                      & ReplaceStr(txtPop3.Text.Trim()) & "','" _
+                      & ReplaceStr(txtFromEmailName.Text.Trim()) & "','" _
+                      & ReplaceStr(txtFromEmailAdd.Text.Trim()) & "','" _
+                      & Replace(StringSecurity(txtEmailPassword.Text.Trim(), SecurityMethod.EncryptString), "'", "''") & "'," _
+                      & Val(ReplaceStr(txtPop3Port.Text.Trim())) & "," _
+                      & Val(ReplaceStr(txtSmtpPort.Text.Trim())) & ",'" _
+                      & IIf(Chk_Leave.Checked = True, 1, 0) & "' ,'" _
+                      & ReplaceStr(txtdnsServer.Text.Trim()) & "'," _
+                      & usesmart & ",'" _
+                      & ReplaceStr(txtyrname.Text.Trim()) & "' ) "
 
-            MyCon.ExecuteNonQuery(strSQL)
+                Dim insCommand As New FbCommand(strSQL, MyCon.mConnection, emailTx)
+                insCommand.ExecuteNonQuery()
+                emailTx.Commit()
+            Catch
+                emailTx.Rollback()
+                Throw
+            End Try
 
             ' The rates are checked only when their box is ticked.
             If chkSalesTax.Checked Then
