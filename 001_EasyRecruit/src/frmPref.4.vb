@@ -54,9 +54,9 @@ Partial Public Class frmPref
                 'Generate message
                 Dim mailMessage As LumiSoft.Net.Mime.Mime = New LumiSoft.Net.Mime.Mime()
                 mailMessage.MainEntity.From = New LumiSoft.Net.Mime.AddressList()
-                ' The header sender comes from txtyrname. The recipient is the account's own
+                ' The header sender is the account's own address. The recipient is the same
                 ' address, so the test message is sent to itself.
-                mailMessage.MainEntity.From.Add(New LumiSoft.Net.Mime.MailboxAddress(txtyrname.Text.Trim))
+                mailMessage.MainEntity.From.Add(New LumiSoft.Net.Mime.MailboxAddress(txtFromEmailAdd.Text.Trim))
                 mailMessage.MainEntity.To = New LumiSoft.Net.Mime.AddressList()
                 mailMessage.MainEntity.To.Add(New LumiSoft.Net.Mime.MailboxAddress(txtFromEmailAdd.Text.Trim))
                 mailMessage.MainEntity.ContentType = LumiSoft.Net.Mime.MediaType_enum.Multipart_mixed
@@ -92,6 +92,8 @@ Partial Public Class frmPref
                 End If
                 Me.Cursor = Cursors.Default
             Catch ex As Exception
+                Me.Cursor = Cursors.Default
+                MyCon.InformationMessage(Message("A111"), MessageBoxIcon.Information, MessageBoxButtons.OK, MessageBoxDefaultButton.Button2)
             End Try
             MyCon.WaitDlg(DifferentDatabase.sWaitDlgStatus.Hide, "Loding...", "Wait")
 
@@ -115,8 +117,8 @@ Partial Public Class frmPref
                     MyCon.InformationMessage(Message("A110"), MessageBoxIcon.Information, MessageBoxButtons.OK, MessageBoxDefaultButton.Button2)
 
                 Finally
-                    _Pop3Client.Dispose()
                     _Pop3Client.Disconnect()
+                    _Pop3Client.Dispose()
                 End Try
                 Me.Cursor = Cursors.Default
                 MyCon.WaitDlg(DifferentDatabase.sWaitDlgStatus.Hide, "Loding...", "Wait")
@@ -153,13 +155,23 @@ Partial Public Class frmPref
             ' Index 1 belongs to the fixed header picture and 2 to the custom one. With index 0 no
             ' picture is shown, so a chosen file is not applied.
             If rdHeader.SelectedIndex = 1 Then
-                picFix.Image = System.Drawing.Image.FromFile(objDialog.FileName)
+                Dim oldFix As System.Drawing.Image = picFix.Image
+                picFix.Image = LoadImageUnlocked(objDialog.FileName)
+                If oldFix IsNot Nothing Then oldFix.Dispose()
             ElseIf rdHeader.SelectedIndex = 2 Then
-                picCustom.Image = System.Drawing.Image.FromFile(objDialog.FileName)
+                Dim oldCustom As System.Drawing.Image = picCustom.Image
+                picCustom.Image = LoadImageUnlocked(objDialog.FileName)
+                If oldCustom IsNot Nothing Then oldCustom.Dispose()
             End If
         End If
         optimizeMemory()
     End Sub
+
+    Private Shared Function LoadImageUnlocked(ByVal path As String) As System.Drawing.Image
+        Using img As System.Drawing.Image = System.Drawing.Image.FromFile(path)
+            Return New System.Drawing.Bitmap(img)
+        End Using
+    End Function
 
     Private Sub miClear_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles miClear.ItemClick
         ' The clear action follows the same index mapping as the change action, and with index 0
