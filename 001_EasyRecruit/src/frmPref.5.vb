@@ -122,30 +122,38 @@ Partial Public Class frmPref
 
                     ' EmailSetting holds a single row. The old row is deleted before the new one
                     ' is inserted.
-                    MyCon.ExecuteNonQuery("Delete  from EmailSetting")
-                    Dim smarthost As Int32
-                    If chkSmartHost.Checked Then
-                        smarthost = 1
-                    ElseIf chkSmartHost.Checked = False Then
-                        smarthost = 0
-                    End If
-                    ' Val reads digits up to the first other character, so "25" gives 25, "25x"
-                    ' gives 25 and "x" gives 0. LEAVEONSERVER is written as the quoted text '1' or
-                    ' '0'.
-                    mStr = "Insert into EmailSetting(SMTPSERVER,POP3SERVER,USERID,EMAIL,PSW,POP3PORT,SMTPPORT,LEAVEONSERVER,DNSSERVER,USESMARTHOST,YOURNAME) " & _
-                      " VALUES(@smtp,@pop3,@userid,@email,@psw," & Val(ReplaceStr(txtPop3Port.Text.Trim)) & "," & Val(ReplaceStr(txtSmtpPort.Text.Trim)) & ",'" & IIf(Chk_Leave.Checked = True, 1, 0) & "' " & _
-                      " ,@dns," & smarthost & ",@yourname ) "
-                    Dim emailCmd As New FbCommand(mStr, MyCon.mConnection)
-                    emailCmd.Parameters.Add("@smtp", FbDbType.VarChar).Value = txtSmtp.Text.Trim
-                    emailCmd.Parameters.Add("@pop3", FbDbType.VarChar).Value = txtPop3.Text.Trim
-                    emailCmd.Parameters.Add("@userid", FbDbType.VarChar).Value = txtFromEmailName.Text.Trim
-                    emailCmd.Parameters.Add("@email", FbDbType.VarChar).Value = txtFromEmailAdd.Text.Trim
-                    ' The stored password is the output of StringSecurity with EncryptString, not
-                    ' the typed text.
-                    emailCmd.Parameters.Add("@psw", FbDbType.VarChar).Value = StringSecurity(ReplaceStr(txtEmailPassword.Text.Trim), SecurityMethod.EncryptString)
-                    emailCmd.Parameters.Add("@dns", FbDbType.VarChar).Value = txtdnsServer.Text.Trim
-                    emailCmd.Parameters.Add("@yourname", FbDbType.VarChar).Value = txtyrname.Text.Trim
-                    emailCmd.ExecuteNonQuery()
+                    Dim emailTx As FbTransaction = MyCon.mConnection.BeginTransaction()
+                    Try
+                        Dim delCmd As New FbCommand("Delete  from EmailSetting", MyCon.mConnection, emailTx)
+                        delCmd.ExecuteNonQuery()
+                        Dim smarthost As Int32
+                        If chkSmartHost.Checked Then
+                            smarthost = 1
+                        ElseIf chkSmartHost.Checked = False Then
+                            smarthost = 0
+                        End If
+                        ' Val reads digits up to the first other character, so "25" gives 25, "25x"
+                        ' gives 25 and "x" gives 0. LEAVEONSERVER is written as the quoted text '1' or
+                        ' '0'.
+                        mStr = "Insert into EmailSetting(SMTPSERVER,POP3SERVER,USERID,EMAIL,PSW,POP3PORT,SMTPPORT,LEAVEONSERVER,DNSSERVER,USESMARTHOST,YOURNAME) " & _
+                          " VALUES(@smtp,@pop3,@userid,@email,@psw," & Val(ReplaceStr(txtPop3Port.Text.Trim)) & "," & Val(ReplaceStr(txtSmtpPort.Text.Trim)) & ",'" & IIf(Chk_Leave.Checked = True, 1, 0) & "' " & _
+                          " ,@dns," & smarthost & ",@yourname ) "
+                        Dim emailCmd As New FbCommand(mStr, MyCon.mConnection, emailTx)
+                        emailCmd.Parameters.Add("@smtp", FbDbType.VarChar).Value = txtSmtp.Text.Trim
+                        emailCmd.Parameters.Add("@pop3", FbDbType.VarChar).Value = txtPop3.Text.Trim
+                        emailCmd.Parameters.Add("@userid", FbDbType.VarChar).Value = txtFromEmailName.Text.Trim
+                        emailCmd.Parameters.Add("@email", FbDbType.VarChar).Value = txtFromEmailAdd.Text.Trim
+                        ' The stored password is the output of StringSecurity with EncryptString, not
+                        ' the typed text.
+                        emailCmd.Parameters.Add("@psw", FbDbType.VarChar).Value = StringSecurity(txtEmailPassword.Text.Trim, SecurityMethod.EncryptString)
+                        emailCmd.Parameters.Add("@dns", FbDbType.VarChar).Value = txtdnsServer.Text.Trim
+                        emailCmd.Parameters.Add("@yourname", FbDbType.VarChar).Value = txtyrname.Text.Trim
+                        emailCmd.ExecuteNonQuery()
+                        emailTx.Commit()
+                    Catch
+                        emailTx.Rollback()
+                        Throw
+                    End Try
 
                 Case 5
                     ' A rate is checked only when its box is ticked. An unticked rate is still
