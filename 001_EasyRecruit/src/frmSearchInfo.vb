@@ -7,7 +7,9 @@ Public Class frmSearchInfo
         Try
             If Me.chkShow.CheckState = CheckState.Checked Then
                 ' The machine-wide key makes this choice apply to every user of the computer.
-                Registry.LocalMachine.CreateSubKey("Software\CYVATO").SetValue("ShowMe", "F")
+                Using key As RegistryKey = Registry.LocalMachine.CreateSubKey("Software\CYVATO")
+                    key.SetValue("ShowMe", "F")
+                End Using
             End If
             Clear = 1
             For Clear = 1 To 0 Step -0.005
@@ -15,7 +17,8 @@ Public Class frmSearchInfo
             Next
             Me.DialogResult = DialogResult.OK
         Catch ex As Exception
-
+            MyCon.InformationMessage(ex.Message, MessageBoxIcon.Information, MessageBoxButtons.OK, MessageBoxDefaultButton.Button1)
+            Me.DialogResult = DialogResult.OK
         End Try
     End Sub
 
