@@ -11,6 +11,7 @@ Partial Public Class frmSendMail
             Dim filestr As System.IO.FileInfo = New FileInfo(Application.StartupPath & "\Data\" & emailUid.Trim & "\" & "Mail.xml")
 
             Dim rows As Integer() = viewDeletedItems.GetSelectedRows()
+            Array.Sort(rows)
             ' The dataset is cleared, and every table is rebuilt by the CrateTable helpers on each
             ' restore. Lookups therefore see the current state rather than what the grids last
             ' showed.
@@ -21,12 +22,13 @@ Partial Public Class frmSendMail
             ds1 = SentItemsCrateTable(ds1)
             Dim dv1 As DataView = New DataView(ds1.Tables("DeletedItems"))
             Dim i As Integer
+            Dim removed As Integer = 0
             For i = 0 To rows.Length - 1 Step 1
-                ' Subtracting i from each selected handle relies on each earlier restored row
-                ' having left the grid, so later handles shift down by one. For example, selected
-                ' handles 2 and 5 are read as 2 and then 4. This holds only when the handles come
-                ' in ascending order.
-                Dim sta As String = viewDeletedItems.GetRowCellValue(Val(rows(i) - i), "MailStatus")
+                ' Each selected handle is shifted down by the number of earlier rows that have
+                ' left the grid, as each restored row does. For example, selected handles 2 and 5
+                ' are read as 2 and then 4 when the first is restored. The handles are sorted
+                ' above, so they come in ascending order.
+                Dim sta As String = viewDeletedItems.GetRowCellValue(Val(rows(i) - removed), "MailStatus")
                 ' Only the MailStatus values "Inbox", "SentItem" and "Outbox" are restored. A
                 ' selected row with any other status is left untouched.
                 If sta = "Inbox" Then
@@ -35,22 +37,22 @@ Partial Public Class frmSendMail
                     ' DataView.Find needs Sort set to the searched column. It returns -1 when the
                     ' number is absent, and that row is then skipped.
                     dv1.Sort = "EmailNo"
-                    Dim inx As Integer = dv1.Find(viewDeletedItems.GetRowCellValue(Val(rows(i) - i), "EmailNo").trim)
+                    Dim inx As Integer = dv1.Find(viewDeletedItems.GetRowCellValue(Val(rows(i) - removed), "EmailNo").trim)
 
                     If inx >= 0 Then
 
-                        If viewDeletedItems.GetRowCellValue(Val(rows(i) - i), viewDeletedItems.Columns("Path")).ToString.LastIndexOf(",") >= 0 Then
+                        If viewDeletedItems.GetRowCellValue(Val(rows(i) - removed), viewDeletedItems.Columns("Path")).ToString.LastIndexOf(",") >= 0 Then
 
 
                             ' Path holds a comma-separated list of attachment files. Removing the
                             ' last comma turns "x\DeletedItems\a.doc,x\DeletedItems\b.pdf," into
                             ' "...\a.doc,...\b.pdf", so Split yields no empty final entry. The
                             ' folder name is then swapped to give each file's destination.
-                            pth = CType(viewDeletedItems.GetRowCellValue(Val(rows(i) - i), viewDeletedItems.Columns("Path")), String).ToString.Remove(CType(viewDeletedItems.GetRowCellValue(Val(rows(i) - i), viewDeletedItems.Columns("Path")), String).ToString.LastIndexOf(","), 1)
+                            pth = CType(viewDeletedItems.GetRowCellValue(Val(rows(i) - removed), viewDeletedItems.Columns("Path")), String).ToString.Remove(CType(viewDeletedItems.GetRowCellValue(Val(rows(i) - removed), viewDeletedItems.Columns("Path")), String).ToString.LastIndexOf(","), 1)
                             pth = pth.Replace("DeletedItems", "Inbox")
                         Else
 
-                            pth = CType(viewDeletedItems.GetRowCellValue(Val(rows(i) - i), viewDeletedItems.Columns("Path")), String).ToString()
+                            pth = CType(viewDeletedItems.GetRowCellValue(Val(rows(i) - removed), viewDeletedItems.Columns("Path")), String).ToString()
                             pth = pth.Replace("DeletedItems", "Inbox")
                         End If
 
@@ -112,7 +114,7 @@ Partial Public Class frmSendMail
 
                         ' If this EmailNo is already in Inbox, nothing is imported. The deleted
                         ' copy is still removed, so the existing Inbox row wins.
-                        If dv4.Find(viewDeletedItems.GetRowCellValue(Val(rows(i) - i), "EmailNo")) >= 0 AndAlso inx >= 0 Then
+                        If dv4.Find(viewDeletedItems.GetRowCellValue(Val(rows(i) - removed), "EmailNo")) >= 0 AndAlso inx >= 0 Then
 
 
                         Else
@@ -127,6 +129,7 @@ Partial Public Class frmSendMail
 
 
                         dv1.Delete(inx)
+                        removed += 1
                         ds1.Tables("DeletedItems").AcceptChanges()
 
                         If filestr.Exists = True Then filestr.Delete()
@@ -141,13 +144,13 @@ Partial Public Class frmSendMail
 
                     dv1.Sort = "EmailNo"
 
-                    Dim inx As Integer = dv1.Find(viewDeletedItems.GetRowCellValue(Val(rows(i) - i), "EmailNo").trim)
+                    Dim inx As Integer = dv1.Find(viewDeletedItems.GetRowCellValue(Val(rows(i) - removed), "EmailNo").trim)
                     If inx >= 0 Then
-                        If viewDeletedItems.GetRowCellValue(Val(rows(i) - i), viewDeletedItems.Columns("Path")).ToString.LastIndexOf(",") >= 0 Then
-                            pth = CType(viewDeletedItems.GetRowCellValue(Val(rows(i) - i), viewDeletedItems.Columns("Path")), String).ToString.Remove(CType(viewDeletedItems.GetRowCellValue(Val(rows(i) - i), viewDeletedItems.Columns("Path")), String).ToString.LastIndexOf(","), 1)
+                        If viewDeletedItems.GetRowCellValue(Val(rows(i) - removed), viewDeletedItems.Columns("Path")).ToString.LastIndexOf(",") >= 0 Then
+                            pth = CType(viewDeletedItems.GetRowCellValue(Val(rows(i) - removed), viewDeletedItems.Columns("Path")), String).ToString.Remove(CType(viewDeletedItems.GetRowCellValue(Val(rows(i) - removed), viewDeletedItems.Columns("Path")), String).ToString.LastIndexOf(","), 1)
                             pth = pth.Replace("DeletedItems", "SentItems")
                         Else
-                            pth = CType(viewDeletedItems.GetRowCellValue(Val(rows(i) - i), viewDeletedItems.Columns("Path")), String).ToString()
+                            pth = CType(viewDeletedItems.GetRowCellValue(Val(rows(i) - removed), viewDeletedItems.Columns("Path")), String).ToString()
                             pth = pth.Replace("DeletedItems", "SentItems")
                         End If
 
@@ -195,9 +198,10 @@ Partial Public Class frmSendMail
 
                         dv4.Sort = "EmailNo"
 
+                        Dim restoredRow As DataRow = dv1(inx).Row
                         ' On a number clash with Sent Items, the deleted row is renumbered with
                         ' GetMaxValuefromXml's value before import, so both mails are kept.
-                        If dv4.Find(viewDeletedItems.GetRowCellValue(Val(rows(i) - i), "EmailNo")) >= 0 Then
+                        If dv4.Find(viewDeletedItems.GetRowCellValue(Val(rows(i) - removed), "EmailNo")) >= 0 Then
                             If inx >= 0 Then
                                 dv1(inx).BeginEdit()
                                 dv1(inx)("EmailNo") = GetMaxValuefromXml("SentItem", "EmailNo")
@@ -207,14 +211,15 @@ Partial Public Class frmSendMail
                             End If
                         End If
 
-                        ds1.Tables("SentItem").ImportRow(dv1(inx).Row)
+                        ds1.Tables("SentItem").ImportRow(restoredRow)
 
                         ds1.Tables("SentItem").AcceptChanges()
 
                         viewSent.RefreshData()
 
 
-                        dv1.Delete(inx)
+                        restoredRow.Delete()
+                        removed += 1
                         ds1.Tables("DeletedItems").AcceptChanges()
 
                         If filestr.Exists = True Then filestr.Delete()
@@ -230,15 +235,15 @@ Partial Public Class frmSendMail
                 ElseIf sta = "Outbox" Then
 
                     dv1.Sort = "EmailNo"
-                    Dim inx As Integer = dv1.Find(viewDeletedItems.GetRowCellValue(Val(rows(i) - i), "EmailNo").trim)
+                    Dim inx As Integer = dv1.Find(viewDeletedItems.GetRowCellValue(Val(rows(i) - removed), "EmailNo").trim)
 
                     If inx >= 0 Then
 
-                        If viewDeletedItems.GetRowCellValue(Val(rows(i) - i), viewDeletedItems.Columns("Path")).ToString.LastIndexOf(",") >= 0 Then
-                            pth = CType(viewDeletedItems.GetRowCellValue(Val(rows(i) - i), viewDeletedItems.Columns("Path")), String).ToString.Remove(CType(viewDeletedItems.GetRowCellValue(Val(rows(i) - i), viewDeletedItems.Columns("Path")), String).ToString.LastIndexOf(","), 1)
+                        If viewDeletedItems.GetRowCellValue(Val(rows(i) - removed), viewDeletedItems.Columns("Path")).ToString.LastIndexOf(",") >= 0 Then
+                            pth = CType(viewDeletedItems.GetRowCellValue(Val(rows(i) - removed), viewDeletedItems.Columns("Path")), String).ToString.Remove(CType(viewDeletedItems.GetRowCellValue(Val(rows(i) - removed), viewDeletedItems.Columns("Path")), String).ToString.LastIndexOf(","), 1)
                             pth = pth.Replace("DeletedItems", "Outbox")
                         Else
-                            pth = CType(viewDeletedItems.GetRowCellValue(Val(rows(i) - i), viewDeletedItems.Columns("Path")), String).ToString()
+                            pth = CType(viewDeletedItems.GetRowCellValue(Val(rows(i) - removed), viewDeletedItems.Columns("Path")), String).ToString()
                             pth = pth.Replace("DeletedItems", "Outbox")
                         End If
 
@@ -286,9 +291,10 @@ Partial Public Class frmSendMail
 
                         dv4.Sort = "EmailNo"
 
+                        Dim restoredRow As DataRow = dv1(inx).Row
                         ' Same clash handling as Sent Items: a duplicate EmailNo is renumbered
                         ' before the row joins the outbox table.
-                        If dv4.Find(viewDeletedItems.GetRowCellValue(Val(rows(i) - i), "EmailNo")) >= 0 Then
+                        If dv4.Find(viewDeletedItems.GetRowCellValue(Val(rows(i) - removed), "EmailNo")) >= 0 Then
                             If inx >= 0 Then
 
                                 dv1(inx).BeginEdit()
@@ -296,14 +302,15 @@ Partial Public Class frmSendMail
                                 dv1(inx).EndEdit()
                             End If
                         End If
-                        ds1.Tables("outbox").ImportRow(dv1(inx).Row)
+                        ds1.Tables("outbox").ImportRow(restoredRow)
 
                         ds1.Tables("outbox").AcceptChanges()
 
                         viewSent.RefreshData()
 
 
-                        dv1.Delete(inx)
+                        restoredRow.Delete()
+                        removed += 1
                         ds1.Tables("DeletedItems").AcceptChanges()
 
                         If filestr.Exists = True Then filestr.Delete()
@@ -320,6 +327,7 @@ Partial Public Class frmSendMail
             Next
 
         Catch ex As Exception
+            MyCon.InformationMessage(ex.Message, MessageBoxIcon.Information, MessageBoxButtons.OK, MessageBoxDefaultButton.Button2)
         Finally
             ' The cleanup runs even when the restore fails partway.
             Call optimizeMemory()
@@ -394,9 +402,9 @@ Partial Public Class frmSendMail
                 ' htbleValues maps a list index to the attachment's file path, so its keys must
                 ' stay in step with the list order. The desktop opens the file in its program.
                 Dim prcs As Process = ShellOpen(htbleValues(listAttachmentInbox.SelectedIndex))
-                ' WaitForExit blocks this control until the opened program exits. Any error here,
-                ' including a missing file, is swallowed.
-                prcs.WaitForExit()
+                ' The handle is released at once, so this control is not held while the opened
+                ' program runs. Any error here, including a missing file, is swallowed.
+                prcs.Dispose()
             End If
 
         Catch ex As Exception
@@ -451,9 +459,9 @@ Partial Public Class frmSendMail
             End Try
 
 
-            ' ASCIIEncoding writes every character above 127 as '?', so such characters do not
-            ' survive in the printed copy.
-            Dim i As ASCIIEncoding = New ASCIIEncoding
+            ' UTF-8 with a byte order mark keeps characters above 127 intact in the printed
+            ' copy.
+            Dim i As Encoding = New UTF8Encoding(True)
 
             Dim str() As Byte
 
@@ -462,6 +470,8 @@ Partial Public Class frmSendMail
             Dim fs As FileStream
 
             fs = New FileStream(tempPath, FileMode.Create, FileAccess.Write)
+
+            fs.Write(i.GetPreamble(), 0, i.GetPreamble().Length)
 
             fs.Write(str, 0, str.Length)
 
