@@ -57,10 +57,9 @@ Partial Public Class frmSendMail
                 strtempsplit(i) = strtempsplit(i).Trim
             Next i
         End If
-        ' The Cc and Bcc copy arrays have 26 slots, indices 0 to 25. Unused slots stay Nothing,
-        ' and every later loop stops at the first Nothing. A 27th distinct address throws
-        ' IndexOutOfRangeException here, outside the Try, so nothing is filed or sent.
-        ReDim strtempsplitcopy(25), strtempsplitbccopy(25)
+        ' The Cc and Bcc copy arrays have one slot more than their input entries. Unused slots
+        ' stay Nothing, and every later loop stops at the first Nothing.
+        ReDim strtempsplitcopy(Split(txtcc.Text.Trim, ",").Length), strtempsplitbccopy(Split(txtBcc.Text.Trim, ",").Length)
         Dim Issame As Boolean
         Issame = False
         If txtcc.Text.Trim <> "" Then
@@ -228,11 +227,11 @@ Partial Public Class frmSendMail
                 FilesDjinfo = New FileInfo(srcattchfilerenamepath)
                 attfilerename = ""
                 framedatetime = Now
-                ' The copy name is the current time with "/" and ":" removed, then "_" and the
-                ' original file name. Other separators and spaces stay as Now.ToString() formats
-                ' them. Two attachments with the same name copied within the same second get the
-                ' same name, and the later copy overwrites the earlier one.
-                attfilerename = Replace(Replace(framedatetime.ToString(), "/", "").Trim, ":", "").Trim & "_" & FilesDjinfo.Name
+                ' The copy name is the current time with "/" and ":" removed, then "_", the list
+                ' index, "_" and the original file name. Other separators and spaces stay as
+                ' Now.ToString() formats them. The list index keeps attachments with the same name
+                ' copied within the same second apart.
+                attfilerename = Replace(Replace(framedatetime.ToString(), "/", "").Trim, ":", "").Trim & "_" & i.ToString() & "_" & FilesDjinfo.Name
                 RenMailAttach = Application.StartupPath + "\Data\" & emailUid.Trim & "\Outbox\" & attfilerename.Trim
                 FilesDjinfo.CopyTo(RenMailAttach.Trim, True)
                 Copiedfilesfullpath = RenMailAttach.Trim() & "," & Copiedfilesfullpath
@@ -290,14 +289,8 @@ Partial Public Class frmSendMail
                     Next IloopCc
                 End If
             End If
-            If Not IsNothing(strtempsplitbcc) Then
-                If strtempsplitbcc.Length > 0 Then
-                    objMime.MainEntity.Bcc = New AddressList()
-                    For IloopBcc As Integer = 0 To strtempsplitbcc.Length - 1
-                        objMime.MainEntity.Bcc.Add(New MailboxAddress(strtempsplitbcc(IloopBcc)))
-                    Next IloopBcc
-                End If
-            End If
+            ' Bcc recipients are reached through the SMTP envelope only, so no Bcc header is
+            ' written into the message.
             objMime.MainEntity.Subject = rtbsubject.Text
             objMime.MainEntity.ContentType = MediaType_enum.Multipart_mixed
             Dim e1 As MimeEntity
@@ -388,7 +381,9 @@ Partial Public Class frmSendMail
                     End If
                 End If
             Catch ex As Exception
+                MyCon.InformationMessage(Message("A140"), MessageBoxIcon.Information, MessageBoxButtons.OK, MessageBoxDefaultButton.Button1)
                 xtratabMailManagement.Enabled = True
+                Outbox = False
                 ClearSendMail()
                 Exit Sub
             End Try
@@ -493,6 +488,7 @@ Partial Public Class frmSendMail
         Catch ex As Exception
             Mainfrm.Enabled = True
             xtratabMailManagement.Enabled = True
+            MyCon.InformationMessage(ex.Message, MessageBoxIcon.Error, MessageBoxButtons.OK, MessageBoxDefaultButton.Button1)
         Finally
             ' This also runs after the Exit Sub paths inside the Try.
             optimizeMemory()
