@@ -56,12 +56,13 @@ Partial Public Class frmSendMail
                 ' keeps the rows still to be read at their indexes.
                 ts = viewSent.GetRowCellValue(tcount - j, "To").ToString()
                 ' Split keeps empty entries, so "a@x, b@y," gives three entries with the last one
-                ' empty. Trimming does not remove it.
+                ' empty. Empty entries are dropped after trimming.
                 dash = Split(ts, ",", , 0)
                 For k As Integer = 0 To dash.Length - 1
 
                     dash(k) = dash(k).Trim()
                 Next k
+                dash = Array.FindAll(dash, Function(s) s <> "")
                 ' Cc counts as present only if it holds something besides commas and spaces, so ",
                 ' ," leaves cc as Nothing and selects the To-only send.
                 If (Replace(viewSent.GetRowCellValue(tcount - j, "Cc").trim(), ",", "") <> "") Then
@@ -77,6 +78,8 @@ Partial Public Class frmSendMail
                         End If
 
                     Next l
+                    cc = Array.FindAll(cc, Function(s) s.Trim() <> "")
+                    If cc.Length = 0 Then cc = Nothing
                 End If
                 If (Replace(viewSent.GetRowCellValue(tcount - j, "Bcc").trim(), ",", "") <> "") Then
                     ts = ""
@@ -90,6 +93,8 @@ Partial Public Class frmSendMail
 
 
                     Next l
+                    bcc = Array.FindAll(bcc, Function(s) s <> "")
+                    If bcc.Length = 0 Then bcc = Nothing
                 End If
                 Dim mimeMessage As New LumiSoft.Net.Mime.Mime
                 mimeMessage.MainEntity.From = New AddressList()
@@ -107,14 +112,8 @@ Partial Public Class frmSendMail
                         Next k
                     End If
                 End If
-                If (IsNothing(bcc) = False) Then
-                    If bcc.Length > 0 Then
-                        mimeMessage.MainEntity.Bcc = New AddressList()
-                        For k As Integer = 0 To bcc.Length - 1
-                            mimeMessage.MainEntity.Bcc.Add(New MailboxAddress(bcc(k)))
-                        Next k
-                    End If
-                End If
+                ' Bcc recipients are reached through the SMTP envelope only, so no Bcc header is
+                ' written into the message.
                 mimeMessage.MainEntity.ContentType = MediaType_enum.Multipart_mixed
 
                 'Create text body.
@@ -316,8 +315,9 @@ Partial Public Class frmSendMail
                     ds1.WriteXml(Application.StartupPath + "\Data\" + emailUid.Trim() + "\" & "Mail.xml")
                     cmbOutbox_Click(Nothing, Nothing)
                 Catch ex As Exception
-                    ' Any failure while sending or filing one message ends the whole run without a
-                    ' message. Messages handled before it stay moved and saved.
+                    ' Any failure while sending or filing one message ends the whole run after
+                    ' showing the error. Messages handled before it stay moved and saved.
+                    MyCon.InformationMessage(ex.Message, MessageBoxIcon.Information, MessageBoxButtons.OK, MessageBoxDefaultButton.Button2)
                     Exit Sub
                 End Try
 
@@ -362,11 +362,14 @@ Partial Public Class frmSendMail
             If Ds.Tables.Contains(tb) = True Then
                 dv = New DataView(Ds.Tables(tb))
                 dv.Sort = Field.Trim() + " " + "DESC"
-                ' The value is read from dv.Table, the underlying table in file order, so the DESC
-                ' sort on the view has no effect on which row is used. If the last row holds 7,
-                ' the result is 8. A non-numeric value gives 0 + 1 = 1, and a table with no rows
-                ' throws on index -1.
-                Return Val(dv.Table.Rows(dv.Table.Rows.Count - 1).Item(Field.Trim())) + 1
+                ' The highest numeric value over all rows is used, whatever their order, so if
+                ' the highest holds 7 the result is 8. Non-numeric values count as 0, and a
+                ' table with no rows gives 1.
+                Dim maxNo As Double = 0
+                For Each r As DataRow In dv.Table.Rows
+                    If Val(r.Item(Field.Trim())) > maxNo Then maxNo = Val(r.Item(Field.Trim()))
+                Next
+                Return maxNo + 1
 
             Else
                 ' Mail.xml exists but has no such table, so numbering starts at 1. A missing
@@ -461,13 +464,15 @@ Partial Public Class frmSendMail
                 End If
                 ds1.WriteXml(Application.StartupPath + "\Data\" + emailUid.Trim() + "\" & "Mail.xml")
                 cmdSentItems_Click(Nothing, Nothing)
-                ' The flag is reset only when the whole move succeeds, because errors are
-                ' swallowed by the empty handler.
+                ' The flag is reset here when the whole move succeeds, and by the handler below
+                ' when it fails.
                 Delete = False
             End If
 
 
         Catch ex As Exception
+            Delete = False
+            MyCon.InformationMessage(ex.Message, MessageBoxIcon.Information, MessageBoxButtons.OK, MessageBoxDefaultButton.Button2)
         End Try
 
     End Sub
