@@ -30,6 +30,7 @@ Partial Public Class frmSendMail
                 row = viewDeletedItems.FocusedRowHandle
                 Dim mailFile As New FileInfo(Application.StartupPath & "\Data\" & emailUid.Trim & "\Mail.xml")
                 arr = viewDeletedItems.GetSelectedRows()
+                Array.Sort(arr)
                 ' If Mail.xml is missing, nothing is deleted and no prompt is shown.
                 If mailFile.Exists Then
                     ' The prompt defaults to No, so pressing Enter keeps the mails.
@@ -143,12 +144,22 @@ Partial Public Class frmSendMail
         If viewInbox.RowCount > 0 Then
             navBarItem1.Caption = ""
             navBarItem1.Caption = "Inbox" & "(" & Val(unreadCount) & ")"
-            navBarItem1.Appearance.Font = New System.Drawing.Font(DevExpress.Utils.AppearanceObject.DefaultFont, FontStyle.Bold)
+            SetInboxNavFont(FontStyle.Bold)
         Else
             navBarItem1.Caption = "Inbox"
-            navBarItem1.Appearance.Font = New System.Drawing.Font(DevExpress.Utils.AppearanceObject.DefaultFont, FontStyle.Regular)
+            SetInboxNavFont(FontStyle.Regular)
         End If
         lblTotalMailCoutn.Text = "Total Mails: " & viewInbox.RowCount.ToString
+    End Sub
+
+    Private inboxNavFont As System.Drawing.Font
+
+    Private Sub SetInboxNavFont(ByVal style As FontStyle)
+        If inboxNavFont IsNot Nothing AndAlso inboxNavFont.Style = style Then Exit Sub
+        Dim oldFont As System.Drawing.Font = inboxNavFont
+        inboxNavFont = New System.Drawing.Font(DevExpress.Utils.AppearanceObject.DefaultFont, style)
+        navBarItem1.Appearance.Font = inboxNavFont
+        If oldFont IsNot Nothing Then oldFont.Dispose()
     End Sub
 
     Private Sub cmbOutbox_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -170,6 +181,7 @@ Partial Public Class frmSendMail
             End If
             xtratabMailManagement.SelectedTabPageIndex = 3
         Catch ex As Exception
+            MyCon.InformationMessage(ex.Message, MessageBoxIcon.Information, MessageBoxButtons.OK, MessageBoxDefaultButton.Button2)
         Finally
             optimizeMemory()
         End Try
@@ -275,6 +287,8 @@ Partial Public Class frmSendMail
             POP3PORT = "" & MyCon.ExecuteScalar(result)
 
         Catch ex As Exception
+            MyCon.InformationMessage(ex.Message, MessageBoxIcon.Information, MessageBoxButtons.OK, MessageBoxDefaultButton.Button2)
+            flg = True
         Finally
             optimizeMemory()
         End Try
