@@ -34,10 +34,12 @@ Partial Public Class frmSendMail
                 p.Show()
                 Application.DoEvents()
             Catch ex As Exception
+                pop3.Dispose()
                 Return False
             End Try
             msgInfo = pop3.GetMessagesInfo
             messageCount = msgInfo.Count.ToString
+            Connected = True
             ' With an empty mailbox, the store is neither rewritten nor reloaded. Only
             ' InboxMailsStatus runs.
             If Val(messageCount) > 0 Then
@@ -178,7 +180,10 @@ Partial Public Class frmSendMail
                     End If
                     Dsrow("Time") = strReceiveddate.Trim
                     Dsrow("From") = Header.MainEntity.From.ToAddressListString()
-                    Dsrow("To") = Header.MainEntity.To.ToAddressListString()
+                    Dsrow("To") = ""
+                    If Not IsNothing(Header.MainEntity.To) Then
+                        Dsrow("To") = Header.MainEntity.To.ToAddressListString()
+                    End If
                     Dsrow("Cc") = ""
                     If Not IsNothing(Header.MainEntity.Cc) Then
                         Dsrow("Cc") = Header.MainEntity.Cc.ToAddressListString()
@@ -217,11 +222,19 @@ Partial Public Class frmSendMail
                                 ' the stamp. Path.GetFileName keeps only the last part of the
                                 ' sender-supplied name, so the file stays in the Inbox folder.
                                 Dim strPath As String = Application.StartupPath & "\Data\" & emailUid.Trim & "\Inbox\" & Replace(Replace(Now.ToString, "/", " ").Trim, ":", "").Trim & "_" & System.IO.Path.GetFileName(entity.ContentDisposition_FileName)
-                                Dim oFileStream As New FileStream(strPath, FileMode.OpenOrCreate, FileAccess.Write)
-                                Dim data() As Byte = entity.Data
-                                oFileStream.Write(data, 0, data.Length)
-                                Application.DoEvents()
-                                oFileStream.Close()
+                                Dim intCopy As Integer = 0
+                                While File.Exists(strPath)
+                                    intCopy += 1
+                                    strPath = Application.StartupPath & "\Data\" & emailUid.Trim & "\Inbox\" & Replace(Replace(Now.ToString, "/", " ").Trim, ":", "").Trim & "_" & intCopy.ToString & "_" & System.IO.Path.GetFileName(entity.ContentDisposition_FileName)
+                                End While
+                                Dim oFileStream As New FileStream(strPath, FileMode.Create, FileAccess.Write)
+                                Try
+                                    Dim data() As Byte = entity.Data
+                                    oFileStream.Write(data, 0, data.Length)
+                                    Application.DoEvents()
+                                Finally
+                                    oFileStream.Close()
+                                End Try
                                 Dim sample As String
                                 sample = System.IO.Path.GetFileName(strPath)
 
@@ -279,6 +292,7 @@ Partial Public Class frmSendMail
             Mainfrm.Enabled = True
             Mainfrm.Activate()
             pop3.Dispose()
+            MyCon.InformationMessage(ex.Message, MessageBoxIcon.Information, MessageBoxButtons.OK, MessageBoxDefaultButton.Button2)
         Finally
             ' This also runs on the early return and on the empty-mailbox exit. The progress
             ' window is always closed and Mainfrm re-enabled.
