@@ -7,7 +7,7 @@ Partial Public Class frmSendMail
     ''' <summary>
     ''' Makes sure the dataset holds a DeletedItems table of 14 string columns. When Mail.xml exists
     ''' under Data\emailUid, the dataset is first emptied and reloaded from that file. If anything
-    ''' throws, the Catch falls through and the function returns Nothing.
+    ''' throws, the Catch passes the exception on to the caller.
     ''' </summary>
     Private Function DeletedItemsCrateTable(ByVal dsDeletedItems As DataSet) As DataSet
         Try
@@ -67,6 +67,7 @@ Partial Public Class frmSendMail
             End If
             Return dsDeletedItems
         Catch ex As Exception
+            Throw
         End Try
     End Function
 
@@ -192,6 +193,7 @@ Partial Public Class frmSendMail
             Delete = False
             InboxMailsStatus()
         Catch ex As Exception
+            MyCon.InformationMessage(ex.Message, MessageBoxIcon.Information, MessageBoxButtons.OK, MessageBoxDefaultButton.Button2)
         Finally
             optimizeMemory()
             Dim r4 As Integer = viewInbox.FocusedRowHandle
@@ -346,7 +348,7 @@ Partial Public Class frmSendMail
                     txtTo_Click(Nothing, Nothing)
                 End If
             Next
-            xtratabMailManagement.SelectedTabPageIndex = 1
+            xtratabMailManagement.SelectedTabPageIndex = 0
         Catch ex As Exception
         Finally
             optimizeMemory()
@@ -398,8 +400,8 @@ Partial Public Class frmSendMail
                     rtbsubject.Text = "Re:" & viewInbox.GetRowCellValue(viewInbox.FocusedRowHandle, "Subject").ToString.Trim
                     ' The vbCrLf pair is plain whitespace once the editor renders HTML, so it does
                     ' not start a new line.
-                    HtmlEditor1.AssignHTML("---" & viewInbox.GetRowCellValue(viewInbox.FocusedRowHandle, "From") & "  wrote:" & vbCrLf & vbCrLf & viewInbox.GetRowCellValue(viewInbox.FocusedRowHandle, "Body"))
-                    HtmlEditor1.AssignHTML("---" & viewInbox.GetRowCellValue(viewInbox.FocusedRowHandle, "From") & "  wrote:" & vbCrLf & vbCrLf & viewInbox.GetRowCellValue(viewInbox.FocusedRowHandle, "Body"))
+                    HtmlEditor1.AssignHTML("---" & System.Net.WebUtility.HtmlEncode(Convert.ToString(viewInbox.GetRowCellValue(viewInbox.FocusedRowHandle, "From"))) & "  wrote:" & vbCrLf & vbCrLf & viewInbox.GetRowCellValue(viewInbox.FocusedRowHandle, "Body"))
+                    HtmlEditor1.AssignHTML("---" & System.Net.WebUtility.HtmlEncode(Convert.ToString(viewInbox.GetRowCellValue(viewInbox.FocusedRowHandle, "From"))) & "  wrote:" & vbCrLf & vbCrLf & viewInbox.GetRowCellValue(viewInbox.FocusedRowHandle, "Body"))
                     HtmlEditor1.Refresh()
                     rtbsubject.Focus()
                     Exit For
