@@ -42,6 +42,7 @@ Partial Public Class frmSendMail
         Catch ex As Exception
             Mainfrm.Enabled = True
             Mainfrm.Activate()
+            MyCon.InformationMessage(ex.Message, MessageBoxIcon.Information, MessageBoxButtons.OK, MessageBoxDefaultButton.Button2)
         End Try
     End Sub
     Private Sub viewSent_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles viewSent.KeyDown
@@ -128,10 +129,11 @@ Partial Public Class frmSendMail
             If fil.Exists Then fil.Delete()
             ds1.WriteXml(Application.StartupPath & "\Data\" & emailUid.Trim & "\Mail.xml")
             cmbOutbox_Click(Nothing, Nothing)
-            ' The flag is reset only after a delete succeeds. If an exception occurs, it stays
-            ' set.
+            ' The flag is reset after a delete succeeds, and also when an exception occurs.
             Delete = False
         Catch ex As Exception
+            Delete = False
+            MyCon.InformationMessage(ex.Message, MessageBoxIcon.Information, MessageBoxButtons.OK, MessageBoxDefaultButton.Button2)
         Finally
             optimizeMemory()
         End Try
@@ -384,6 +386,7 @@ Partial Public Class frmSendMail
             End If
             Mainfrm.Enabled = True
         Catch ex As Exception
+            Mainfrm.Enabled = True
         End Try
     End Sub
 
