@@ -705,13 +705,14 @@ Public Class rptCandidate
 
 #End Region
     ''' <summary>
-    ''' Running count of detail rows printed. It lives as long as this report instance, and only the
-    ''' single-blank-row check below resets it to 0.
+    ''' Running count of detail rows printed. It is reset to 0 each time the report starts building
+    ''' its document, and also by the single-blank-row check below.
     ''' </summary>
     Private i As Integer = 0
     Private Sub rptCandidate_BeforePrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles MyBase.BeforePrint
         ' The header date is today's date, formatted with DateFormat each time the report prints,
         ' not the date of the data.
+        i = 0
         lbDate.Text = Format(Date.Today, DateFormat)
     End Sub
 
