@@ -8,8 +8,8 @@ Imports DevExpress.XtraPrinting
 Public Class rptClient
     Inherits DevExpress.XtraReports.UI.XtraReport
     ''' <summary>
-    ''' Count of client rows printed so far. It starts at 0 for each new report instance and is only
-    ''' changed by the two cell event handlers below.
+    ''' Count of client rows printed so far. It is set to 0 each time the document is built and is
+    ''' otherwise only changed by the two cell event handlers below.
     ''' </summary>
     Private i As Integer = 0
 
@@ -729,6 +729,7 @@ Public Class rptClient
         ' Overwrites the "[Date]" placeholder just before printing, so the header shows the day
         ' the report is produced, not the day it was designed.
         lbDate.Text = Format(Date.Today, DateFormat)
+        i = 0
 
     End Sub
 
