@@ -52,7 +52,8 @@ Public Class rptInvoice
 
     Private Sub xrRate_BeforePrint(ByVal sender As Object, _
                                    ByVal e As System.Drawing.Printing.PrintEventArgs) Handles xrRate.BeforePrint
-        If xrRate.Text.Trim <> "" Then
+        ' Only a percentage carries the "  %" suffix; a flat fee prints as it is stored.
+        If xrRate.Text.EndsWith("%") Then
             xrRate.Text = String.Format("{0:#.00}", Val(Mid(xrRate.Text, 1, xrRate.Text.Length - 2))) & Mid(xrRate.Text, xrRate.Text.Length - 2, 3)
         End If
     End Sub
