@@ -3,6 +3,7 @@ Public Class rptPositionList
 
     Private Sub rptPositionList_BeforePrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles Me.BeforePrint
         lbDate.Text = Format(Date.Today, DateFormat)
+        i = 0
 
     End Sub
     Dim i As Integer = 0
