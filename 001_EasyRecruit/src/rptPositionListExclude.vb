@@ -12,6 +12,7 @@ Public Class rptPositionListExclude
     End Sub
     Private Sub rptPositionList_BeforePrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles MyBase.BeforePrint
         Me.lbDate.Text = Format(Date.Today, DateFormat)
+        i = 0
     End Sub
 #Region "Chnage style"
     ''' <summary>
