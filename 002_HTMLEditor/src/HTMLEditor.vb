@@ -55,7 +55,6 @@ Public Class HTMLEditor
         MailEditor.ExecCommand(DHTMLEDITCMDID.DECMD_BOLD, , Nothing)
     End Sub
     Private Sub iItalic_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles iItalic.ItemClick
-        MailEditor.ExecCommand(DHTMLEDITCMDID.DECMD_PROPERTIES, , Nothing)
         MailEditor.ExecCommand(DHTMLEDITCMDID.DECMD_ITALIC, , Nothing)
     End Sub
     Private Sub iUnderline_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles iUnderline.ItemClick
