@@ -168,6 +168,8 @@ Public Class VacancyInterviewInvoiceTests
                     Pick(hand, "Senior Management") : Press(f.txtPositionLevel, "S"c)
                     Pick(hand, "London") : Press(f.txtLocation, "L"c)
                     f.txtSalary.Text = "50000"
+                    ' Only the maximum experience is given.
+                    f.txtMaxExp.Text = "5"
                     f.lstWorkType.SetItemChecked(2, True)
                     f.tbRequirement.SelectedTabPageIndex = 1
                     Application.DoEvents()
@@ -180,7 +182,7 @@ Public Class VacancyInterviewInvoiceTests
                 win.Close()
                 NoMessages(hand)
             End Using
-            Assert.Equal("Tester", MyCon.ExecuteScalar("select rqposition from vacancy where clcode=1 and contactid=1 and dflag=1 and jobtype='Permanent,'"))
+            Assert.Equal("Tester", MyCon.ExecuteScalar("select rqposition from vacancy where clcode=1 and contactid=1 and dflag=1 and jobtype='Permanent,' and maxexpyr=5"))
             Assert.Equal(1, MyCon.ExecuteScalar("select count(*) from vacancy_edu"))
             Assert.Equal(10.0, MyCon.ExecuteScalar("select amount from vacancy_invoice where perflag=0 and pertype=0"))
                      End Sub)
@@ -311,8 +313,9 @@ Public Class VacancyInterviewInvoiceTests
     Public Sub CreateInvoiceForAPlacedCandidate()
         UiThread.Run(Sub()
             Prepare()
-            AddVacancy(1, "Tester", 1)
+            AddVacancy(1, "Tester", 2)
             Place(1, 1, 50000)
+            Place(2, 1, 30000)
             MyCon.ExecuteNonQuery("insert into invoicesettings (issalestax, salestaxvalue, salestaxlabel) values (1, 10, 'VAT')")
             Using hand As New UserHand
                 Dim list As New FrmInvoiceList
@@ -320,9 +323,13 @@ Public Class VacancyInterviewInvoiceTests
                 Dim total As String = Nothing
                 hand.Answer(Of frmERInvoice)(Sub(f)
                     ClickCell(f.grdPosition, 0, "SEL")
+                    ' Both candidates ticked, which ticks Select All, then the second unticked.
                     ClickCell(f.grdCandidate, 0, "SEL")
+                    ClickCell(f.grdCandidate, 1, "SEL")
+                    ClickCell(f.grdCandidate, 1, "SEL")
                     total = f.txtTotal.Text
                     f.cmdSave.PerformClick()
+                    If f.Visible Then f.Close()
                 End Sub)
                 list.cmdAdd.PerformClick()
                 NoMessages(hand)
@@ -382,6 +389,13 @@ Public Class VacancyInterviewInvoiceTests
                 Assert.Contains("1 Mr. Cand No1 50000.00 10.00  % 5000.00", text)
                 Assert.Contains("2 Mr. Cand No2 30000.00 10.00  % 3000.00", text)
                 Assert.Contains("Sub Total 8000.00 VAT (10 %) 800.00 Total Amount 8800.00", text)
+                ' A flat fee has no "  %" to keep apart from its amount.
+                MyCon.ExecuteNonQuery("update vacancy_invoice set perflag=1, amount=4000")
+                list = New FrmInvoiceList
+                win = Host(list)
+                Assert.Contains("1 Mr. Cand No1 50000.00 4000.00 4000.00", PreviewText(Sub() list.cmdPrint.PerformClick()))
+                win.Close()
+                MyCon.ExecuteNonQuery("update vacancy_invoice set perflag=0, amount=10")
                 ' The fixed and the custom letterhead print with the pictures the database came with.
                 For Each flag As Integer In {1, 2}
                     MyCon.ExecuteNonQuery("update reportheader set flag=" & flag)
