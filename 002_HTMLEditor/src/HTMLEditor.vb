@@ -39,6 +39,7 @@ Public Class HTMLEditor
             _ReadOnly = True
         End If
         MailEditor.ExecCommand(DHTMLEDITCMDID.DECMD_LOCK_ELEMENT, , Nothing)
+        Return _ReadOnly
     End Function
 
     ''' <summary>
@@ -54,7 +55,6 @@ Public Class HTMLEditor
         MailEditor.ExecCommand(DHTMLEDITCMDID.DECMD_BOLD, , Nothing)
     End Sub
     Private Sub iItalic_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles iItalic.ItemClick
-        MailEditor.ExecCommand(DHTMLEDITCMDID.DECMD_PROPERTIES, , Nothing)
         MailEditor.ExecCommand(DHTMLEDITCMDID.DECMD_ITALIC, , Nothing)
     End Sub
     Private Sub iUnderline_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles iUnderline.ItemClick
@@ -402,6 +402,7 @@ Public Class HTMLEditor
             CType(MailEditor.DOM.body, Object).leftMargin = theForm.nLeft.Value
             CType(MailEditor.DOM.body, Object).rightMargin = theForm.nright.Value
         End If
+        theForm.Dispose()
     End Sub
 
 End Class
