@@ -156,22 +156,16 @@ Partial Public Class frmPref
             ' picture is shown, so a chosen file is not applied.
             If rdHeader.SelectedIndex = 1 Then
                 Dim oldFix As System.Drawing.Image = picFix.Image
-                picFix.Image = LoadImageUnlocked(objDialog.FileName)
+                picFix.Image = ByteArrayToImage(System.IO.File.ReadAllBytes(objDialog.FileName))
                 If oldFix IsNot Nothing Then oldFix.Dispose()
             ElseIf rdHeader.SelectedIndex = 2 Then
                 Dim oldCustom As System.Drawing.Image = picCustom.Image
-                picCustom.Image = LoadImageUnlocked(objDialog.FileName)
+                picCustom.Image = ByteArrayToImage(System.IO.File.ReadAllBytes(objDialog.FileName))
                 If oldCustom IsNot Nothing Then oldCustom.Dispose()
             End If
         End If
         optimizeMemory()
     End Sub
-
-    Private Shared Function LoadImageUnlocked(ByVal path As String) As System.Drawing.Image
-        Using img As System.Drawing.Image = System.Drawing.Image.FromFile(path)
-            Return New System.Drawing.Bitmap(img)
-        End Using
-    End Function
 
     Private Sub miClear_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles miClear.ItemClick
         ' The clear action follows the same index mapping as the change action, and with index 0

@@ -144,23 +144,16 @@ Partial Public Class frmSendMail
         If viewInbox.RowCount > 0 Then
             navBarItem1.Caption = ""
             navBarItem1.Caption = "Inbox" & "(" & Val(unreadCount) & ")"
-            SetInboxNavFont(FontStyle.Bold)
+            navBarItem1.Appearance.Font = BoldNavFont
         Else
             navBarItem1.Caption = "Inbox"
-            SetInboxNavFont(FontStyle.Regular)
+            navBarItem1.Appearance.Font = RegularNavFont
         End If
         lblTotalMailCoutn.Text = "Total Mails: " & viewInbox.RowCount.ToString
     End Sub
 
-    Private inboxNavFont As System.Drawing.Font
-
-    Private Sub SetInboxNavFont(ByVal style As FontStyle)
-        If inboxNavFont IsNot Nothing AndAlso inboxNavFont.Style = style Then Exit Sub
-        Dim oldFont As System.Drawing.Font = inboxNavFont
-        inboxNavFont = New System.Drawing.Font(DevExpress.Utils.AppearanceObject.DefaultFont, style)
-        navBarItem1.Appearance.Font = inboxNavFont
-        If oldFont IsNot Nothing Then oldFont.Dispose()
-    End Sub
+    Private Shared ReadOnly BoldNavFont As New System.Drawing.Font(DevExpress.Utils.AppearanceObject.DefaultFont, FontStyle.Bold)
+    Private Shared ReadOnly RegularNavFont As New System.Drawing.Font(DevExpress.Utils.AppearanceObject.DefaultFont, FontStyle.Regular)
 
     Private Sub cmbOutbox_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Try
