@@ -8,7 +8,7 @@ Public Class DifferentDatabase
     ''' While True, every command below enlists mytran; while False they run without it.
     ''' </summary>
     Public blnTran As Boolean
-    Dim mytran As FbTransaction
+    Friend mytran As FbTransaction
     Enum sWaitDlgStatus
         Show
         Hide
@@ -49,8 +49,10 @@ Public Class DifferentDatabase
             mytran.Commit()
             tranValue = False
         Catch ex As Exception
-            ' A failed commit is rolled back here and no exception reaches the caller.
+            ' A failed commit is rolled back here and the error goes on to the caller.
             Me.mytran.Rollback()
+            tranValue = False
+            Throw
         Finally
         End Try
     End Sub
@@ -100,8 +102,10 @@ Public Class DifferentDatabase
             End If
             mycmd.ExecuteNonQuery()
         Catch ex As Exception
-            ' Errors are shown in a message box, not thrown, so callers cannot tell that the
-            ' statement failed.
+            ' Inside a transaction the error goes on to the caller, which rolls back. Outside one
+            ' it is shown in a message box, not thrown, so callers cannot tell that the statement
+            ' failed.
+            If blnTran Then Throw
             MyCon.InformationMessage(ex.Message)
         Finally
             mycmd.Dispose()
@@ -119,6 +123,7 @@ Public Class DifferentDatabase
                 mycmd.ExecuteNonQuery()
             End Using
         Catch ex As Exception
+            If blnTran Then Throw
             MyCon.InformationMessage(ex.Message)
         End Try
     End Function
@@ -140,9 +145,10 @@ Retry:
             End If
             mycmd.Fill(sDs, sTableAlias)
         Catch ex As Exception
-            If ex.Message = "There is already an open DataReader associated with this Connection which must be closed first." Then
+            If ex.Message = "There is already an open DataReader associated with this Connection which must be closed first." And Not blnTran Then
                 ' State 1 is ConnectionState.Open. Closing and reopening frees the connection from
-                ' the open reader, then the fill is tried again.
+                ' the open reader, then the fill is tried again. Inside a transaction the close
+                ' would roll it back, so there the error is thrown.
                 If mConnection.State = 1 Then
                     mConnection.Close()
                 End If

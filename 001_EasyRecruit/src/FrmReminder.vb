@@ -107,7 +107,7 @@ Public Class FrmReminder
     ''' Rows in the Modified state are written with an explicit UPDATE keyed on RESOURCEID, and the
     ''' adapter then sends the remaining changes. Only the exact connection-aborted message reopens
     ''' the connection and retries, and it keeps retrying while that message recurs. Any other error
-    ''' leaves the loop without a message.
+    ''' is shown and leaves the loop.
     ''' </summary>
     Private Sub SchedulerStorage1_AppointmentsChanged(ByVal sender As System.Object, ByVal e As DevExpress.XtraScheduler.PersistentObjectsEventArgs) Handles SchedulerStorage1.AppointmentsChanged
         Try
@@ -139,6 +139,7 @@ Public Class FrmReminder
                         End If
                         GoTo a
                     Else
+                        MyCon.InformationMessage(ex.Message, MessageBoxIcon.Information, MessageBoxButtons.OK, MessageBoxDefaultButton.Button2)
                         Exit While
                     End If
 a:
@@ -193,8 +194,7 @@ a:
         End Try
     End Sub
     ''' <summary>
-    ''' Only the first Added row gets a key, because the loop exits after one row. Errors here are
-    ''' dropped silently.
+    ''' Only the first Added row gets a key, because the loop exits after one row. An error is shown.
     ''' </summary>
     Private Sub SchedulerStorage1_AppointmentsInserted(ByVal sender As System.Object, ByVal e As DevExpress.XtraScheduler.PersistentObjectsEventArgs) Handles SchedulerStorage1.AppointmentsInserted
         Try
@@ -215,7 +215,7 @@ a:
             dstem = dsRem.Copy
             dstem.AcceptChanges()
         Catch ex As Exception
-
+            MyCon.InformationMessage(ex.Message, MessageBoxIcon.Information, MessageBoxButtons.OK, MessageBoxDefaultButton.Button2)
         End Try
 
     End Sub
@@ -306,8 +306,8 @@ a:
                 If Val(AlertTime1) > 0 And Val(AlertTime2) > 0 Then
 
                     Dim iresever As String = " <Reminder" & " AlertTime=" & """" & AlertTime1 & " " & AlertTime2 & """" & " TimeBeforeStart=" & """" & hours & """" & " />"
-                    ' The row updated is the one holding the largest ID.
-                    resid = MyCon.ExecuteScalar("Select Max(ID) from APPOINTMENTS")
+                    ' The row updated is the edited appointment's.
+                    resid = LastUpdatedResourceID
                     ExecuteParameterized("Update APPOINTMENTS set REMINDERINFO = @p0  where ID = @p1", iresever, resid)
 
                 End If

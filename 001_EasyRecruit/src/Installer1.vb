@@ -93,13 +93,9 @@ Public Class Installer1
        
         Try
             If blnAllUser Then
-                startProgram = Environment.GetFolderPath(Environment.SpecialFolder.CommonStartMenu)
-                ' This climbs two levels from the common start menu, for example
-                ' "C:\ProgramData\Microsoft\Windows\Start Menu" becomes "C:\ProgramData\All
-                ' Users\Start Menu\Programs".
-                startProgram = startProgram.Substring(0, startProgram.LastIndexOf("\"))
-                startProgram = startProgram.Substring(0, startProgram.LastIndexOf("\"))
-                startProgram = startProgram.Substring(0, startProgram.LastIndexOf("\") + 1) + "All Users\Start Menu\Programs"
+                ' The all-users Programs folder, for example
+                ' "C:\ProgramData\Microsoft\Windows\Start Menu\Programs".
+                startProgram = Environment.GetFolderPath(Environment.SpecialFolder.CommonPrograms)
 
                 System.IO.Directory.CreateDirectory(startProgram & "\" & COMTITLE)
             Else
@@ -186,10 +182,7 @@ Public Class Installer1
                 deskTop = deskTop.Substring(0, deskTop.LastIndexOf("\"))
                 deskTop = deskTop.Substring(0, deskTop.LastIndexOf("\") + 1) + "All Users\Desktop"
                 ShortcutDelete(deskTop + "\" + COMTITLE + ".lnk")
-                startProgram = Environment.GetFolderPath(Environment.SpecialFolder.CommonStartMenu)
-                startProgram = startProgram.Substring(0, startProgram.LastIndexOf("\"))
-                startProgram = startProgram.Substring(0, startProgram.LastIndexOf("\"))
-                startProgram = startProgram.Substring(0, startProgram.LastIndexOf("\") + 1) + "All Users\Start Menu\Programs"
+                startProgram = Environment.GetFolderPath(Environment.SpecialFolder.CommonPrograms)
 
                 StartupProgramDelete(startProgram & "\" & COMTITLE)
             Else

@@ -1108,10 +1108,12 @@ Module MainModule
 
     Public Function GetMaxCandidate()
         Dim sSQL As String
-        If MyCon.ExecuteScalar("Select CNTCCODE From CANDIDATE OrderBy CNTCCODE") Then
-            sSQL = "Select Max(CNTCCODE) From CANDIDATE OrderBy CNTCCODE"
+        If MyCon.ExecuteScalar("Select CNTCODE From CANDIDATE Order By CNTCODE") Then
+            sSQL = "Select Max(CNTCODE) From CANDIDATE"
+            GetMaxCandidate = MyCon.ExecuteScalar(sSQL)
         Else
             sSQL = CType(1, String)
+            GetMaxCandidate = sSQL
         End If
     End Function
 

@@ -189,6 +189,9 @@ Err_Proc:
             viewEducation.RefreshData()
             With viewEducation
                 ss = "DELETE FROM CANDIDATE_EDU WHERE (CNTCODE = " & TCandCode & ")"
+                ' The delete and the inserts go in one transaction, so a failed insert keeps the
+                ' stored rows.
+                MyCon.BeginTran()
 
                 MyCon.ExecuteNonQuery(ss)
                 For i = 0 To .RowCount - 1
@@ -235,9 +238,11 @@ Err_Proc:
                     MyCon.ExecuteNonQuery(ss)
                 Next
             End With
+            MyCon.CommitTran()
             SaveEducationInfo = True
 
         Catch ex As Exception
+            MyCon.RollbackTran()
             MyCon.InformationMessage(ex.Message, MessageBoxIcon.Stop, MessageBoxButtons.OK, MessageBoxDefaultButton.Button2)
         End Try
 
@@ -262,6 +267,7 @@ Err_Proc:
             With viewExperience
 
                 ss = "DELETE FROM CANDIDATE_EXP WHERE (CNTCODE = " & TCandCode & " )"
+                MyCon.BeginTran()
 
                 MyCon.ExecuteNonQuery(ss)
 
@@ -307,10 +313,12 @@ Err_Proc:
                 Next
 
             End With
+            MyCon.CommitTran()
             SaveExperienceInfo = True
 
 
         Catch ex As Exception
+            MyCon.RollbackTran()
             MyCon.InformationMessage(ex.Message, MessageBoxIcon.Stop, MessageBoxButtons.OK, MessageBoxDefaultButton.Button2)
         End Try
     End Function

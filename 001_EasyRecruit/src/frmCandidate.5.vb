@@ -226,6 +226,8 @@ Partial Public Class frmCandidate
             EduExpHashTable.Clear()
             EduExpHashTable.Add("CODE", TCandCode)
         Catch ex As Exception
+            ' A new candidate that failed to save is still new, so the next save inserts it.
+            If Mode = "Add" Then TCandCode = 0
             MyCon.InformationMessage(ex.Message, MessageBoxIcon.Error, MessageBoxButtons.OK, MessageBoxDefaultButton.Button2)
         End Try
 

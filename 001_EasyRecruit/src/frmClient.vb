@@ -486,8 +486,9 @@ FinalExit:
 
     ''' <summary>
     ''' SaveGeneralInfo must run first. For a new client it assigns TClientCode, which the contact,
-    ''' follow-up and contract saves all key on. Those three show their own errors and do not throw,
-    ''' so the dialog still closes with OK after one of them fails.
+    ''' follow-up and contract saves all key on. The contact and follow-up saves show their own
+    ''' errors and do not throw, so the dialog still closes with OK after one of them fails. A failed
+    ''' contract save throws, and the dialog stays open.
     ''' </summary>
     Private Sub cmdGenSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdGenSave.Click
         Try
@@ -588,6 +589,9 @@ FinalExit:
             grdContract.Refresh()
             viewContract.RefreshData()
             sql = "DELETE From APPOINTMENTS Where FLOWSTATUS = 3 And FKKEY =  " & TClientCode & " "
+            ' The deletes and the inserts go in one transaction, so a failed insert keeps the
+            ' stored contracts.
+            MyCon.BeginTran()
             MyCon.ExecuteNonQuery(sql)
 
             sql = "DELETE FROM CLIENT_CONTRACT WHERE (CLCODE = " & TClientCode & ")"
@@ -600,7 +604,7 @@ FinalExit:
                             "'" & Format(viewContract.GetRowCellValue(i, "CONTRENDT"), "yyyy/MM/dd") & "',  @REMARK," & _
                             TransNo & ", @blob_field,@ATTACHNM)"
 
-                    cmdContract = New FbCommand(sql, MyCon.mConnection)
+                    cmdContract = New FbCommand(sql, MyCon.mConnection, MyCon.mytran)
                     cmdContract.Parameters.Add("@REMARK", FbDbType.VarChar).Value = viewContract.GetRowCellValue(i, "REMARK")
                     cmdContract.Parameters.Add("@blob_field", FbDbType.Binary).Value = viewContract.GetRowCellValue(i, "ATTACHMENT")
                     cmdContract.Parameters.Add("@ATTACHNM", FbDbType.VarChar).Value = viewContract.GetRowCellValue(i, "ATTACHNM")
@@ -628,14 +632,16 @@ FinalExit:
                         Format(ApEnd, "yyyy-MM-dd HH:mm:ss") & _
                          "','',' " & ReminderInfo & " ',1,3," & _
                         TClientCode & ")"
-                    cmdContract = New FbCommand(sql, MyCon.mConnection)
+                    cmdContract = New FbCommand(sql, MyCon.mConnection, MyCon.mytran)
                     cmdContract.Parameters.Add("@DESCRIPTION", FbDbType.VarChar).Value = viewContract.GetRowCellValue(i, "REMARK")
                     cmdContract.ExecuteNonQuery()
 
                 Next
             End With
+            MyCon.CommitTran()
         Catch ex As Exception
-            MyCon.InformationMessage(ex.Message, MessageBoxIcon.Error)
+            MyCon.RollbackTran()
+            Throw
         End Try
     End Sub
 

@@ -432,6 +432,9 @@ Public Class frmERInvoice
         End If
 
         Try
+            ' The invoice and its detail rows are written in one transaction, so a failed insert
+            ' leaves the stored invoice as it was.
+            MyCon.BeginTran()
             If iMode = "New" Then
                 ' The number is read again at save time. The invoice is stored under this value,
                 ' not under the one shown when the form loaded.
@@ -606,11 +609,13 @@ Public Class frmERInvoice
                     End If
                 Next
             End If
+            MyCon.CommitTran()
             ' Set before Dispose so the caller sees OK. After an error the form stays open and
             ' shows the message.
             DialogResult = Windows.Forms.DialogResult.OK
             Me.Dispose()
         Catch ex As Exception
+            MyCon.RollbackTran()
             MyCon.InformationMessage(ex.Message, MessageBoxIcon.Information, MessageBoxButtons.OK, MessageBoxDefaultButton.Button1)
         Finally
             If dr IsNot Nothing AndAlso Not dr.IsClosed Then dr.Close()

@@ -84,8 +84,8 @@ Partial Public Class FrmERPositonEntry
                          " WHERE     VACANCY.DFLAG = 1 and  RQPCODE=" & " " & Rqpcode & " and  CLCODE =" & ClCode & " "
 
                 MyCon.FillDataset(ds, SQLstr, "Rqp")
-                ' If no active (DFLAG 1) vacancy matches, Rows(0) throws and the Catch leaves the
-                ' rest of the form unfilled.
+                ' If no active (DFLAG 1) vacancy matches, Rows(0) throws and the Catch shows the error
+                ' and leaves the rest of the form unfilled.
                 With ds.Tables("rqp").Rows(0)
                     dtpReqdate.DateTime = .Item("REQDATE")
                     dtpTentativeDate.Properties.MinValue = dtpReqdate.EditValue
@@ -173,7 +173,7 @@ Partial Public Class FrmERPositonEntry
 
             End If
         Catch ex As Exception
-
+            MyCon.InformationMessage(ex.Message, MessageBoxIcon.Information, MessageBoxButtons.OK, MessageBoxDefaultButton.Button2)
         End Try
 
     End Sub

@@ -175,6 +175,9 @@ L0:
             With viewEducation
 
                 SQL = "DELETE FROM CANDIDATE_EDU WHERE (CNTCODE = " & TCandCode & ")"
+                ' The delete and the inserts go in one transaction, so a failed insert keeps the
+                ' stored rows.
+                MyCon.BeginTran()
                 MyCon.ExecuteNonQuery(SQL)
                 For i = 0 To .RowCount - 1
                     SQL = "INSERT INTO CANDIDATE_EDU (CNTCODE,DEGREE,COURSETYPE,MAJORSUB,INSTITUTE,PASSMON,MARKSOBT,SKILL,ACHIEVEMENTS,TRNNO) " & _
@@ -189,7 +192,9 @@ L0:
                     MyCon.ExecuteNonQuery(SQL)
                 Next
             End With
+            MyCon.CommitTran()
         Catch ex As Exception
+            MyCon.RollbackTran()
             MyCon.InformationMessage(ex.Message, MessageBoxIcon.Error, MessageBoxButtons.OK, MessageBoxDefaultButton.Button2)
         End Try
     End Function
@@ -207,6 +212,7 @@ L0:
             With viewExperience
 
                 SQL = "DELETE FROM CANDIDATE_EXP WHERE (CNTCODE = " & TCandCode & " )"
+                MyCon.BeginTran()
                 MyCon.ExecuteNonQuery(SQL)
                 For i = 0 To .RowCount - 1
                     If IsDBNull(.GetRowCellValue(i, "EXPSTDT".ToUpper)) Then
@@ -233,7 +239,9 @@ L0:
                     MyCon.ExecuteNonQuery(SQL)
                 Next
             End With
+            MyCon.CommitTran()
         Catch ex As Exception
+            MyCon.RollbackTran()
             MyCon.InformationMessage(ex.Message, MessageBoxIcon.Error, MessageBoxButtons.OK, MessageBoxDefaultButton.Button2)
         End Try
     End Function

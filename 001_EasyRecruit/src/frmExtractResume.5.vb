@@ -288,6 +288,8 @@ Partial Public Class frmExtractResume
 
             Return 1
         Catch ex As Exception
+            ' A new candidate that failed to save is still new, so the next save inserts it.
+            If Mode = "Add" Then TCandCode = 0
             MyCon.InformationMessage(ex.Message, MessageBoxIcon.Stop, MessageBoxButtons.OK, MessageBoxDefaultButton.Button1)
         End Try
     End Function

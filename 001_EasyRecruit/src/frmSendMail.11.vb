@@ -147,7 +147,7 @@ Partial Public Class frmSendMail
             For I = 0 To Path.Length - 1
                 If Path(I).Trim() <> "" Then
                     Dim myfileinfo As New System.IO.FileInfo(Path(I).Trim())
-                    If myfileinfo.Extension.ToUpper = ".doc".ToUpper Then
+                    If myfileinfo.Extension.ToUpper = ".doc".ToUpper Or myfileinfo.Extension.ToUpper = ".DOCX" Then
                         Dim objnewfileinfo As New System.IO.FileInfo(Path(I).Trim())
                         If objnewfileinfo.Length >= 276480 Then
                             MyCon.InformationMessage(Message("A164"), MessageBoxIcon.Information, MessageBoxButtons.OK, MessageBoxDefaultButton.Button1)
@@ -376,7 +376,7 @@ Partial Public Class frmSendMail
             Path = htbleValues(listAttachmentInbox.SelectedIndex)
             If Path.Trim() <> "" Then
                 Dim myfileinfo As New System.IO.FileInfo(Path.Trim())
-                If myfileinfo.Extension.ToUpper = ".doc".ToUpper Then
+                If myfileinfo.Extension.ToUpper = ".doc".ToUpper Or myfileinfo.Extension.ToUpper = ".DOCX" Then
                     Dim objnewfileinfo As New System.IO.FileInfo(Path.Trim())
                     If objnewfileinfo.Length >= 276480 Then
                         MyCon.InformationMessage(Message("A164"), MessageBoxIcon.Information, MessageBoxButtons.OK, MessageBoxDefaultButton.Button1)

@@ -240,13 +240,20 @@ Public Class CalendarMasterPreferenceTests
                 Assert.Equal(2, r("LABEL"))
                 Assert.Equal(Today.AddHours(10), r("STARTTIME"))
                 Assert.Contains("TimeBeforeStart=""00:30:00""", CStr(r("REMINDERINFO")))
+                ' A note longer than the calendar keeps is not saved, and the user is told.
+                h.Answer(Of FormApp)(Sub(f)
+                    f.memDesc.Text = New String("x"c, 4001)
+                    f.btnOK.PerformClick()
+                End Sub)
+                Mouse(sc, "OnMouseDoubleClick", at10)
+                Assert.Equal(1, Count("select count(*) from appointments where description is null"))
 
                 ' Select it and press Delete.
                 Mouse(sc, "OnMouseDown", at10)
                 GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(sc, {New KeyEventArgs(Keys.Delete)})
                 Assert.Equal(0, Count("select count(*) from appointments"))
             End Sub, seed)
-            Assert.Empty(hand.Messages)
+            Assert.Contains("truncation", Assert.Single(hand.Messages))
                      End Sub)
     End Sub
     <Fact>

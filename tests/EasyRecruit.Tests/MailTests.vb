@@ -541,7 +541,8 @@ Public Class MailTests
                          Dim hand As UserHand = SetUp()
                          Dim mark As String = "K16r-" & Guid.NewGuid.ToString("N").Substring(0, 8)
                          WaitingMail(mark & "a", "asha.doc", ResumeEditorInstallerTests.ResumeRtf)
-                         WaitingMail(mark & "b", "ravi.doc", ResumeEditorInstallerTests.ResumeRtf.Replace("Asha Verma", "Ravi Kumar").Replace("asha.verma", "ravi.kumar"))
+                         WaitingMail(mark & "b", "ravi.docx", ResumeEditorInstallerTests.ResumeRtf.Replace("Asha Verma", "Ravi Kumar").Replace("asha.verma", "ravi.kumar"))
+                         WaitingMail(mark & "c", "meera.docx", ResumeEditorInstallerTests.ResumeRtf.Replace("Asha Verma", "Meera Shah").Replace("asha.verma", "meera.shah"))
                          hand.Messages.Clear()
                          ' Started as the user starts it (the import form takes the date format that the start reads).
                          ProgramFolder.InMainWindow(hand, Sub(main)
@@ -549,6 +550,13 @@ Public Class MailTests
                                                 Dim mail = DirectCast(main.ctlMain.XtraTabControl1.SelectedTabPage.Controls(0), frmSendMail)
                                                 ' Right-click on Asha's mail ▸ Import Resume.
                                                 ReceiveAndClick(mail, mark & "a")
+                                                SaveImportedResume(hand)
+                                                VacancyInterviewInvoiceTests.ClickCell(mail.gridInbox, mail.viewInbox.FocusedRowHandle, "Subject", button:=MouseButtons.Right)
+                                                ImportResumeFromMenu(mail.PopupMenu1)
+                                                ' Back in Simply Mail: Meera's resume is a .docx, right-click on her mail ▸ Import Resume.
+                                                Mainfrm.tbcmdSimplyMail.PerformClick()
+                                                mail = DirectCast(main.ctlMain.XtraTabControl1.SelectedTabPage.Controls(0), frmSendMail)
+                                                ReceiveAndClick(mail, mark & "c")
                                                 SaveImportedResume(hand)
                                                 VacancyInterviewInvoiceTests.ClickCell(mail.gridInbox, mail.viewInbox.FocusedRowHandle, "Subject", button:=MouseButtons.Right)
                                                 ImportResumeFromMenu(mail.PopupMenu1)
@@ -565,6 +573,7 @@ Public Class MailTests
                          Assert.Empty(hand.Messages)
                          Assert.Equal(1, MyCon.ExecuteScalar("select count(*) from candidate where fname='Asha' and email1='asha.verma@mail.test'"))
                          Assert.Equal(1, MyCon.ExecuteScalar("select count(*) from candidate where fname='Ravi' and email1='ravi.kumar@mail.test'"))
+                         Assert.Equal(1, MyCon.ExecuteScalar("select count(*) from candidate where fname='Meera' and email1='meera.shah@mail.test'"))
                      End Sub)
     End Sub
 
