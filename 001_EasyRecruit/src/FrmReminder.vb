@@ -105,8 +105,8 @@ Public Class FrmReminder
     End Sub
     ''' <summary>
     ''' Rows in the Modified state are written with an explicit UPDATE keyed on RESOURCEID, and the
-    ''' adapter then sends the remaining changes. Only the exact connection-aborted message reopens
-    ''' the connection and retries, and it keeps retrying while that message recurs. Any other error
+    ''' adapter then sends the remaining changes. Only the exact connection-aborted message closes and
+    ''' reopens the connection and retries, and it keeps retrying while that message recurs. Any other error
     ''' is shown and leaves the loop.
     ''' </summary>
     Private Sub SchedulerStorage1_AppointmentsChanged(ByVal sender As System.Object, ByVal e As DevExpress.XtraScheduler.PersistentObjectsEventArgs) Handles SchedulerStorage1.AppointmentsChanged
@@ -134,9 +134,10 @@ Public Class FrmReminder
 
                 Catch ex As Exception
                     If ex.Message = "An established connection was aborted by the software in your host machine" Then
-                        If MyCon.mConnection.State <> ConnectionState.Open Then
-                            MyCon.mConnection.Open()
+                        If MyCon.mConnection.State = ConnectionState.Open Then
+                            MyCon.mConnection.Close()
                         End If
+                        MyCon.mConnection.Open()
                         GoTo a
                     Else
                         MyCon.InformationMessage(ex.Message, MessageBoxIcon.Information, MessageBoxButtons.OK, MessageBoxDefaultButton.Button2)
@@ -365,10 +366,10 @@ a:
 
     End Sub
     ''' <summary>
-    ''' One handler serves all four "New" buttons and the Day View click. Each one opens FormApp on
-    ''' a new appointment starting now.
+    ''' One handler serves all four "New" buttons. Each one opens FormApp on a new appointment
+    ''' starting now.
     ''' </summary>
-    Private Sub bar_Newapp_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bar_NewReEvent.ItemClick, bar_Newapp.ItemClick, bar_NewRecuApp.ItemClick, bar_NewAllday.ItemClick, bar_DayView.ItemClick
+    Private Sub bar_Newapp_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bar_NewReEvent.ItemClick, bar_Newapp.ItemClick, bar_NewRecuApp.ItemClick, bar_NewAllday.ItemClick
         Dim apt As New Appointment
         Try
             apt.Start = Now

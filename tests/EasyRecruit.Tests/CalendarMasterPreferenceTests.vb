@@ -271,6 +271,15 @@ Public Class CalendarMasterPreferenceTests
                 views.DropDownItems.Cast(Of ToolStripItem).Single(Function(it) it.Text = "&Month View").PerformClick()
                 menu.Close()
                 Assert.Equal(DevExpress.XtraScheduler.SchedulerViewType.Month, sc.ActiveViewType)
+                ' The Day View item only switches the view back; it opens no new appointment.
+                Dim opened = False
+                h.Answer(Of FormApp)(Sub(f)
+                    opened = True
+                    f.Close()
+                End Sub)
+                main.ctlMain.ctl.bar_DayView.PerformClick()
+                Assert.Equal(DevExpress.XtraScheduler.SchedulerViewType.Day, sc.ActiveViewType)
+                Assert.False(opened)
             End Sub)
                      End Sub)
     End Sub
